@@ -1,0 +1,70 @@
+Namespace ObberenRemoteSalesTerminal
+Partial Class frmSales
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnNew As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnOpen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnConvert As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtDocNumber As System.Windows.Forms.TextBox
+    Friend WithEvents dtpDocDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents flxSales As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents txtNotes As System.Windows.Forms.TextBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents dtpReqDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents btnHome As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnAdjust As System.Windows.Forms.ToolStripButton
+    Friend WithEvents txtShipTo As System.Windows.Forms.TextBox
+    Friend WithEvents lblShipTo As System.Windows.Forms.Label
+    Friend WithEvents txtCustomerInfo As System.Windows.Forms.TextBox
+    Friend WithEvents cboDelLocations As System.Windows.Forms.ComboBox
+    Friend WithEvents lblCust As System.Windows.Forms.Label
+    Friend WithEvents txtCustNumber As System.Windows.Forms.TextBox
+    Friend WithEvents cmdCustLookup As System.Windows.Forms.Button
+    Friend WithEvents btnRecord As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNavigate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bmnuPrintMain As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents bmnuPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bmnuPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bmnuEmail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuEditAdjust As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileConvert As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileRemove As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtNoCopies As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents mnuNavPrevious As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNavNext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFilePrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFilePreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileEmail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileClose As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileFormsSetup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileRecord As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuNavPreviousNumber As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNavNextNumber As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuNavHome As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtAddInfo As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cboSalesPerson As System.Windows.Forms.ComboBox
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+End Class
+End Namespace

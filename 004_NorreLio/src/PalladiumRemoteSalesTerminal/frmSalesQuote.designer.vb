@@ -1,0 +1,76 @@
+Namespace PalladiumRemoteSalesTerminal
+Partial Class frmSalesQuote
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnNew As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnOpen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnRecordSeperator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtDocNumber As System.Windows.Forms.TextBox
+    Friend WithEvents txtReference As System.Windows.Forms.TextBox
+    Friend WithEvents tlpTotals As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblTotalAmt As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents nudTotal As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudSubTotal As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudVAT As System.Windows.Forms.NumericUpDown
+    Friend WithEvents dtpDocDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblRef As System.Windows.Forms.Label
+    Friend WithEvents flxSales As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents txtNotes As System.Windows.Forms.TextBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents dtpReqDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents btnHome As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnAdjust As System.Windows.Forms.ToolStripButton
+    Friend WithEvents txtShipTo As System.Windows.Forms.TextBox
+    Friend WithEvents lblShipTo As System.Windows.Forms.Label
+    Friend WithEvents txtCustomerInfo As System.Windows.Forms.TextBox
+    Friend WithEvents lblCust As System.Windows.Forms.Label
+    Friend WithEvents btnRecord As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNavigate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bmnuPrintMain As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents bmnuPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bmnuPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bmnuEmail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuEditAdjust As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileTransfer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileRemove As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtNoCopies As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFilePrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFilePreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileEmail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileClose As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileFormsSetup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileRecord As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNavPreviousNumber As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNavNextNumber As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuNavHome As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtAddInfo As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cboSalesPerson As System.Windows.Forms.ComboBox
+    Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents tpgItems As System.Windows.Forms.TabPage
+    Friend WithEvents tpgOptions As System.Windows.Forms.TabPage
+    Friend WithEvents cboField12 As System.Windows.Forms.ComboBox
+End Class
+End Namespace
