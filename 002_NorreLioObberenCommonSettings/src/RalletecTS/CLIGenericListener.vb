@@ -95,7 +95,7 @@ Namespace RalletecTS
             MyBase.New
             ' Assigning through the shadowed setter is harmless here. MyBase.Url is still Nothing
             ' at this point, so the first check fails and the new value is not parsed yet.
-            Me.Url = My.MySettings.Default.RentaNo_RalletecTS_CLIGeneric
+            Me.Url = My.MySettings.Default.PallComLibSt_RalletecTS_CLIGeneric
             ' This is the first place the configured URL is parsed. A malformed or relative value
             ' in settings throws UriFormatException from the constructor.
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then

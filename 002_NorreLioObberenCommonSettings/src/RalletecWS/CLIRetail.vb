@@ -113,7 +113,7 @@ Namespace RalletecWS
             MyBase.New
             ' IsLocalFileSystemWebService builds a Uri from this value. A settings value that
             ' cannot be parsed as an absolute URI therefore makes the constructor throw.
-            Me.Url = My.MySettings.Default.RentaNo_RalletecWS_CLIRetail
+            Me.Url = My.MySettings.Default.PallComLibSt_RalletecWS_CLIRetail
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
                 Me.UseDefaultCredentials = true
                 Me.useDefaultCredentialsSetExplicitly = false

@@ -1,0 +1,28 @@
+#!/usr/bin/env bash
+# Builds everything and runs the tests under Mono: installs Mono and Xvfb when missing, starts
+# Xvfb and the stand-ins the tests need, and stops them afterwards.
+set -euo pipefail
+root=$(cd "$(dirname "$0")/.." && pwd)
+cd "$root"
+. scripts/env.sh
+need_packages
+
+dotnet build NorreLio.slnx -nologo -v q
+start_xvfb
+
+work=$(mktemp -d)
+trap 'stop_all; rm -rf "$work"' EXIT
+# The tests keep their settings files under their own home folder.
+export HOME="$work" XDG_CONFIG_HOME="$work/.config"
+
+set +e
+mono "$XUNIT_CONSOLE" tests/NorreLio.Tests/bin/Debug/net48/NorreLio.Tests.dll -noshadow | tee "$work/out.txt"
+rc=${PIPESTATUS[0]}
+set -e
+summary=$(grep -E 'Total: [0-9]+' "$work/out.txt" | tail -1)
+total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$summary")
+failed=$(sed -E 's/.*Failed: ([0-9]+).*/\1/' <<<"$summary")
+errors=$(sed -E 's/.*Errors: ([0-9]+).*/\1/' <<<"$summary")
+echo "$((total - failed)) passed, $((failed + errors)) failed"
+[ "${total:-0}" -gt 0 ] || exit 1
+exit "$rc"

@@ -1,0 +1,40 @@
+Imports NorreLio.Obberen.Common.Settings
+Imports Xunit
+
+''' <summary>
+''' The licence rules of clProdSet and the settings file of clGlobalSet, as the start uses them.
+''' </summary>
+Public Class SettingsTests
+
+    <Fact>
+    Public Sub NoLicenceStoredIsNotValid()
+        Dim oProd As New clProdSet(clProdSet.PalladiumApplication.RST2014)
+        Assert.False(oProd.CheckActivationValid("DISK-0001"))
+        Assert.Equal("Evaluation Version", PL_RegisteredCompanyName)
+    End Sub
+
+    <Fact>
+    Public Sub WrongPhoneActivationCodeIsRefused()
+        Dim oProd As New clProdSet(clProdSet.PalladiumApplication.RST2014)
+        Dim strActKey As String = oProd.GenerateActKey()
+        Assert.Equal(30, strActKey.Length)
+        Assert.False(oProd.TestActivationCode(strActKey, New String("1"c, 30)))
+        Dim ex = Assert.Throws(Of SoftwareActivationException)(Sub() oProd.uPerformManual(strActKey, New String("1"c, 30), "Test Co", "602200000000000000000000000", "DISK-0001"))
+        Assert.Equal("Activation Code is invalid.", ex.Message)
+        Assert.False(New clProdSet(clProdSet.PalladiumApplication.RST2014).CheckActivationValid("DISK-0001"))
+    End Sub
+
+    <Fact>
+    Public Sub GlobalSettingsAreSavedAndReadBack()
+        Dim oSet As New clGlobalSet(clGlobalSet.ObberenApplication.RST2014)
+        oSet.MainHeight = 700
+        oSet.MainWidth = 900
+        oSet.LastUpdateReminder = New Date(2026, 1, 2)
+        oSet.SaveSettings()
+        Dim oRead As New clGlobalSet(clGlobalSet.ObberenApplication.RST2014)
+        Assert.Equal(700, oRead.MainHeight)
+        Assert.Equal(900, oRead.MainWidth)
+        Assert.Equal(New Date(2026, 1, 2), oRead.LastUpdateReminder)
+    End Sub
+
+End Class
