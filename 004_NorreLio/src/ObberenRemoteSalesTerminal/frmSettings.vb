@@ -40,7 +40,7 @@ Public Class frmSettings
                     ' VALUES order used by the insert when saving.
                     txtServer.Text = CStr(drGet(0))
                     txtCo.Text = CStr(drGet(1))
-                    Dim dec As New clEncryption2
+                    Dim dec As New Obberen.Common.clEncryption
                     ' Each value is decrypted with the same key it was encrypted with when saving.
                     txtUser.Text = dec.uDecryptString(CStr(drGet(2)), "USER_ENCRYPTION_KEY")
                     txtPassword.Text = dec.uDecryptString(CStr(drGet(3)), "PASSWORD_ENCRYPTION_KEY")
@@ -169,7 +169,7 @@ Public Class frmSettings
             Dim cm As New SqlCommand("INSERT INTO tblSettings VALUES (@SQstrServer,@SQstrCalneroCo,@SQstrUser,@SQstrPassword,@SQintPort,@SQintTerminalNo,@SQbitUseDefLocation,@SQstrLocation,@SQintProcessDocs)", cn, trnMain)
 
             'Encrypt User and Password
-            Dim enc As New clEncryption2
+            Dim enc As New Obberen.Common.clEncryption
             cm.Parameters.AddWithValue("@SQstrServer", txtServer.Text)
             cm.Parameters.AddWithValue("@SQstrCalneroCo", txtCo.Text)
             cm.Parameters.AddWithValue("@SQstrUser", enc.uEncryptString(txtUser.Text, "USER_ENCRYPTION_KEY"))

@@ -1,0 +1,65 @@
+Imports NorreLio.Obberen.Common.Settings
+
+Namespace PalladiumRemoteSalesTerminal
+''' <summary>
+''' The terminal's main window: it opens the screens that nothing else opens and keeps its size
+''' in the global settings. The start (mStartup) has run before it loads.
+''' </summary>
+Public Class frmMain
+
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        MainForm = Me
+
+        Dim oGlobalSet As New clGlobalSet(clGlobalSet.ObberenApplication.RST2014)
+        Me.Height = oGlobalSet.MainHeight
+        Me.Width = oGlobalSet.MainWidth
+        If oGlobalSet.MainState = FormWindowState.Maximized Then Me.WindowState = FormWindowState.Maximized
+
+        Me.Text = Application.ProductName & " - " & PL_CurrentCompanyName
+        tslCoName.Text = PL_CurrentCompanyName
+        ' CheckActivationValid leaves the registered company, or "Evaluation Version".
+        tslLicence.Text = PL_RegisteredCompanyName
+        If Len(PL_InstallKey) = 0 Then Me.Text &= " (Evaluation Version)"
+    End Sub
+
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Try
+            Dim oGlobalSet As New clGlobalSet(clGlobalSet.ObberenApplication.RST2014)
+            oGlobalSet.MainState = Me.WindowState
+            If Me.WindowState = FormWindowState.Normal Then
+                oGlobalSet.MainHeight = Me.Height
+                oGlobalSet.MainWidth = Me.Width
+            End If
+            oGlobalSet.SaveSettings()
+            PL_UserSettings.SaveSettings()
+        Catch ex As Exception
+            ErrorDialog.Show(ex, Me)
+        End Try
+    End Sub
+
+    Private Sub mnuFileSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileSettings.Click
+        Try
+            Using frmSet As New frmSettings
+                If frmSet.ShowDialog(Me) = DialogResult.OK Then mStartup.LoadTerminalSettings()
+            End Using
+        Catch ex As Exception
+            ErrorDialog.Show(ex, Me)
+        End Try
+    End Sub
+
+    Private Sub mnuFileExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileExit.Click
+        Me.Close()
+    End Sub
+
+    Private Sub mnuHelpCheckForUpdates_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpCheckForUpdates.Click
+        mThreadB.CheckForUpdates(False)
+    End Sub
+
+    Private Sub mnuHelpAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpAbout.Click
+        Using frmAbout As New frmSplashAbout
+            frmAbout.ShowDialog(Me)
+        End Using
+    End Sub
+
+End Class
+End Namespace
