@@ -25,6 +25,8 @@ Partial Class frmMain
         Me.mnuFileSettings = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuFileSep1 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuFileExit = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSales = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSalesCustomers = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuHelp = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuHelpCheckForUpdates = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuHelpAbout = New System.Windows.Forms.ToolStripMenuItem()
@@ -39,7 +41,7 @@ Partial Class frmMain
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuHelp})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuSales, Me.mnuHelp})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(784, 24)
@@ -64,6 +66,18 @@ Partial Class frmMain
         '
         Me.mnuFileExit.Name = "mnuFileExit"
         Me.mnuFileExit.Text = "E&xit"
+        '
+        'mnuSales
+        '
+        Me.mnuSales.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSalesCustomers})
+        Me.mnuSales.Name = "mnuSales"
+        Me.mnuSales.Text = "&Sales"
+        '
+        'mnuSalesCustomers
+        '
+        Me.mnuSalesCustomers.Image = Global.NorreLio.My.Resources.Resources.User_Home_Female_Find
+        Me.mnuSalesCustomers.Name = "mnuSalesCustomers"
+        Me.mnuSalesCustomers.Text = "&Customers"
         '
         'mnuHelp
         '
@@ -136,6 +150,8 @@ Partial Class frmMain
     Friend WithEvents mnuFileSettings As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFileSep1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuFileExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSales As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSalesCustomers As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuHelpCheckForUpdates As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuHelpAbout As System.Windows.Forms.ToolStripMenuItem

@@ -37,6 +37,34 @@ Public Class frmMain
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Brings the open screens up to date after their data changed (a customer saved).
+    ''' </summary>
+    Friend Sub RefreshAllForms()
+        For Each frmOpen As Form In Application.OpenForms
+            If TypeOf frmOpen Is frmCustomers Then CType(frmOpen, frmCustomers).RefreshForm()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Shows the one open instance of a screen, or opens it.
+    ''' </summary>
+    Private Sub ShowSingle(Of T As {Form, New})()
+        For Each frmOpen As Form In Application.OpenForms
+            If TypeOf frmOpen Is T Then
+                If frmOpen.WindowState = FormWindowState.Minimized Then frmOpen.WindowState = FormWindowState.Normal
+                frmOpen.BringToFront()
+                Exit Sub
+            End If
+        Next
+        Dim frmNew As New T
+        frmNew.Show()
+    End Sub
+
+    Private Sub mnuSalesCustomers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSalesCustomers.Click
+        ShowSingle(Of frmCustomers)()
+    End Sub
+
     Private Sub mnuFileSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileSettings.Click
         Try
             Using frmSet As New frmSettings
