@@ -56,7 +56,7 @@ Module mThreadB
 
     Private Sub LoadSQL()
         Try
-            Dim SQLPreload As New clProdSet(clProdSet.PalladiumApplication.RemoteSalesTerminal)
+            Dim SQLPreload As New clProdSet(clProdSet.PalladiumApplication.RST2014)
             SQLPreload.uPerformReActivation(Application.ProductVersion, False)
         Catch
         End Try
@@ -73,14 +73,14 @@ Module mThreadB
 
     Friend Sub CheckForUpdates(Optional ByVal SilentCheck As Boolean = True)
         Try
-            Dim myGlobalSet As New clGlobalSet(clGlobalSet.PalladiumApplication.RemoteSalesTerminal)
+            Dim myGlobalSet As New clGlobalSet(clGlobalSet.ObberenApplication.RST2014)
 
             ' A non-silent check always launches. A silent one waits until at least 7 days have
             ' passed since the last launch.
             If DateDiff(DateInterval.Day, myGlobalSet.LastUpdateReminder, Date.Today) >= 7 Or Not SilentCheck Then
                 'Check for updates
                 Dim LaunchString As String = "/release=" & 6
-                LaunchString = LaunchString & " /product=" & clGlobalSet.PalladiumApplication.RemoteSalesTerminal
+                LaunchString = LaunchString & " /product=" & clGlobalSet.ObberenApplication.RST2014
                 LaunchString = LaunchString & " /build=" & My.Application.Info.Version.Build
                 LaunchString = LaunchString & " /database=" & 100062
                 If Not SilentCheck Then LaunchString = LaunchString & " /interactive"
@@ -89,7 +89,7 @@ Module mThreadB
                                               My.Application.Info.Version.Minor & "." & _
                                               My.Application.Info.Version.Build
 
-                Process.Start(Application.StartupPath & "\PalladiumUpdaterRST.exe", LaunchString)
+                Process.Start(IO.Path.Combine(Application.StartupPath, "PalladiumUpdaterRST.exe"), LaunchString)
 
                 ' Reached only if the launch did not throw, so a failed start is retried next
                 ' time.
