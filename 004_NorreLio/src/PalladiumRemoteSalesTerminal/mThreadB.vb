@@ -89,7 +89,7 @@ Module mThreadB
                                               My.Application.Info.Version.Minor & "." & _
                                               My.Application.Info.Version.Build
 
-                Process.Start(IO.Path.Combine(Application.StartupPath, "PalladiumUpdaterRST.exe"), LaunchString)
+                Process.Start(Application.StartupPath & "\PalladiumUpdaterRST.exe", LaunchString)
 
                 ' Reached only if the launch did not throw, so a failed start is retried next
                 ' time.
