@@ -19,6 +19,15 @@ start_xvfb() {
     fi
 }
 
+# start_licence PORT: the licence web service stand-in, unless something listens there already.
+start_licence() {
+    if ! (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null; then
+        mono stubs/LicenceServer/bin/Debug/net48/LicenceServer.exe --port "$1" >/dev/null 2>&1 &
+        PIDS+=($!)
+        for _ in $(seq 50); do (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null && break; sleep 0.1; done
+    fi
+}
+
 stop_all() {
     for p in "${PIDS[@]}"; do kill "$p" 2>/dev/null || true; done
 }

@@ -9,6 +9,7 @@ need_packages
 
 dotnet build NorreLio.slnx -nologo -v q
 start_xvfb
+start_licence 18642
 
 work=$(mktemp -d)
 trap 'stop_all; rm -rf "$work"' EXIT

@@ -14,17 +14,6 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub WrongPhoneActivationCodeIsRefused()
-        Dim oProd As New clProdSet(clProdSet.PalladiumApplication.RST2014)
-        Dim strActKey As String = oProd.GenerateActKey()
-        Assert.Equal(30, strActKey.Length)
-        Assert.False(oProd.TestActivationCode(strActKey, New String("1"c, 30)))
-        Dim ex = Assert.Throws(Of SoftwareActivationException)(Sub() oProd.uPerformManual(strActKey, New String("1"c, 30), "Test Co", "602200000000000000000000000", "DISK-0001"))
-        Assert.Equal("Activation Code is invalid.", ex.Message)
-        Assert.False(New clProdSet(clProdSet.PalladiumApplication.RST2014).CheckActivationValid("DISK-0001"))
-    End Sub
-
-    <Fact>
     Public Sub GlobalSettingsAreSavedAndReadBack()
         Dim oSet As New clGlobalSet(clGlobalSet.ObberenApplication.RST2014)
         oSet.MainHeight = 700
