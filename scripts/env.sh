@@ -19,6 +19,16 @@ start_xvfb() {
     fi
 }
 
+# The SQL Server stand-in (stubs/SqlServer) on 127.0.0.1:$1 with data folder $2 and login $3/$4,
+# unless something already listens on that port.
+start_sqlserver() {
+    if ! (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null; then
+        mono stubs/SqlServer/bin/Debug/net48/SqlServer.exe --port "$1" --data "$2" --user "$3" --password "$4" >/dev/null &
+        PIDS+=($!)
+        for _ in $(seq 50); do (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null && break; sleep 0.2; done
+    fi
+}
+
 stop_all() {
     for p in "${PIDS[@]}"; do kill "$p" 2>/dev/null || true; done
 }

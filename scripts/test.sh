@@ -14,6 +14,9 @@ work=$(mktemp -d)
 trap 'stop_all; rm -rf "$work"' EXIT
 # The tests keep their settings files under their own home folder.
 export HOME="$work" XDG_CONFIG_HOME="$work/.config"
+# The tests' own SQL Server stand-in: its own data folder, port and password.
+export NORRELIO_SQL_PORT="${NORRELIO_SQL_PORT:-14330}" NORRELIO_SQL_USER=sa NORRELIO_SQL_PASSWORD="Test$RANDOM$RANDOM"
+start_sqlserver "$NORRELIO_SQL_PORT" "$work/sqldata" "$NORRELIO_SQL_USER" "$NORRELIO_SQL_PASSWORD"
 
 set +e
 mono "$XUNIT_CONSOLE" tests/NorreLio.Tests/bin/Debug/net48/NorreLio.Tests.dll -noshadow | tee "$work/out.txt"
