@@ -177,9 +177,13 @@ Friend Class clSqlSession
     End Sub
 
     Public Sub EndTransaction(ByVal blnCommit As Boolean)
-        If Not blnInTransaction Then Throw New clSqlError(3902, "The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.")
+        If Not blnInTransaction Then Throw New clSqlError(3902, "The transaction request has no corresponding BEGIN TRANSACTION.")
+        Try
+            Run(cnLite, If(blnCommit, "COMMIT", "ROLLBACK"), Nothing)
+        Catch ex As clSqlError When Not blnCommit
+            'SQLite has already rolled it back itself.
+        End Try
         blnInTransaction = False
-        Run(cnLite, If(blnCommit, "COMMIT", "ROLLBACK"), Nothing)
     End Sub
 
 #End Region
@@ -196,8 +200,8 @@ Friend Class clSqlSession
             For Each strStatement As String In SplitStatements(strText)
                 lstResults.Add(ExecuteStatement(strStatement, dicParams))
             Next
-        Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException
-            Throw New clSqlError(5123, ex.Message)
+        Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException OrElse TypeOf ex Is SqliteException
+            Throw New clSqlError(5123, ex.Message.Replace(vbCrLf, " ").Replace(vbLf, " "))
         End Try
     End Sub
 
