@@ -19,13 +19,24 @@ start_xvfb() {
     fi
 }
 
-# start_licence PORT: the licence web service stand-in, unless something listens there already.
-start_licence() {
-    if ! (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null; then
-        mono stubs/LicenceServer/bin/Debug/net48/LicenceServer.exe --port "$1" >/dev/null 2>&1 &
+# start_stub PORT PROGRAM ARGS...: a stand-in under Mono, unless something listens on PORT already.
+start_stub() {
+    local port=$1; shift
+    if ! (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null; then
+        mono "$@" >/dev/null 2>&1 &
         PIDS+=($!)
-        for _ in $(seq 50); do (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null && break; sleep 0.1; done
+        for _ in $(seq 50); do (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null && break; sleep 0.2; done
     fi
+}
+
+# The licence web service stand-in on 127.0.0.1:$1.
+start_licence() {
+    start_stub "$1" stubs/LicenceServer/bin/Debug/net48/LicenceServer.exe --port "$1"
+}
+
+# The SQL Server stand-in (stubs/SqlServer) on 127.0.0.1:$1 with data folder $2 and login $3/$4.
+start_sqlserver() {
+    start_stub "$1" stubs/SqlServer/bin/Debug/net48/SqlServer.exe --port "$1" --data "$2" --user "$3" --password "$4"
 }
 
 stop_all() {

@@ -109,10 +109,10 @@ Public Module mEnums
     End Enum
 
     ''' <summary>
-    ''' tblInv.intType of a service; a stock item is 0.
+    ''' tblInv.intType of a service; a stock item is 1 (frmInvAdvSearch).
     ''' </summary>
     Public Enum PL_InvType
-        Service = 1
+        Service = 4
     End Enum
 
 End Module
