@@ -17,4 +17,4 @@ start_licence 8642
 start_sqlserver 1433 "$HOME/.norrelio/sqldata" sa '<DEFAULT_SA_PASSWORD>'
 
 cd 004_NorreLio/src/bin/Debug/net48
-mono NorreLio.exe
+env | grep -i "display\|mono\|home" ; mono NorreLio.exe

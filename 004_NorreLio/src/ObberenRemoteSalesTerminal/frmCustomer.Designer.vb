@@ -142,7 +142,7 @@ Partial Class frmCustomer
         Me.tabTerms.Name = "tabTerms"
         Me.tabTerms.Size = New System.Drawing.Size(632, 426)
         Me.tabTerms.TabIndex = 1
-        Me.tabTerms.Text = "Terms & Credit"
+        Me.tabTerms.Text = "Terms && Credit"
         Me.tabTerms.UseVisualStyleBackColor = True
         '
         'tabLocations
@@ -201,7 +201,7 @@ Partial Class frmCustomer
         '
         Me.txtCustNumber.Location = New System.Drawing.Point(123, 10)
         Me.txtCustNumber.Name = "txtCustNumber"
-        Me.txtCustNumber.Size = New System.Drawing.Size(200, 20)
+        Me.txtCustNumber.Size = New System.Drawing.Size(180, 20)
         Me.txtCustNumber.TabIndex = 0
         '
         'Label2
@@ -217,7 +217,7 @@ Partial Class frmCustomer
         '
         Me.txtCustomerName.Location = New System.Drawing.Point(123, 38)
         Me.txtCustomerName.Name = "txtCustomerName"
-        Me.txtCustomerName.Size = New System.Drawing.Size(200, 20)
+        Me.txtCustomerName.Size = New System.Drawing.Size(180, 20)
         Me.txtCustomerName.TabIndex = 1
         '
         'Label3
@@ -233,7 +233,7 @@ Partial Class frmCustomer
         '
         Me.txtContact.Location = New System.Drawing.Point(123, 66)
         Me.txtContact.Name = "txtContact"
-        Me.txtContact.Size = New System.Drawing.Size(200, 20)
+        Me.txtContact.Size = New System.Drawing.Size(180, 20)
         Me.txtContact.TabIndex = 2
         '
         'Label4
@@ -249,7 +249,7 @@ Partial Class frmCustomer
         '
         Me.TextBox2.Location = New System.Drawing.Point(123, 94)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox2.Size = New System.Drawing.Size(180, 20)
         Me.TextBox2.TabIndex = 3
         '
         'Label5
@@ -265,7 +265,7 @@ Partial Class frmCustomer
         '
         Me.TextBox3.Location = New System.Drawing.Point(123, 122)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox3.Size = New System.Drawing.Size(180, 20)
         Me.TextBox3.TabIndex = 4
         '
         'Label6
@@ -281,7 +281,7 @@ Partial Class frmCustomer
         '
         Me.TextBox4.Location = New System.Drawing.Point(123, 150)
         Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox4.Size = New System.Drawing.Size(180, 20)
         Me.TextBox4.TabIndex = 5
         '
         'lblProv
@@ -297,7 +297,7 @@ Partial Class frmCustomer
         '
         Me.TextBox5.Location = New System.Drawing.Point(123, 178)
         Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox5.Size = New System.Drawing.Size(180, 20)
         Me.TextBox5.TabIndex = 6
         '
         'lblPost
@@ -313,7 +313,7 @@ Partial Class frmCustomer
         '
         Me.TextBox6.Location = New System.Drawing.Point(123, 206)
         Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox6.Size = New System.Drawing.Size(180, 20)
         Me.TextBox6.TabIndex = 7
         '
         'Label9
@@ -329,12 +329,12 @@ Partial Class frmCustomer
         '
         Me.txtCountry.Location = New System.Drawing.Point(123, 234)
         Me.txtCountry.Name = "txtCountry"
-        Me.txtCountry.Size = New System.Drawing.Size(200, 20)
+        Me.txtCountry.Size = New System.Drawing.Size(180, 20)
         Me.txtCountry.TabIndex = 8
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(318, 13)
+        Me.Label10.Location = New System.Drawing.Point(320, 13)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(110, 13)
         Me.Label10.TabIndex = 0
@@ -343,14 +343,14 @@ Partial Class frmCustomer
         '
         'txtPhone
         '
-        Me.txtPhone.Location = New System.Drawing.Point(433, 10)
+        Me.txtPhone.Location = New System.Drawing.Point(435, 10)
         Me.txtPhone.Name = "txtPhone"
-        Me.txtPhone.Size = New System.Drawing.Size(190, 20)
+        Me.txtPhone.Size = New System.Drawing.Size(180, 20)
         Me.txtPhone.TabIndex = 20
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(318, 41)
+        Me.Label11.Location = New System.Drawing.Point(320, 41)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(110, 13)
         Me.Label11.TabIndex = 0
@@ -359,14 +359,14 @@ Partial Class frmCustomer
         '
         'mskCell
         '
-        Me.mskCell.Location = New System.Drawing.Point(433, 38)
+        Me.mskCell.Location = New System.Drawing.Point(435, 38)
         Me.mskCell.Name = "mskCell"
-        Me.mskCell.Size = New System.Drawing.Size(190, 20)
+        Me.mskCell.Size = New System.Drawing.Size(180, 20)
         Me.mskCell.TabIndex = 21
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(318, 69)
+        Me.Label12.Location = New System.Drawing.Point(320, 69)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(110, 13)
         Me.Label12.TabIndex = 0
@@ -375,14 +375,14 @@ Partial Class frmCustomer
         '
         'txtFax
         '
-        Me.txtFax.Location = New System.Drawing.Point(433, 66)
+        Me.txtFax.Location = New System.Drawing.Point(435, 66)
         Me.txtFax.Name = "txtFax"
-        Me.txtFax.Size = New System.Drawing.Size(190, 20)
+        Me.txtFax.Size = New System.Drawing.Size(180, 20)
         Me.txtFax.TabIndex = 22
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(318, 97)
+        Me.Label13.Location = New System.Drawing.Point(320, 97)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(110, 13)
         Me.Label13.TabIndex = 0
@@ -391,14 +391,14 @@ Partial Class frmCustomer
         '
         'txtEmail
         '
-        Me.txtEmail.Location = New System.Drawing.Point(433, 94)
+        Me.txtEmail.Location = New System.Drawing.Point(435, 94)
         Me.txtEmail.Name = "txtEmail"
-        Me.txtEmail.Size = New System.Drawing.Size(190, 20)
+        Me.txtEmail.Size = New System.Drawing.Size(180, 20)
         Me.txtEmail.TabIndex = 23
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(318, 125)
+        Me.Label14.Location = New System.Drawing.Point(320, 125)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(110, 13)
         Me.Label14.TabIndex = 0
@@ -407,14 +407,14 @@ Partial Class frmCustomer
         '
         'txtEmailInvoice
         '
-        Me.txtEmailInvoice.Location = New System.Drawing.Point(433, 122)
+        Me.txtEmailInvoice.Location = New System.Drawing.Point(435, 122)
         Me.txtEmailInvoice.Name = "txtEmailInvoice"
-        Me.txtEmailInvoice.Size = New System.Drawing.Size(190, 20)
+        Me.txtEmailInvoice.Size = New System.Drawing.Size(180, 20)
         Me.txtEmailInvoice.TabIndex = 24
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(318, 153)
+        Me.Label15.Location = New System.Drawing.Point(320, 153)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(110, 13)
         Me.Label15.TabIndex = 0
@@ -423,14 +423,14 @@ Partial Class frmCustomer
         '
         'txtEmailStatements
         '
-        Me.txtEmailStatements.Location = New System.Drawing.Point(433, 150)
+        Me.txtEmailStatements.Location = New System.Drawing.Point(435, 150)
         Me.txtEmailStatements.Name = "txtEmailStatements"
-        Me.txtEmailStatements.Size = New System.Drawing.Size(190, 20)
+        Me.txtEmailStatements.Size = New System.Drawing.Size(180, 20)
         Me.txtEmailStatements.TabIndex = 25
         '
         'lblVAT
         '
-        Me.lblVAT.Location = New System.Drawing.Point(318, 181)
+        Me.lblVAT.Location = New System.Drawing.Point(320, 181)
         Me.lblVAT.Name = "lblVAT"
         Me.lblVAT.Size = New System.Drawing.Size(110, 13)
         Me.lblVAT.TabIndex = 0
@@ -439,14 +439,14 @@ Partial Class frmCustomer
         '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(433, 178)
+        Me.TextBox10.Location = New System.Drawing.Point(435, 178)
         Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Size = New System.Drawing.Size(190, 20)
+        Me.TextBox10.Size = New System.Drawing.Size(180, 20)
         Me.TextBox10.TabIndex = 26
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(318, 209)
+        Me.Label17.Location = New System.Drawing.Point(320, 209)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(110, 13)
         Me.Label17.TabIndex = 0
@@ -455,9 +455,9 @@ Partial Class frmCustomer
         '
         'TextBox11
         '
-        Me.TextBox11.Location = New System.Drawing.Point(433, 206)
+        Me.TextBox11.Location = New System.Drawing.Point(435, 206)
         Me.TextBox11.Name = "TextBox11"
-        Me.TextBox11.Size = New System.Drawing.Size(190, 20)
+        Me.TextBox11.Size = New System.Drawing.Size(180, 20)
         Me.TextBox11.TabIndex = 27
         '
         'Label18
@@ -767,7 +767,7 @@ Partial Class frmCustomer
         '
         Me.txtField1.Location = New System.Drawing.Point(123, 10)
         Me.txtField1.Name = "txtField1"
-        Me.txtField1.Size = New System.Drawing.Size(190, 20)
+        Me.txtField1.Size = New System.Drawing.Size(180, 20)
         Me.txtField1.TabIndex = 0
         '
         'Label28
@@ -783,7 +783,7 @@ Partial Class frmCustomer
         '
         Me.txtField2.Location = New System.Drawing.Point(123, 38)
         Me.txtField2.Name = "txtField2"
-        Me.txtField2.Size = New System.Drawing.Size(190, 20)
+        Me.txtField2.Size = New System.Drawing.Size(180, 20)
         Me.txtField2.TabIndex = 1
         '
         'Label29
@@ -799,7 +799,7 @@ Partial Class frmCustomer
         '
         Me.txtField3.Location = New System.Drawing.Point(123, 66)
         Me.txtField3.Name = "txtField3"
-        Me.txtField3.Size = New System.Drawing.Size(190, 20)
+        Me.txtField3.Size = New System.Drawing.Size(180, 20)
         Me.txtField3.TabIndex = 2
         '
         'Label30
@@ -815,7 +815,7 @@ Partial Class frmCustomer
         '
         Me.txtField4.Location = New System.Drawing.Point(123, 94)
         Me.txtField4.Name = "txtField4"
-        Me.txtField4.Size = New System.Drawing.Size(190, 20)
+        Me.txtField4.Size = New System.Drawing.Size(180, 20)
         Me.txtField4.TabIndex = 3
         '
         'Label31
@@ -831,7 +831,7 @@ Partial Class frmCustomer
         '
         Me.txtField5.Location = New System.Drawing.Point(123, 122)
         Me.txtField5.Name = "txtField5"
-        Me.txtField5.Size = New System.Drawing.Size(190, 20)
+        Me.txtField5.Size = New System.Drawing.Size(180, 20)
         Me.txtField5.TabIndex = 4
         '
         'Label32
@@ -847,12 +847,12 @@ Partial Class frmCustomer
         '
         Me.txtField6.Location = New System.Drawing.Point(123, 150)
         Me.txtField6.Name = "txtField6"
-        Me.txtField6.Size = New System.Drawing.Size(190, 20)
+        Me.txtField6.Size = New System.Drawing.Size(180, 20)
         Me.txtField6.TabIndex = 5
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(318, 13)
+        Me.Label33.Location = New System.Drawing.Point(320, 13)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(110, 13)
         Me.Label33.TabIndex = 0
@@ -861,14 +861,14 @@ Partial Class frmCustomer
         '
         'txtField7
         '
-        Me.txtField7.Location = New System.Drawing.Point(433, 10)
+        Me.txtField7.Location = New System.Drawing.Point(435, 10)
         Me.txtField7.Name = "txtField7"
-        Me.txtField7.Size = New System.Drawing.Size(190, 20)
+        Me.txtField7.Size = New System.Drawing.Size(180, 20)
         Me.txtField7.TabIndex = 6
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(318, 41)
+        Me.Label34.Location = New System.Drawing.Point(320, 41)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(110, 13)
         Me.Label34.TabIndex = 0
@@ -877,14 +877,14 @@ Partial Class frmCustomer
         '
         'txtField8
         '
-        Me.txtField8.Location = New System.Drawing.Point(433, 38)
+        Me.txtField8.Location = New System.Drawing.Point(435, 38)
         Me.txtField8.Name = "txtField8"
-        Me.txtField8.Size = New System.Drawing.Size(190, 20)
+        Me.txtField8.Size = New System.Drawing.Size(180, 20)
         Me.txtField8.TabIndex = 7
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(318, 69)
+        Me.Label35.Location = New System.Drawing.Point(320, 69)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(110, 13)
         Me.Label35.TabIndex = 0
@@ -893,14 +893,14 @@ Partial Class frmCustomer
         '
         'txtField9
         '
-        Me.txtField9.Location = New System.Drawing.Point(433, 66)
+        Me.txtField9.Location = New System.Drawing.Point(435, 66)
         Me.txtField9.Name = "txtField9"
-        Me.txtField9.Size = New System.Drawing.Size(190, 20)
+        Me.txtField9.Size = New System.Drawing.Size(180, 20)
         Me.txtField9.TabIndex = 8
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(318, 97)
+        Me.Label36.Location = New System.Drawing.Point(320, 97)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(110, 13)
         Me.Label36.TabIndex = 0
@@ -909,14 +909,14 @@ Partial Class frmCustomer
         '
         'txtField10
         '
-        Me.txtField10.Location = New System.Drawing.Point(433, 94)
+        Me.txtField10.Location = New System.Drawing.Point(435, 94)
         Me.txtField10.Name = "txtField10"
-        Me.txtField10.Size = New System.Drawing.Size(190, 20)
+        Me.txtField10.Size = New System.Drawing.Size(180, 20)
         Me.txtField10.TabIndex = 9
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(318, 125)
+        Me.Label37.Location = New System.Drawing.Point(320, 125)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(110, 13)
         Me.Label37.TabIndex = 0
@@ -925,14 +925,14 @@ Partial Class frmCustomer
         '
         'txtField11
         '
-        Me.txtField11.Location = New System.Drawing.Point(433, 122)
+        Me.txtField11.Location = New System.Drawing.Point(435, 122)
         Me.txtField11.Name = "txtField11"
-        Me.txtField11.Size = New System.Drawing.Size(190, 20)
+        Me.txtField11.Size = New System.Drawing.Size(180, 20)
         Me.txtField11.TabIndex = 10
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(318, 153)
+        Me.Label38.Location = New System.Drawing.Point(320, 153)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(110, 13)
         Me.Label38.TabIndex = 0
@@ -941,9 +941,9 @@ Partial Class frmCustomer
         '
         'txtField12
         '
-        Me.txtField12.Location = New System.Drawing.Point(433, 150)
+        Me.txtField12.Location = New System.Drawing.Point(435, 150)
         Me.txtField12.Name = "txtField12"
-        Me.txtField12.Size = New System.Drawing.Size(190, 20)
+        Me.txtField12.Size = New System.Drawing.Size(180, 20)
         Me.txtField12.TabIndex = 11
         '
         'txtNotes
