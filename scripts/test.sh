@@ -20,7 +20,7 @@ export NORRELIO_SQL_PORT="${NORRELIO_SQL_PORT:-14330}" NORRELIO_SQL_USER=sa NORR
 start_sqlserver "$NORRELIO_SQL_PORT" "$work/sqldata" "$NORRELIO_SQL_USER" "$NORRELIO_SQL_PASSWORD"
 
 set +e
-mono "$XUNIT_CONSOLE" tests/NorreLio.Tests/bin/Debug/net48/NorreLio.Tests.dll -noshadow | tee "$work/out.txt"
+mono "$XUNIT_CONSOLE" tests/NorreLio.Tests/bin/Debug/net48/NorreLio.Tests.dll -noshadow "$@" | tee "$work/out.txt"
 rc=${PIPESTATUS[0]}
 set -e
 summary=$(grep -E 'Total: [0-9]+' "$work/out.txt" | tail -1)

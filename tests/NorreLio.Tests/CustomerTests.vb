@@ -1,0 +1,98 @@
+Imports System.Windows.Forms
+Imports NorreLio.ObberenRemoteSalesTerminal
+Imports Xunit
+
+''' <summary>
+''' frmCustomers' own save paths, with frmCustomer filled as a user fills it.
+''' </summary>
+Public Class CustomerTests
+
+    Private Sub FillNewCustomer(ByVal frmC As frmCustomer, ByVal Number As String)
+        frmC.txtCustNumber.Text = Number
+        frmC.txtCustomerName.Text = "Test Customer " & Number
+        frmC.txtEmail.Text = "buyer@example.com"
+        For Each strLoc As String In New String() {"Depot", "Shop"}
+            frmC.lvwLocations.Items.Add(New ListViewItem(New String() {strLoc, "1 Main Road", "", "Testville", "TP", "1234", "Testland", ""}))
+        Next
+        frmC.lstExempt.Items.Add("VAT")
+    End Sub
+
+    <Fact>
+    Public Sub NewCustomerIsSavedWithLocationsAndExemptions()
+        OpenTestCompany("CustNew")
+        Using oAnswers As New DialogAnswers, frmList As New frmCustomers
+            oAnswers.Answer(Of frmCustomer)(Sub(frmC)
+                                                FillNewCustomer(frmC, "T100")
+                                                frmC.OK_Button.PerformClick()
+                                            End Sub)
+            frmList.Show()
+            frmList.btnNew_Click(Nothing, EventArgs.Empty)
+            Assert.Empty(oAnswers.Messages)
+            Assert.Equal("T100", frmList.CustomerNameAdded)
+            Assert.Equal("T100", frmList.lvwCustomers.SelectedItems(0).Text)
+        End Using
+        Assert.Equal("7", Scalar("SELECT strRSTTerminalSync FROM tblCustomers WHERE strCustName = 'T100'"))
+        Assert.Equal(2, CInt(Scalar("SELECT COUNT(*) FROM tblCustomerLoc WHERE strCustName = 'T100'")))
+        Assert.Equal("VAT", Scalar("SELECT strTaxName FROM tblCustomerEx WHERE strCustName = 'T100'"))
+    End Sub
+
+    <Fact>
+    Public Sub EditedCustomerIsMarkedForSyncWithItsLocationsReplaced()
+        OpenTestCompany("CustEdit")
+        Using oAnswers As New DialogAnswers, frmList As New frmCustomers
+            oAnswers.Answer(Of frmCustomer)(Sub(frmC)
+                                                FillNewCustomer(frmC, "T200")
+                                                frmC.OK_Button.PerformClick()
+                                            End Sub)
+            frmList.Show()
+            frmList.btnNew_Click(Nothing, EventArgs.Empty)
+            Scalar("UPDATE tblCustomers SET bitSync = 1")
+
+            oAnswers.Answer(Of frmCustomer)(Sub(frmC)
+                                                Assert.Equal(2, frmC.lvwLocations.Items.Count)
+                                                frmC.lvwLocations.Items.RemoveAt(0)
+                                                frmC.txtContact.Text = "New Contact"
+                                                frmC.OK_Button.PerformClick()
+                                            End Sub)
+            frmList.lvwCustomers_ItemActivate(Nothing, EventArgs.Empty)
+            Assert.Empty(oAnswers.Messages)
+        End Using
+        Assert.False(CBool(Scalar("SELECT bitSync FROM tblCustomers WHERE strCustName = 'T200'")))
+        Assert.Equal("New Contact", Scalar("SELECT strContact FROM tblCustomers WHERE strCustName = 'T200'"))
+        Assert.Equal("Shop", Scalar("SELECT strLocName FROM tblCustomerLoc WHERE strCustName = 'T200'"))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM tblCustomerLoc WHERE strCustName = 'T200'")))
+    End Sub
+
+    <Fact>
+    Public Sub EmptyAndDuplicateCustomerNumbersAreRefused()
+        OpenTestCompany("CustDup")
+        Dim intShown As Integer = 0
+        Using oAnswers As New DialogAnswers, frmList As New frmCustomers
+            oAnswers.Answer(Of frmCustomer)(Sub(frmC)
+                                                intShown += 1
+                                                Select Case intShown
+                                                    Case 1
+                                                        FillNewCustomer(frmC, "T300")
+                                                        frmC.OK_Button.PerformClick()
+                                                    Case 2
+                                                        ' No number: refused, the dialog stays.
+                                                        frmC.OK_Button.PerformClick()
+                                                        Assert.True(frmC.Visible)
+                                                        FillNewCustomer(frmC, "T300")
+                                                        frmC.OK_Button.PerformClick()
+                                                    Case Else
+                                                        ' Shown again after the save failed.
+                                                        frmC.Cancel_Button.PerformClick()
+                                                End Select
+                                            End Sub)
+            frmList.Show()
+            frmList.btnNew_Click(Nothing, EventArgs.Empty)
+            frmList.btnNew_Click(Nothing, EventArgs.Empty)
+            Assert.Equal(3, intShown)
+            Assert.Equal(2, oAnswers.Messages.Count)
+            Assert.Equal("Customer Number is Required", oAnswers.Messages(0))
+        End Using
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM tblCustomers WHERE strCustName = 'T300'")))
+    End Sub
+
+End Class
