@@ -106,13 +106,14 @@ Public Module mEnums
         StockControl = 0
         AdvancedServiceJobs = 1
         Journal = 2
+        AllCombined = 3
     End Enum
 
     ''' <summary>
-    ''' tblInv.intType of a service; a stock item is 0.
+    ''' tblInv.intType of a service; a stock item is 1 (frmInvAdvSearch).
     ''' </summary>
     Public Enum PL_InvType
-        Service = 1
+        Service = 4
     End Enum
 
 End Module

@@ -23,7 +23,7 @@ Partial Public Class frmSales
                Len(CStr(flxSales(iRow, 4))) = 0 Or _
                Len(CStr(flxSales(iRow, 37))) = 0 Then
                 Exit Sub
-            ElseIf Len(CStr(flxSales(iRow, 2))) = 0 Then
+            ElseIf Len(CStr(flxSales(iRow, 3))) = 0 Then
                 Exit Sub
             ElseIf Len(CStr(flxSales(iRow, 8))) = 0 And oTaxCodes.TaxNotSetup = False Then
                 Exit Sub

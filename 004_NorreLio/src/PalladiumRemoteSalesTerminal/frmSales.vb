@@ -1,4 +1,7 @@
 Imports NorreLio.Obberen.Common
+Imports NorreLio.Obberen.Common.Settings
+Imports System.Data.SqlClient
+Imports C1.Win.C1FlexGrid
 
 Namespace PalladiumRemoteSalesTerminal
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
@@ -208,10 +211,11 @@ Partial Public Class frmSales
     ''' </summary>
     Friend Enum SalesType
         Quote = 0
-        Order = 1
+        SalesOrder = 1
         Invoice = 2
         CreditNote = 3
         GoodsReturnNote = 4
+        CreditRequest = 5
     End Enum
 
     ''' <summary>
@@ -300,6 +304,1218 @@ Partial Public Class frmSales
     Private blnLockToSessionDate As Boolean
 
 #End Region
+
+    ''' <summary>
+    ''' True while a recorded document has been synchronized (tblOrderDoc.bitCleared): it can no
+    ''' longer be adjusted or removed.
+    ''' </summary>
+    Private blnDocCleared As Boolean
+    ''' <summary>
+    ''' The tax code a new line takes when the customer has none (tblTaxCodes.bitDefCustomers).
+    ''' </summary>
+    Private strDefaultTaxCode As String = ""
+
+#Region "Form"
+
+    Friend Sub New(ByVal DocType As SalesType)
+        ' This call is required by the designer.
+        InitializeComponent()
+        TransactionType = DocType
+    End Sub
+
+    Private Sub frmSales_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            ReplaceNamePlaceholders(Me)
+            ReferenceProcessDocs = RSTProcessDocs
+            blnCreditRequestActive = PL_CreditRequestActive
+            strAutoQu = "QU"
+            strAutoSO = "SO"
+            tslCoName.Text = PL_CurrentCompanyName
+
+            Select Case TransactionType
+                Case SalesType.Quote
+                    lblDocType.Text = "SALES QUOTE"
+                Case SalesType.CreditRequest
+                    lblDocType.Text = "CREDIT REQUEST"
+                Case Else
+                    lblDocType.Text = "SALES ORDER"
+            End Select
+            ' Only an order takes a quote in (LoadDocumentForConversion).
+            btnConvert.Visible = (TransactionType = SalesType.SalesOrder)
+            mnuFileConvert.Visible = btnConvert.Visible
+            lblDepartment.Visible = PL_DepartmentsEnabled
+            cboDepartment.Visible = PL_DepartmentsEnabled
+            ShowEntryMode()
+
+            oTaxCodes = New Tax.clTaxCodes(cn)
+            oCustomerExemptions = New Tax.clTaxExemptions
+
+            If cn.State <> ConnectionState.Open Then cn.Open()
+            Using drTerms As SqlDataReader = New SqlCommand("SELECT strTerm FROM tblTerms WHERE (intAllowedIn = 0 OR intAllowedIn = 2) ORDER BY strTerm", cn).ExecuteReader
+                While drTerms.Read
+                    cboTerms.Items.Add(CStr(drTerms(0)))
+                End While
+            End Using
+            ' The department number leads each entry in four digits, as the loaders read it back.
+            cboDepartment.Items.Add("- None -")
+            Using drDept As SqlDataReader = New SqlCommand("SELECT intDept, strDesc FROM tblDepartments WHERE bitInactive = 0 ORDER BY intDept", cn).ExecuteReader
+                While drDept.Read
+                    cboDepartment.Items.Add(Format(CInt(drDept(0)), "0000") & " " & CStr(drDept(1)))
+                End While
+            End Using
+            Using drTax As SqlDataReader = New SqlCommand("SELECT strTaxCode FROM tblTaxCodes WHERE bitDefCustomers = 1 AND (intAllowedJournals = 0 OR intAllowedJournals = 1) ORDER BY strTaxCode", cn).ExecuteReader
+                If drTax.Read Then strDefaultTaxCode = CStr(drTax(0))
+            End Using
+        Catch ex As Exception
+            ErrorDialog.Show(ex, Me)
+        Finally
+            Try
+                If cn.State <> ConnectionState.Closed Then cn.Close()
+            Catch
+            End Try
+        End Try
+        ClearForm(True)
+    End Sub
+
+    Private Sub lblDocType_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDocType.TextChanged
+        ' The caption follows the document type: "SALES QUOTE" gives "Sales Quote".
+        Me.Text = StrConv(lblDocType.Text, VbStrConv.ProperCase)
+    End Sub
+
+    ''' <summary>
+    ''' Empties the form for a new document of its type. Without Force, lines not yet recorded are
+    ''' only thrown away when the user agrees; False means the user kept them.
+    ''' </summary>
+    Friend Function ClearForm(ByVal Force As Boolean) As Boolean
+        If Not Force And Not blnPosted Then
+            For i As Integer = 1 To flxSales.Rows.Count - 1
+                If Len(CStr(flxSales(i, 1))) > 0 Then
+                    If MessageBox.Show("Are you sure you want to discard this transaction?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No Then Return False
+                    Exit For
+                End If
+            Next
+        End If
+
+        blnDontCalcTotals = True
+        flxSales.Rows.Count = 1
+        flxSales.Rows.Count = 2
+        txtCustNumber.Clear()
+        txtCustomerInfo.Clear()
+        txtShipTo.Clear()
+        txtReference.Clear()
+        txtNotes.Clear()
+        txtAddInfo.Clear()
+        cboDelLocations.Items.Clear()
+        dtpDocDate.Value = dteSessionDate
+        dtpReqDate.Value = dteSessionDate
+        dtpField13.Value = dteSessionDate
+        dtpField14.Value = dteSessionDate
+        cboTerms.SelectedIndex = -1
+        If cboDepartment.Items.Count > 0 Then cboDepartment.SelectedIndex = 0
+        cboSalesPerson.SelectedIndex = -1
+        cboStatusType.SelectedIndex = -1
+        cboCNReason.SelectedIndex = -1
+        For Each cboField As ComboBox In New ComboBox() {cboField1, cboField2, cboField3, cboField4, cboField5, cboField6, cboField7, cboField8, cboField9, cboField10, cboField11, cboField12}
+            cboField.Text = ""
+        Next
+        chkBookmark.Checked = False
+        nudDiscountPerc.Value = 0
+        nudDiscountVAT.Value = 0
+        nudExchange.Value = 1
+        txtStatsAccBalance.Clear()
+        txtStatsOpenOrders.Clear()
+        txtStatsOpenQuotes.Clear()
+        txtStatsCreditAvailable.Clear()
+        strCustomerName = ""
+        strTaxCode = ""
+        strCustomerPricelist = ""
+        strCustCurrencyCode = PL_HomeCurrencyCode
+        oCustomerExemptions = New Tax.clTaxExemptions
+        ShowExchange(False)
+        blnPosted = False
+        blnAdjusting = False
+        blnDocCleared = False
+        blnDontCalcTotals = False
+
+        txtDocNumber.Text = GetNextDocNumber(0)
+        SetEditing(True)
+        cmdCustLookup.Enabled = True
+        CalcTotals()
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Opens the form for entering (a new or adjusted document) or locks it (a recorded one).
+    ''' </summary>
+    Private Sub SetEditing(ByVal blnEdit As Boolean)
+        flxSales.AllowEditing = blnEdit
+        flxSales.AllowDelete = blnEdit
+        cboDelLocations.Enabled = blnEdit And cboDelLocations.Items.Count > 0
+        For Each txtBox As TextBox In New TextBox() {txtShipTo, txtReference, txtNotes, txtAddInfo}
+            txtBox.ReadOnly = Not blnEdit
+        Next
+        For Each ctl As Control In New Control() {dtpDocDate, dtpReqDate, cboSalesPerson, cboTerms, nudExchange, cmdExchange, cboStatusType, cboCNReason, chkBookmark, _
+                                                  cboField1, cboField2, cboField3, cboField4, cboField5, cboField6, cboField7, cboField8, cboField9, cboField10, cboField11, cboField12, dtpField13, dtpField14}
+            ctl.Enabled = blnEdit
+        Next
+        cboDepartment.Enabled = blnEdit And PL_DepartmentsEnabled
+        If Not blnEdit Then cmdCustLookup.Enabled = False
+        btnRecord.Enabled = blnEdit
+        mnuFileRecord.Enabled = blnEdit
+        btnAdjust.Enabled = Not blnEdit And blnPosted And Not blnDocCleared
+        mnuEditAdjust.Enabled = btnAdjust.Enabled
+        mnuFileRemove.Enabled = (blnPosted Or blnAdjusting) And Not blnDocCleared
+        tsbHistory.Enabled = blnEdit
+    End Sub
+
+    Private Sub ShowExchange(ByVal blnForeign As Boolean)
+        lblExchange.Visible = blnForeign
+        nudExchange.Visible = blnForeign
+        cmdExchange.Visible = blnForeign
+    End Sub
+
+#End Region
+
+#Region "Customer"
+
+    ''' <summary>
+    ''' Reads the customer in txtCustNumber: its tax code, exemptions, price list, currency, credit
+    ''' and the statistics boxes. Unless LoadCombosButDontSet, the sold-to address, terms and
+    ''' department are set from it too (a loaded document keeps its own).
+    ''' </summary>
+    Friend Sub RetrieveCustomerSettings(ByVal LoadCombosButDontSet As Boolean)
+        oCustomerExemptions = New Tax.clTaxExemptions
+        If Len(txtCustNumber.Text) = 0 Then Exit Sub
+        Try
+            If cn.State <> ConnectionState.Open Then cn.Open()
+            Dim strAddy As String = ""
+            Dim strTerm As String = ""
+            Dim intDept As Integer = -1
+            Dim decBalance As Decimal
+            Dim decOpenOrders As Decimal
+            Dim cmC As New SqlCommand("SELECT strCustDesc, strStreet1, strStreet2, strCity, strProvince, strPostal, strCountry, strTaxCode, strPricelist, strCurrency, strTerm, intDept, bitCreditCtrl, decCreditLimit, bitCreditHold, decBalDue, decOpenOrders, decBalDueF, decOpenOrdersF FROM tblCustomers WHERE strCustName = @SQCustID", cn)
+            cmC.Parameters.AddWithValue("@SQCustID", txtCustNumber.Text)
+            Using drC As SqlDataReader = cmC.ExecuteReader
+                If drC.Read Then
+                    strCustomerName = CStr(drC(0))
+                    ' The address as frmSalesQuote builds it: name, streets, then city, province and
+                    ' postal code on one line, then the country.
+                    If Len(CStr(drC(0))) > 0 Then strAddy = CStr(drC(0)) & vbCrLf
+                    If Len(CStr(drC(1))) > 0 Then strAddy = strAddy & CStr(drC(1)) & vbCrLf
+                    If Len(CStr(drC(2))) > 0 Then strAddy = strAddy & CStr(drC(2)) & vbCrLf
+                    If Len(CStr(drC(3))) > 0 Then strAddy = strAddy & CStr(drC(3)) & "  "
+                    If Len(CStr(drC(4))) > 0 Then strAddy = strAddy & CStr(drC(4)) & "  "
+                    If Len(CStr(drC(5))) > 0 Then strAddy = strAddy & CStr(drC(5))
+                    If Len(CStr(drC(6))) > 0 Then strAddy = strAddy & vbCrLf & CStr(drC(6))
+                    strTaxCode = If(drC.IsDBNull(7), "", CStr(drC(7)))
+                    strCustomerPricelist = CStr(drC(8))
+                    strCustCurrencyCode = CStr(drC(9))
+                    strTerm = CStr(drC(10))
+                    If Not drC.IsDBNull(11) Then intDept = CInt(drC(11))
+                    blnUseCreditLimit = CBool(drC(12))
+                    decCreditLimitAmount = CDec(drC(13))
+                    blnCreditHold = CBool(drC(14))
+                    ' A foreign customer's balances are kept in its own currency.
+                    If StrComp(strCustCurrencyCode, PL_HomeCurrencyCode, CompareMethod.Text) = 0 Then
+                        decBalance = CDec(drC(15))
+                        decOpenOrders = CDec(drC(16))
+                    Else
+                        decBalance = CDec(drC(17))
+                        decOpenOrders = CDec(drC(18))
+                    End If
+                End If
+            End Using
+
+            Dim cmdEx As New SqlCommand("SELECT strTaxName FROM tblCustomerEx WHERE strCustName = @SQCustID", cn)
+            cmdEx.Parameters.AddWithValue("@SQCustID", txtCustNumber.Text)
+            Using drEx As SqlDataReader = cmdEx.ExecuteReader
+                While drEx.Read
+                    oCustomerExemptions.Add(CStr(drEx(0)))
+                End While
+            End Using
+
+            ' Quotes are not synchronized amounts: this terminal's open quotes of the customer.
+            Dim cmdQuotes As New SqlCommand("SELECT ISNULL(SUM(decTotal), 0) FROM tblOrderDoc WHERE strCustName = @SQCustID AND intDocType = 2 AND bitCleared = 0", cn)
+            cmdQuotes.Parameters.AddWithValue("@SQCustID", txtCustNumber.Text)
+            Dim decOpenQuotes As Decimal = CDec(cmdQuotes.ExecuteScalar)
+
+            txtStatsAccBalance.Text = oCurrencyFormat.FormatNumberToCurrency(decBalance, strCustCurrencyCode)
+            txtStatsOpenOrders.Text = oCurrencyFormat.FormatNumberToCurrency(decOpenOrders, strCustCurrencyCode)
+            txtStatsOpenQuotes.Text = oCurrencyFormat.FormatNumberToCurrency(decOpenQuotes, strCustCurrencyCode)
+            txtStatsCreditAvailable.Text = oCurrencyFormat.FormatNumberToCurrency(decCreditLimitAmount - decBalance - decOpenOrders, strCustCurrencyCode)
+            lblStatsCreditAvailable.Visible = blnUseCreditLimit
+            txtStatsCreditAvailable.Visible = blnUseCreditLimit
+            btnStatsCreditAvailable.Visible = blnUseCreditLimit
+            ShowExchange(PL_MulticurrencyEnabled And StrComp(strCustCurrencyCode, PL_HomeCurrencyCode, CompareMethod.Text) <> 0)
+
+            If Not LoadCombosButDontSet Then
+                txtCustomerInfo.Text = strAddy
+                cboTerms.SelectedIndex = cboTerms.FindStringExact(strTerm)
+                cboDepartment.SelectedIndex = 0
+                For x As Int32 = 1 To cboDepartment.Items.Count - 1
+                    If CInt(Mid(CStr(cboDepartment.Items(x)), 1, 4)) = intDept Then cboDepartment.SelectedIndex = x
+                Next
+            End If
+        Catch ex As Exception
+            ErrorDialog.Show(ex, Me)
+        Finally
+            Try
+                If cn.State <> ConnectionState.Closed Then cn.Close()
+            Catch
+            End Try
+        End Try
+        If Not LoadCombosButDontSet And nudExchange.Visible Then cmdExchange.PerformClick()
+    End Sub
+
+    Private Sub RetrieveCustomerLocations()
+
+        cboDelLocations.Items.Clear()
+        cboDelLocations.Items.Add("<< Default >>")
+        ' The default entry stays even when there is no customer number.
+        If Len(txtCustNumber.Text) = 0 Then Exit Sub
+
+        Try
+            If cn.State <> ConnectionState.Open Then cn.Open()
+            Dim cmdCustLoc As New SqlCommand("SELECT strLocName FROM tblCustomerLoc WHERE strCustName = @SQCustID ORDER BY strLocName", cn)
+            cmdCustLoc.Parameters.AddWithValue("@SQCustID", txtCustNumber.Text)
+            Using drCustLoc As SqlDataReader = cmdCustLoc.ExecuteReader
+                While drCustLoc.Read
+                    cboDelLocations.Items.Add(CStr(drCustLoc(0)))
+                End While
+                drCustLoc.Close()
+            End Using
+
+        Catch ex As Exception
+            cboDelLocations.Items.Clear()
+            Exit Sub
+        Finally
+            Try : If cn.State <> ConnectionState.Closed Then cn.Close()
+            Catch
+            End Try
+        End Try
+
+    End Sub
+
+    Private Sub cboDelLocations_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboDelLocations.SelectedIndexChanged
+        ' The index is -1 after the item list is cleared.
+        If cboDelLocations.SelectedIndex = -1 Then Exit Sub
+        ' While blnDontCalcTotals is set, selection changes leave txtShipTo unchanged.
+        If blnDontCalcTotals = True Then Exit Sub
+        Try
+            If cn.State <> ConnectionState.Open Then cn.Open()
+            Dim strAddy As String = ""
+
+            ' Index 0 means the default entry, so the billing address from tblCustomers is used.
+            If cboDelLocations.SelectedIndex = 0 Then
+                Dim cmC As New SqlCommand("SELECT strCustDesc, strStreet1, strStreet2, strCity, strProvince, strPostal, strCountry FROM tblCustomers WHERE strCustName = @SQCustID", cn)
+                cmC.Parameters.AddWithValue("@SQCustID", txtCustNumber.Text)
+                Using drC As SqlDataReader = cmC.ExecuteReader
+                    While drC.Read
+                        If Len(CStr(drC(0))) > 0 Then strAddy = CStr(drC(0)) & vbCrLf
+                        If Len(CStr(drC(1))) > 0 Then strAddy = strAddy & CStr(drC(1)) & vbCrLf
+                        If Len(CStr(drC(2))) > 0 Then strAddy = strAddy & CStr(drC(2)) & vbCrLf
+                        If Len(CStr(drC(3))) > 0 Then strAddy = strAddy & CStr(drC(3)) & "  "
+                        If Len(CStr(drC(4))) > 0 Then strAddy = strAddy & CStr(drC(4)) & "  "
+                        If Len(CStr(drC(5))) > 0 Then strAddy = strAddy & CStr(drC(5))
+                        If Len(CStr(drC(6))) > 0 Then strAddy = strAddy & vbCrLf & CStr(drC(6))
+                    End While
+                    drC.Close()
+                End Using
+
+            Else
+                Dim cmdCustLoc As New SqlCommand("SELECT strLocName, strStreet1, strStreet2, strCity, strProvince, strPostal, strCountry FROM tblCustomerLoc WHERE strCustName = @SQCustID AND strLocName = @SQLocName", cn)
+                cmdCustLoc.Parameters.AddWithValue("@SQCustID", txtCustNumber.Text)
+                cmdCustLoc.Parameters.AddWithValue("@SQLocName", cboDelLocations.Text)
+                Using drCustLoc As SqlDataReader = cmdCustLoc.ExecuteReader
+                    While drCustLoc.Read
+                        ' The location name, not the customer description, heads the ship-to text.
+                        If Len(CStr(drCustLoc(0))) > 0 Then strAddy = CStr(drCustLoc(0)) & vbCrLf
+                        If Len(CStr(drCustLoc(1))) > 0 Then strAddy = strAddy & CStr(drCustLoc(1)) & vbCrLf
+                        If Len(CStr(drCustLoc(2))) > 0 Then strAddy = strAddy & CStr(drCustLoc(2)) & vbCrLf
+                        If Len(CStr(drCustLoc(3))) > 0 Then strAddy = strAddy & CStr(drCustLoc(3)) & "  "
+                        If Len(CStr(drCustLoc(4))) > 0 Then strAddy = strAddy & CStr(drCustLoc(4)) & "  "
+                        If Len(CStr(drCustLoc(5))) > 0 Then strAddy = strAddy & CStr(drCustLoc(5))
+                        If Len(CStr(drCustLoc(6))) > 0 Then strAddy = strAddy & vbCrLf & CStr(drCustLoc(6))
+                    End While
+                    drCustLoc.Close()
+                End Using
+
+            End If
+
+            txtShipTo.Text = strAddy
+
+        Catch ex As Exception
+            ErrorDialog.Show(ex, Me)
+            Exit Sub
+        Finally
+            Try : If cn.State <> ConnectionState.Closed Then cn.Close()
+            Catch
+            End Try
+        End Try
+
+    End Sub
+
+    Private Sub cmdCustLookup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCustLookup.Click
+        Using frmLookupCust As New frmCustomerPicker(True)
+            If frmLookupCust.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+            txtCustNumber.Text = frmLookupCust.strCustNumberPicked
+        End Using
+        SetCustomer()
+    End Sub
+
+    ''' <summary>
+    ''' Takes the customer now in txtCustNumber: its settings, its delivery locations (the first
+    ''' named one is the ship-to), and its exemptions on the lines already entered.
+    ''' </summary>
+    Friend Sub SetCustomer()
+        RetrieveCustomerSettings(False)
+        RetrieveCustomerLocations()
+        If cboDelLocations.Items.Count > 1 Then
+            cboDelLocations.SelectedIndex = 1
+        Else
+            cboDelLocations.SelectedIndex = 0
+        End If
+        cboDelLocations.Enabled = True
+
+        If oTaxCodes.TaxNotSetup Then Exit Sub
+        For iRow As Integer = 1 To flxSales.Rows.Count - 1
+            If Len(CStr(flxSales(iRow, 1))) > 0 Then
+                Dim oTaxLine As Tax.clTaxLine = NewTaxLine(CStr(flxSales(iRow, 1)))
+                oTaxLine.InputTaxCode = CStr(flxSales(iRow, 8))
+                oTaxLine.InputLineAmount = CDec(flxSales(iRow, 10))
+                flxSales(iRow, 11) = oTaxLine
+                flxSales(iRow, 9) = If(oTaxLine.LineNotValid, 0D, oTaxLine.ReturnTotalTax)
+            End If
+        Next
+        CalcTotals()
+    End Sub
+
+    Private Sub cmdExchange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExchange.Click
+        ' The rate of the customer's currency, in home currency per unit.
+        Try
+            If cn.State <> ConnectionState.Open Then cn.Open()
+            Dim cmdRate As New SqlCommand("SELECT decExchange FROM tblCurrency WHERE strCurrency = @SQCurrency", cn)
+            cmdRate.Parameters.AddWithValue("@SQCurrency", strCustCurrencyCode)
+            Dim objRate As Object = cmdRate.ExecuteScalar
+            If objRate IsNot Nothing AndAlso Not IsDBNull(objRate) AndAlso CDec(objRate) > 0 Then nudExchange.Value = CDec(objRate)
+        Catch ex As Exception
+            ErrorDialog.Show(ex, Me)
+        Finally
+            Try
+                If cn.State <> ConnectionState.Closed Then cn.Close()
+            Catch
+            End Try
+        End Try
+    End Sub
+
+    Private Sub nudExchange_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudExchange.Enter
+        ' Selecting past the text length highlights the whole value, so typing replaces it.
+        nudExchange.Select(0, 1000)
+    End Sub
+
+    Private Sub txtShipTo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtShipTo.TextChanged
+        btnLocation.Enabled = Len(Trim(txtShipTo.Text)) > 0
+    End Sub
+
+    Private Sub btnLocation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLocation.Click
+        ' The ship-to address, one line after another, searched on the map.
+        Try
+            System.Diagnostics.Process.Start("https://www.google.com/maps/search/?api=1&query=" & Uri.EscapeDataString(Replace(Trim(txtShipTo.Text), vbCrLf, ", ")))
+        Catch
+        End Try
+    End Sub
+
+    Private Sub txtStatsAccBalance_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtStatsAccBalance.TextChanged
+        btnStatsCreditAvailable.Enabled = Len(txtStatsAccBalance.Text) > 0
+    End Sub
+
+    Private Sub txtStatsOpenOrders_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtStatsOpenOrders.TextChanged
+        btnStatsOpenOrders.Enabled = Len(txtStatsOpenOrders.Text) > 0
+    End Sub
+
+    Private Sub txtStatsOpenQuotes_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtStatsOpenQuotes.TextChanged
+        btnStatsOpenQuotes.Enabled = Len(txtStatsOpenQuotes.Text) > 0
+    End Sub
+
+#End Region
+
+#Region "Lines"
+
+    ''' <summary>
+    ''' Completes a line after a cell was entered or changed: a part fills the line from inventory
+    ''' (its location, description, unit, price from the customer's price list, tax code and
+    ''' exemptions); quantity, price, discount or total recalculate the line and its tax; a tax
+    ''' code or tax amount changes the line's tax.
+    ''' </summary>
+    Friend Sub FlxAfterEdit(ByVal Col As Integer, ByVal Row As Integer)
+        If Row < 1 Or Row > flxSales.Rows.Count - 1 Then Exit Sub
+        If Len(CStr(flxSales(Row, 1))) = 0 Then Exit Sub
+        Try
+            Select Case Col
+                Case 1
+                    FillLineFromInventory(Row)
+                Case 4, 6, 7
+                    CalcLine(Row)
+                Case 10
+                    ' A total typed in sets the price that gives it.
+                    If CDec(flxSales(Row, 4)) <> 0 And CDec(flxSales(Row, 7)) < 100 Then
+                        flxSales(Row, 6) = Math.Round(CDec(flxSales(Row, 10)) / CDec(flxSales(Row, 4)) / (1 - CDec(flxSales(Row, 7)) / 100), 4)
+                    End If
+                    CalcLine(Row)
+                Case 8
+                    If flxSales(Row, 11) IsNot Nothing Then
+                        Dim oTaxLine As Tax.clTaxLine = CType(flxSales(Row, 11), Tax.clTaxLine)
+                        oTaxLine.InputTaxCode = CStr(flxSales(Row, 8))
+                        flxSales(Row, 9) = If(oTaxLine.LineNotValid, 0D, oTaxLine.ReturnTotalTax)
+                    End If
+                Case 9
+                    ' A typed amount replaces the tax of a single definition; with several, the
+                    ' tax detail (the cell's button) divides it.
+                    If flxSales(Row, 11) IsNot Nothing Then
+                        Dim oTaxLine As Tax.clTaxLine = CType(flxSales(Row, 11), Tax.clTaxLine)
+                        If oTaxLine.Count = 1 Then oTaxLine.DetailLine(0).EnterTaxAmount = CDec(flxSales(Row, 9))
+                        flxSales(Row, 9) = oTaxLine.ReturnTotalTax
+                    End If
+            End Select
+        Catch ex As InventoryNotFoundException
+            MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            flxSales.Rows(Row).Clear(ClearFlags.Content)
+            flxSales.Select(Row, 1, True)
+        Catch ex As Exception
+            ErrorDialog.Show(ex, Me)
+        End Try
+        ValidateGridAddNewIfNeeded()
+    End Sub
+
+    ''' <summary>
+    ''' Fills a new line for the part in column 1; an unknown part throws InventoryNotFoundException.
+    ''' </summary>
+    Private Sub FillLineFromInventory(ByVal Row As Integer)
+        Dim strPart As String = CStr(flxSales(Row, 1))
+        Try
+            If cn.State <> ConnectionState.Open Then cn.Open()
+            Dim cmdInv As New SqlCommand("SELECT strPartNumber, strDesc, intType, bitAllowPriceChg, decSellFromStock, strUnit, strStockUnit, strField1, strField2, strField3, strField4, strField5, strField6 FROM tblInv WHERE strPartNumber = @SQPart", cn)
+            cmdInv.Parameters.AddWithValue("@SQPart", strPart)
+            Using drInv As SqlDataReader = cmdInv.ExecuteReader
+                If Not drInv.Read Then Throw New InventoryNotFoundException("Item Not Found: " & strPart)
+                flxSales.Rows(Row).Clear(ClearFlags.Content)
+                flxSales(Row, 1) = CStr(drInv(0))
+                flxSales(Row, 2) = RSTLocation
+                flxSales(Row, 3) = CStr(drInv(1))
+                flxSales(Row, 4) = 1D
+                flxSales(Row, 5) = CStr(drInv(5))
+                flxSales(Row, 7) = 0D
+                flxSales(Row, 12) = CInt(drInv(2))
+                flxSales(Row, 13) = CBool(drInv(3))
+                flxSales(Row, 15) = 1D
+                For i As Integer = 0 To 5
+                    flxSales(Row, 16 + i) = CStr(drInv(7 + i))
+                Next
+                For i As Integer = 22 To 33
+                    flxSales(Row, i) = ""
+                Next
+                flxSales(Row, 35) = False
+                flxSales(Row, 38) = CStr(drInv(6))
+                flxSales(Row, 39) = CDec(drInv(4))
+            End Using
+
+            ' The price of the customer's price list, in the document's currency.
+            Dim cmdPrice As New SqlCommand("SELECT decSelling FROM tblInvPrice WHERE strPartNumber = @SQPart AND strPricelist = @SQPricelist", cn)
+            cmdPrice.Parameters.AddWithValue("@SQPart", strPart)
+            cmdPrice.Parameters.AddWithValue("@SQPricelist", strCustomerPricelist)
+            Dim objPrice As Object = cmdPrice.ExecuteScalar
+            Dim decPrice As Decimal = If(objPrice Is Nothing OrElse IsDBNull(objPrice), 0D, CDec(objPrice))
+            If nudExchange.Visible And nudExchange.Value <> 0 Then decPrice = Math.Round(decPrice / nudExchange.Value, 2)
+            flxSales(Row, 6) = decPrice
+        Finally
+            Try
+                If cn.State <> ConnectionState.Closed Then cn.Close()
+            Catch
+            End Try
+        End Try
+
+        If oTaxCodes.TaxNotSetup Then
+            flxSales(Row, 8) = ""
+        Else
+            flxSales(Row, 8) = If(Len(strTaxCode) > 0, strTaxCode, strDefaultTaxCode)
+            Dim oTaxLine As Tax.clTaxLine = NewTaxLine(strPart)
+            oTaxLine.InputTaxCode = CStr(flxSales(Row, 8))
+            flxSales(Row, 11) = oTaxLine
+        End If
+        CalcLine(Row)
+    End Sub
+
+    ''' <summary>
+    ''' A tax object for a line of this part, with the customer's and the part's exemptions.
+    ''' </summary>
+    Private Function NewTaxLine(ByVal PartNumber As String) As Tax.clTaxLine
+        Dim oItemExemptions As New Tax.clTaxExemptions
+        Try
+            If cn.State <> ConnectionState.Open Then cn.Open()
+            Dim cmdREC As New SqlCommand("SELECT strTaxName FROM tblInvEx WHERE strPartNumber = @SQPart", cn)
+            cmdREC.Parameters.AddWithValue("@SQPart", PartNumber)
+            Using drExempt As SqlDataReader = cmdREC.ExecuteReader
+                Do While drExempt.Read
+                    oItemExemptions.Add(CStr(drExempt(0)))
+                Loop
+            End Using
+        Finally
+            Try
+                If cn.State <> ConnectionState.Closed Then cn.Close()
+            Catch
+            End Try
+        End Try
+        Return New Tax.clTaxLine(oTaxCodes, oCustomerExemptions, oItemExemptions)
+    End Function
+
+    ''' <summary>
+    ''' The line's amount (quantity times price less its discount), its stock quantity and its tax.
+    ''' </summary>
+    Private Sub CalcLine(ByVal Row As Integer)
+        Dim decQty As Decimal = CDec(flxSales(Row, 4))
+        Dim decGross As Decimal = decQty * CDec(flxSales(Row, 6))
+        Dim decDisc As Decimal = Math.Round(decGross * CDec(flxSales(Row, 7)) / 100, 2)
+        flxSales(Row, 34) = decDisc
+        flxSales(Row, 10) = Math.Round(decGross - decDisc, 2)
+        flxSales(Row, 14) = decQty
+        flxSales(Row, 37) = Math.Round(decQty * CDec(flxSales(Row, 39)), 4)
+        If flxSales(Row, 11) IsNot Nothing Then
+            Dim oTaxLine As Tax.clTaxLine = CType(flxSales(Row, 11), Tax.clTaxLine)
+            oTaxLine.InputLineAmount = CDec(flxSales(Row, 10))
+            flxSales(Row, 9) = If(oTaxLine.LineNotValid, 0D, oTaxLine.ReturnTotalTax)
+        End If
+    End Sub
+
+    Private Sub InsertRowAboveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertRowAboveToolStripMenuItem.Click
+        If Not flxSales.AllowEditing Or flxSales.Row < 1 Then Exit Sub
+        flxSales.Rows.Insert(flxSales.Row)
+    End Sub
+
+    Private Sub DeleteRowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteRowToolStripMenuItem.Click
+        If Not flxSales.AllowDelete Or flxSales.Row < 1 Then Exit Sub
+        flxSales.Rows.Remove(flxSales.Row)
+        ' The last line gone, a blank one comes back.
+        ValidateGridAddNewIfNeeded()
+    End Sub
+
+    Private Sub tsbInventory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbInventory.Click
+        PL_UserSettings.SalesEntryMode = mEnums.PL_PurchSalesModeType.StockControl
+        ShowEntryMode()
+    End Sub
+
+    Private Sub tsbServices_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbServices.Click
+        PL_UserSettings.SalesEntryMode = mEnums.PL_PurchSalesModeType.AdvancedServiceJobs
+        ShowEntryMode()
+    End Sub
+
+    Private Sub tsbJournal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbJournal.Click
+        PL_UserSettings.SalesEntryMode = mEnums.PL_PurchSalesModeType.Journal
+        ShowEntryMode()
+    End Sub
+
+    Private Sub tsbAllCombined_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbAllCombined.Click
+        PL_UserSettings.SalesEntryMode = mEnums.PL_PurchSalesModeType.AllCombined
+        ShowEntryMode()
+    End Sub
+
+    ''' <summary>
+    ''' Ticks the entry mode the part picker uses (the user's setting) and shows it on tsbMain.
+    ''' </summary>
+    Private Sub ShowEntryMode()
+        tsbInventory.Checked = (PL_UserSettings.SalesEntryMode = mEnums.PL_PurchSalesModeType.StockControl)
+        tsbServices.Checked = (PL_UserSettings.SalesEntryMode = mEnums.PL_PurchSalesModeType.AdvancedServiceJobs)
+        tsbJournal.Checked = (PL_UserSettings.SalesEntryMode = mEnums.PL_PurchSalesModeType.Journal)
+        tsbAllCombined.Checked = Not (tsbInventory.Checked Or tsbServices.Checked Or tsbJournal.Checked)
+        For Each tsbMode As ToolStripMenuItem In New ToolStripMenuItem() {tsbInventory, tsbServices, tsbJournal, tsbAllCombined}
+            If tsbMode.Checked Then tsbMain.Text = tsbMode.Text
+        Next
+    End Sub
+
+    Private Sub mnuOptional_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptional.Click
+        ' Each line's optional fields (grid columns 22 to 33) in the dialog's columns 2 to 13.
+        Dim lstRows As New List(Of Integer)
+        Using frmOpt As New frmOptDocLines(frmOptDocLines.LoadType.Sales)
+            For iRow As Integer = 1 To flxSales.Rows.Count - 1
+                If Len(CStr(flxSales(iRow, 1))) > 0 Then
+                    lstRows.Add(iRow)
+                    Dim rowOpt As C1.Win.C1FlexGrid.Row = frmOpt.flxOptional.Rows.Add()
+                    rowOpt(0) = flxSales(iRow, 1)
+                    rowOpt(1) = flxSales(iRow, 3)
+                    For i As Integer = 0 To 11
+                        rowOpt(2 + i) = flxSales(iRow, 22 + i)
+                    Next
+                End If
+            Next
+            frmOpt.flxOptional.AllowEditing = flxSales.AllowEditing
+            If frmOpt.ShowDialog(Me) <> DialogResult.OK Or Not flxSales.AllowEditing Then Exit Sub
+            For i As Integer = 0 To lstRows.Count - 1
+                For j As Integer = 0 To 11
+                    flxSales(lstRows(i), 22 + j) = CStr(frmOpt.flxOptional(i + 1, 2 + j))
+                Next
+            Next
+        End Using
+    End Sub
+
+    Private Sub tsbSalesOrderHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSalesOrderHistory.Click
+        CopyFromHistory(frmPurchasesCopySO.TranType.SalesOrder)
+    End Sub
+
+    Private Sub tsbSalesQuoteHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSalesQuoteHistory.Click
+        CopyFromHistory(frmPurchasesCopySO.TranType.SalesQuote)
+    End Sub
+
+    Private Sub tsbBookmarks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbBookmarks.Click
+        CopyFromHistory(frmPurchasesCopySO.TranType.SalesBookmarks)
+    End Sub
+
+    ''' <summary>
+    ''' Copies the lines ticked in the history of earlier documents (the customer's, to begin with)
+    ''' onto the end of this document: part, description, quantity, tax code and, where the item
+    ''' allows its price to change, the price.
+    ''' </summary>
+    Private Sub CopyFromHistory(ByVal ViewType As frmPurchasesCopySO.TranType)
+        If Len(txtCustNumber.Text) = 0 Then
+            MessageBox.Show("Please select a " & PL_NameCustomer & " first.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+        Using frmCopy As New frmPurchasesCopySO(ViewType)
+            frmCopy.txtName.Text = txtCustNumber.Text
+            If frmCopy.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+            For i As Integer = 1 To frmCopy.flxCopySO.Rows.Count - 1
+                If frmCopy.flxCopySO(i, 3) IsNot Nothing AndAlso CBool(frmCopy.flxCopySO(i, 3)) Then
+                    ' The blank last row takes the line, then a new blank row follows it.
+                    Dim intRow As Integer = flxSales.Rows.Count - 1
+                    If Len(CStr(flxSales(intRow, 1))) > 0 Then
+                        flxSales.Rows.Count += 1
+                        intRow += 1
+                    End If
+                    flxSales(intRow, 1) = CStr(frmCopy.flxCopySO(i, 4))
+                    FlxAfterEdit(1, intRow)
+                    If Len(CStr(flxSales(intRow, 1))) = 0 Then Continue For
+                    flxSales(intRow, 3) = CStr(frmCopy.flxCopySO(i, 12))
+                    flxSales(intRow, 4) = CDec(frmCopy.flxCopySO(i, 6))
+                    If CBool(flxSales(intRow, 13)) Then flxSales(intRow, 6) = CDec(frmCopy.flxCopySO(i, 7))
+                    If Not oTaxCodes.TaxNotSetup Then
+                        flxSales(intRow, 8) = CStr(frmCopy.flxCopySO(i, 8))
+                        FlxAfterEdit(8, intRow)
+                    End If
+                    FlxAfterEdit(4, intRow)
+                End If
+            Next
+        End Using
+    End Sub
+
+#End Region
+
+#Region "Documents"
+
+    ''' <summary>
+    ''' The number of the next document of this type from tblLastIDs (the last used plus one):
+    ''' prefix, terminal number and six digits, e.g. SO1-000042. Take = 1 also takes it, within
+    ''' the record's transaction.
+    ''' </summary>
+    Friend Function GetNextDocNumber(ByVal Take As Integer, Optional ByVal tran As SqlTransaction = Nothing) As String
+        Dim strColumn As String
+        Dim strPrefix As String
+        Select Case TransactionType
+            Case SalesType.Quote
+                strColumn = "lngQuoteNumber"
+                strPrefix = strAutoQu
+            Case SalesType.CreditRequest
+                strColumn = "lngCRNumber"
+                strPrefix = "CR"
+            Case Else
+                strColumn = "lngSONumber"
+                strPrefix = strAutoSO
+        End Select
+        Dim lngNumber As Long
+        Try
+            If cn.State <> ConnectionState.Open Then cn.Open()
+            If Take > 0 Then Call New SqlCommand("UPDATE tblLastIDs SET " & strColumn & " = " & strColumn & " + 1", cn, tran).ExecuteNonQuery()
+            lngNumber = CLng(New SqlCommand("SELECT ISNULL(MAX(" & strColumn & "), 0) + " & If(Take > 0, "0", "1") & " FROM tblLastIDs", cn, tran).ExecuteScalar)
+        Finally
+            If tran Is Nothing Then
+                Try
+                    If cn.State <> ConnectionState.Closed Then cn.Close()
+                Catch
+                End Try
+            End If
+        End Try
+        Select Case TransactionType
+            Case SalesType.Quote
+                lngNextQuoteNumber = lngNumber
+            Case SalesType.CreditRequest
+                lngNextCRNumber = lngNumber
+            Case Else
+                lngNextSONumber = lngNumber
+        End Select
+        Return strPrefix & CStr(RSTTerminalNumber) & "-" & Format(lngNumber, "000000")
+    End Function
+
+    ''' <summary>
+    ''' Shows a recorded document, locked until Adjust.
+    ''' </summary>
+    Friend Sub LoadDocument(ByVal DocNumber As String)
+        Dim rMain As C1.Win.C1FlexGrid.Row
+        Try
+            If cn.State <> ConnectionState.Open Then cn.Open()
+            blnDontCalcTotals = True
+            flxSales.Rows.Count = 1
+            Dim cmdDoc As New SqlCommand("SELECT * FROM tblOrderDoc WHERE strOrdDocID = @SQDocNumber", cn)
+            cmdDoc.Parameters.AddWithValue("@SQDocNumber", DocNumber)
+            Dim blnForeign As Boolean
+            Using sqlReader As SqlDataReader = cmdDoc.ExecuteReader
+                If Not sqlReader.Read Then Throw New ApplicationException("Document " & DocNumber & " was not found.")
+                blnForeign = CBool(sqlReader(20))
+                txtDocNumber.Text = CStr(sqlReader(0))
+                dtpDocDate.Value = CDate(sqlReader(3))
+                dtpReqDate.Value = CDate(sqlReader(4))
+                txtCustNumber.Text = CStr(sqlReader(6))
+                txtCustomerInfo.Text = CStr(sqlReader(7))
+                txtShipTo.Text = CStr(sqlReader(8))
+                txtReference.Text = CStr(sqlReader(9))
+                txtNotes.Text = CStr(sqlReader(13))
+                blnDocCleared = CBool(sqlReader(16))
+                cboSalesPerson.SelectedIndex = If(sqlReader.IsDBNull(17), -1, cboSalesPerson.FindString(CStr(sqlReader(17))))
+                txtAddInfo.Text = CStr(sqlReader(18))
+                nudExchange.Value = CDec(sqlReader(24))
+                cboTerms.SelectedIndex = cboTerms.FindStringExact(CStr(sqlReader(25)))
+                cboDepartment.SelectedIndex = 0
+                If Not sqlReader.IsDBNull(26) Then
+                    For x As Int32 = 1 To cboDepartment.Items.Count - 1
+                        If CInt(Mid(CStr(cboDepartment.Items(x)), 1, 4)) = CInt(sqlReader(26)) Then cboDepartment.SelectedIndex = x
+                    Next
+                End If
+                Dim cboFields() As ComboBox = {cboField1, cboField2, cboField3, cboField4, cboField5, cboField6, cboField7, cboField8, cboField9, cboField10, cboField11, cboField12}
+                For i As Integer = 0 To 11
+                    cboFields(i).Text = CStr(sqlReader(27 + i))
+                Next
+                dtpField13.Value = CDate(sqlReader(42))
+                dtpField14.Value = CDate(sqlReader(43))
+                nudDiscountPerc.Value = If(sqlReader.IsDBNull(44), 0D, CDec(sqlReader(44)))
+                cboStatusType.SelectedIndex = If(sqlReader.IsDBNull(49), -1, cboStatusType.FindString(CStr(sqlReader(49))))
+                chkBookmark.Checked = CBool(sqlReader(50))
+                cboCNReason.SelectedIndex = If(sqlReader.IsDBNull(51), -1, cboCNReason.FindString(CStr(sqlReader(51))))
+            End Using
+
+            flxSales.Redraw = False
+            ' The inventory columns the lines do not keep (price change allowed, stock per unit).
+            Dim cmdLines As New SqlCommand("SELECT DT.*, INV.bitAllowPriceChg, INV.decSellFromStock FROM tblOrderDocDT DT LEFT JOIN tblInv INV ON DT.strPartNumber = INV.strPartNumber WHERE DT.strOrdDocID = @SQDocNumber ORDER BY DT.intLineNo", cn)
+            cmdLines.Parameters.AddWithValue("@SQDocNumber", DocNumber)
+            Using drTemp As SqlDataReader = cmdLines.ExecuteReader
+                Do While drTemp.Read
+                    If CBool(drTemp(44)) = True Then
+                        nudDiscountVAT.Value = If(blnForeign, CDec(drTemp(20)), CDec(drTemp(11)))
+                    Else
+                        rMain = flxSales.Rows.Add
+                        rMain.Item(0) = CInt(drTemp(1))
+                        rMain.Item(1) = CStr(drTemp(2))
+                        rMain.Item(2) = CStr(drTemp(3))
+                        rMain.Item(3) = CStr(drTemp(4))
+                        rMain.Item(4) = CDec(drTemp(6))
+                        rMain.Item(5) = CStr(drTemp(7))
+                        rMain.Item(6) = If(blnForeign, CDec(drTemp(21)), CDec(drTemp(12)))
+                        rMain.Item(7) = If(drTemp.IsDBNull(41), 0D, CDec(drTemp(41)))
+                        rMain.Item(8) = CStr(drTemp(14))
+                        rMain.Item(9) = If(blnForeign, CDec(drTemp(20)), CDec(drTemp(11)))
+                        rMain.Item(10) = If(blnForeign, CDec(drTemp(22)), CDec(drTemp(13)))
+                        If Not drTemp.IsDBNull(15) Then
+                            Try
+                                rMain.Item(11) = Tax.TaxObjectDeserialize(drTemp(15))
+                            Catch ex As System.Runtime.Serialization.SerializationException
+                            End Try
+                        End If
+                        rMain.Item(12) = CInt(drTemp(8))
+                        rMain.Item(13) = If(drTemp.IsDBNull(49), False, CBool(drTemp(49)))
+                        rMain.Item(14) = CDec(drTemp(5))
+                        rMain.Item(15) = CDec(drTemp(6))
+                        For i As Integer = 0 To 17
+                            rMain.Item(16 + i) = CStr(drTemp(23 + i))
+                        Next
+                        rMain.Item(34) = If(drTemp.IsDBNull(43), 0D, CDec(drTemp(43)))
+                        rMain.Item(35) = False
+                        rMain.Item(37) = CDec(drTemp(47))
+                        rMain.Item(38) = CStr(drTemp(46))
+                        rMain.Item(39) = CDec(drTemp(45))
+                    End If
+                Loop
+            End Using
+        Catch ex As Exception
+            blnDontCalcTotals = False
+            flxSales.Redraw = True
+            ErrorDialog.Show(ex, Me)
+            ClearForm(True)
+            Exit Sub
+        Finally
+            Try
+                If cn.State <> ConnectionState.Closed Then cn.Close()
+            Catch
+            End Try
+        End Try
+        flxSales.Redraw = True
+        blnDontCalcTotals = False
+        blnPosted = True
+        blnAdjusting = False
+        RetrieveCustomerSettings(True)
+        RetrieveCustomerLocations()
+        SetEditing(False)
+        flxSales.AutoSizeRows()
+        CalcTotals()
+    End Sub
+
+    Private Sub mnuFileNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileNew.Click
+        ClearForm(False)
+    End Sub
+
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
+        mnuFileNew.PerformClick()
+    End Sub
+
+    Private Sub mnuFileRecord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileRecord.Click
+        Try
+            RecordDocument()
+        Catch ex As Exception
+            ErrorDialog.Show(ex, Me)
+        End Try
+    End Sub
+
+    Private Sub btnRecord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRecord.Click
+        mnuFileRecord.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Records the document: its header in tblOrderDoc and its lines in tblOrderDocDT in one
+    ''' transaction, a new document taking the next number of its type from tblLastIDs, an
+    ''' adjusted one keeping its own. Amounts are kept in the document's currency (the F columns)
+    ''' and in home currency at its exchange rate. A discount's tax goes on a last line of its own.
+    ''' False when there was nothing to record.
+    ''' </summary>
+    Friend Function RecordDocument() As Boolean
+        flxSales.FinishEditing()
+        If Len(txtCustNumber.Text) = 0 Then
+            MessageBox.Show("Please select a " & PL_NameCustomer & " for this document.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return False
+        End If
+        Dim lstRows As New List(Of Integer)
+        For iRow As Integer = 1 To flxSales.Rows.Count - 1
+            If Len(CStr(flxSales(iRow, 1))) > 0 Then lstRows.Add(iRow)
+        Next
+        If lstRows.Count = 0 Then
+            MessageBox.Show("There are no lines to " & LCase(PL_NameRecord) & " on this document.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return False
+        End If
+        CalcTotals()
+
+        Dim blnForeign As Boolean = nudExchange.Visible
+        Dim decRate As Decimal = If(blnForeign, nudExchange.Value, 1D)
+        Dim strDocNumber As String = txtDocNumber.Text
+        Dim trnDoc As SqlTransaction = Nothing
+        Try
+            If cn.State <> ConnectionState.Open Then cn.Open()
+            trnDoc = cn.BeginTransaction
+            If blnAdjusting Then
+                For Each strTable As String In New String() {"tblOrderDocDT", "tblOrderDoc"}
+                    Dim cmdDel As New SqlCommand("DELETE FROM " & strTable & " WHERE strOrdDocID = @SQDocNumber", cn, trnDoc)
+                    cmdDel.Parameters.AddWithValue("@SQDocNumber", strDocNumber)
+                    cmdDel.ExecuteNonQuery()
+                Next
+            Else
+                strDocNumber = GetNextDocNumber(1, trnDoc)
+            End If
+
+            ' The columns in tblOrderDoc's order (LoadDocumentForConversion reads them by position).
+            Dim cmdDoc As New SqlCommand("INSERT INTO tblOrderDoc VALUES (@SQDocNumber,@SQDocType,GETDATE(),@SQJournalDate,@SQRequired,@SQUserName,@SQCustName,@SQSoldTo,@SQShipTo,@SQReference," & _
+                                         "@SQSubTotal,@SQVAT,@SQTotal,@SQNotes,0,0,0,@SQSalesName,@SQAddInfo,@SQCurrency,@SQIsForeign,@SQSubTotalF,@SQVATF,@SQTotalF,@SQExchange,@SQTerm,@SQDept," & _
+                                         "@SQField1,@SQField2,@SQField3,@SQField4,@SQField5,@SQField6,@SQField7,@SQField8,@SQField9,@SQField10,@SQField11,@SQField12," & _
+                                         "@SQSubFormatted,@SQVATFormatted,@SQTotFormatted,@SQField13,@SQField14,@SQDiscPerc,@SQDiscAmt,@SQDiscAmtF,@SQDiscFormatted,NULL,@SQStatusType,@SQBookmark,@SQCNReason)", cn, trnDoc)
+            With cmdDoc.Parameters
+                .AddWithValue("@SQDocNumber", strDocNumber)
+                .AddWithValue("@SQDocType", If(TransactionType = SalesType.Quote, 2, 1))
+                .AddWithValue("@SQJournalDate", dtpDocDate.Value.Date)
+                .AddWithValue("@SQRequired", dtpReqDate.Value.Date)
+                .AddWithValue("@SQUserName", Strings.Left(Environment.UserName, 20))
+                .AddWithValue("@SQCustName", txtCustNumber.Text)
+                .AddWithValue("@SQSoldTo", txtCustomerInfo.Text)
+                .AddWithValue("@SQShipTo", txtShipTo.Text)
+                .AddWithValue("@SQReference", txtReference.Text)
+                .AddWithValue("@SQSubTotal", Math.Round(nudSubTotal.Value * decRate, 2))
+                .AddWithValue("@SQVAT", Math.Round(nudVAT.Value * decRate, 2))
+                .AddWithValue("@SQTotal", Math.Round(nudTotal.Value * decRate, 2))
+                .AddWithValue("@SQNotes", txtNotes.Text)
+                .AddWithValue("@SQSalesName", If(Len(cboSalesPerson.Text) > 0, CObj(cboSalesPerson.Text), DBNull.Value))
+                .AddWithValue("@SQAddInfo", txtAddInfo.Text)
+                .AddWithValue("@SQCurrency", If(Len(strCustCurrencyCode) > 0, strCustCurrencyCode, PL_HomeCurrencyCode))
+                .AddWithValue("@SQIsForeign", blnForeign)
+                .AddWithValue("@SQSubTotalF", nudSubTotal.Value)
+                .AddWithValue("@SQVATF", nudVAT.Value)
+                .AddWithValue("@SQTotalF", nudTotal.Value)
+                .AddWithValue("@SQExchange", decRate)
+                .AddWithValue("@SQTerm", cboTerms.Text)
+                .AddWithValue("@SQDept", If(cboDepartment.SelectedIndex > 0, CObj(CInt(Mid(cboDepartment.Text, 1, 4))), DBNull.Value))
+                Dim cboFields() As ComboBox = {cboField1, cboField2, cboField3, cboField4, cboField5, cboField6, cboField7, cboField8, cboField9, cboField10, cboField11, cboField12}
+                For i As Integer = 0 To 11
+                    .AddWithValue("@SQField" & CStr(i + 1), cboFields(i).Text)
+                Next
+                .AddWithValue("@SQSubFormatted", oCurrencyFormat.FormatNumberToCurrency(nudSubTotal.Value, strCustCurrencyCode))
+                .AddWithValue("@SQVATFormatted", oCurrencyFormat.FormatNumberToCurrency(nudVAT.Value, strCustCurrencyCode))
+                .AddWithValue("@SQTotFormatted", oCurrencyFormat.FormatNumberToCurrency(nudTotal.Value, strCustCurrencyCode))
+                .AddWithValue("@SQField13", dtpField13.Value.Date)
+                .AddWithValue("@SQField14", dtpField14.Value.Date)
+                .AddWithValue("@SQDiscPerc", nudDiscountPerc.Value)
+                .AddWithValue("@SQDiscAmt", Math.Round(nudDiscount.Value * decRate, 2))
+                .AddWithValue("@SQDiscAmtF", nudDiscount.Value)
+                .AddWithValue("@SQDiscFormatted", oCurrencyFormat.FormatNumberToCurrency(nudDiscount.Value, strCustCurrencyCode))
+                .AddWithValue("@SQStatusType", If(Len(cboStatusType.Text) > 0, CObj(cboStatusType.Text), DBNull.Value))
+                .AddWithValue("@SQBookmark", chkBookmark.Checked)
+                .AddWithValue("@SQCNReason", If(Len(cboCNReason.Text) > 0, CObj(cboCNReason.Text), DBNull.Value))
+            End With
+            cmdDoc.ExecuteNonQuery()
+
+            Dim intLineNo As Integer = 0
+            For Each iRow As Integer In lstRows
+                intLineNo += 1
+                Dim decQty As Decimal = CDec(flxSales(iRow, 4))
+                Dim decAmount As Decimal = CDec(flxSales(iRow, 10))
+                Dim decSub As Decimal = decAmount
+                Dim decTax As Decimal = CDec(flxSales(iRow, 9))
+                Dim objTax As Object = DBNull.Value
+                If Not oTaxCodes.TaxNotSetup And flxSales(iRow, 11) IsNot Nothing Then
+                    Dim oTaxLine As Tax.clTaxLine = CType(flxSales(iRow, 11), Tax.clTaxLine)
+                    decSub = oTaxLine.ReturnSubTotal
+                    decTax = oTaxLine.ReturnTotalTax
+                    objTax = Tax.TaxObjectSerialize(oTaxLine)
+                End If
+                Dim decPriceExc As Decimal = If(decQty = 0, 0D, Math.Round(decSub / decQty, 4))
+                Dim cmdLine As SqlCommand = NewLineCommand(trnDoc, strDocNumber, intLineNo, blnForeign, decRate, CStr(flxSales(iRow, 1)), CStr(flxSales(iRow, 2)), CStr(flxSales(iRow, 3)), decQty, CStr(flxSales(iRow, 5)), CInt(flxSales(iRow, 12)), _
+                                                           decPriceExc, decSub, decTax, CDec(flxSales(iRow, 6)), decAmount, CStr(flxSales(iRow, 8)), objTax, False)
+                For i As Integer = 0 To 17
+                    cmdLine.Parameters("@SQField" & CStr(i + 1)).Value = CStr(flxSales(iRow, 16 + i))
+                Next
+                cmdLine.Parameters("@SQDiscPerc").Value = CDec(flxSales(iRow, 7))
+                cmdLine.Parameters("@SQDiscAmt").Value = Math.Round(CDec(flxSales(iRow, 34)) * decRate, 2)
+                cmdLine.Parameters("@SQDiscAmtF").Value = CDec(flxSales(iRow, 34))
+                cmdLine.Parameters("@SQStockQty").Value = CDec(flxSales(iRow, 39))
+                cmdLine.Parameters("@SQStockUnit").Value = CStr(flxSales(iRow, 38))
+                cmdLine.Parameters("@SQStockQtyRemain").Value = CDec(flxSales(iRow, 37))
+                cmdLine.ExecuteNonQuery()
+            Next
+            If nudDiscountPerc.Value > 0 Then
+                NewLineCommand(trnDoc, strDocNumber, intLineNo + 1, blnForeign, decRate, "", "", "Discount", 1D, "", 0, nudDiscount.Value, nudDiscount.Value, nudDiscountVAT.Value, nudDiscount.Value, nudDiscount.Value, "", DBNull.Value, True).ExecuteNonQuery()
+            End If
+
+            trnDoc.Commit()
+        Catch
+            Try
+                If trnDoc IsNot Nothing Then trnDoc.Rollback()
+            Catch
+            End Try
+            Throw
+        Finally
+            Try
+                If cn.State <> ConnectionState.Closed Then cn.Close()
+            Catch
+            End Try
+        End Try
+        tslStatus.Text = strDocNumber & " " & LCase(PL_NameRecord) & "ed."
+        LoadDocument(strDocNumber)
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' The INSERT of one line in tblOrderDocDT's column order, its amounts in the document's
+    ''' currency and in home currency; the optional fields, discount and stock columns start empty.
+    ''' </summary>
+    Private Function NewLineCommand(ByVal trnDoc As SqlTransaction, ByVal DocNumber As String, ByVal LineNo As Integer, ByVal blnForeign As Boolean, ByVal decRate As Decimal, _
+                                    ByVal PartNumber As String, ByVal Location As String, ByVal PartDesc As String, ByVal Qty As Decimal, ByVal Unit As String, ByVal InvType As Integer, _
+                                    ByVal PriceExc As Decimal, ByVal LineExc As Decimal, ByVal LineTax As Decimal, ByVal PriceInc As Decimal, ByVal LineInc As Decimal, _
+                                    ByVal TaxCode As String, ByVal TaxObject As Object, ByVal DiscountTax As Boolean) As SqlCommand
+        Dim strFields As String = ""
+        For i As Integer = 1 To 18
+            strFields &= "@SQField" & CStr(i) & ","
+        Next
+        Dim cmdLine As New SqlCommand("INSERT INTO tblOrderDocDT VALUES (@SQDocNumber,@SQLineNo,@SQPart,@SQLocation,@SQPartDesc,@SQQty,@SQQty,@SQUnit,@SQType,@SQPriceExc,@SQLineExc,@SQLineTax,@SQPriceInc,@SQLineInc,@SQTaxCode,@SQTaxObj," & _
+                                      "@SQCurrency,@SQIsForeign,@SQPriceExcF,@SQLineExcF,@SQLineTaxF,@SQPriceIncF,@SQLineIncF," & strFields & "@SQDiscPerc,@SQDiscAmt,@SQDiscAmtF,@SQDiscountTax,@SQStockQty,@SQStockUnit,@SQStockQtyRemain,@SQSalesName)", cn, trnDoc)
+        With cmdLine.Parameters
+            .AddWithValue("@SQDocNumber", DocNumber)
+            .AddWithValue("@SQLineNo", LineNo)
+            .AddWithValue("@SQPart", PartNumber)
+            .AddWithValue("@SQLocation", Location)
+            .AddWithValue("@SQPartDesc", PartDesc)
+            .AddWithValue("@SQQty", Qty)
+            .AddWithValue("@SQUnit", Unit)
+            .AddWithValue("@SQType", InvType)
+            .AddWithValue("@SQPriceExc", Math.Round(PriceExc * decRate, 4))
+            .AddWithValue("@SQLineExc", Math.Round(LineExc * decRate, 2))
+            .AddWithValue("@SQLineTax", Math.Round(LineTax * decRate, 2))
+            .AddWithValue("@SQPriceInc", Math.Round(PriceInc * decRate, 4))
+            .AddWithValue("@SQLineInc", Math.Round(LineInc * decRate, 2))
+            .AddWithValue("@SQTaxCode", TaxCode)
+            .Add("@SQTaxObj", SqlDbType.VarBinary).Value = TaxObject
+            .AddWithValue("@SQCurrency", If(Len(strCustCurrencyCode) > 0, strCustCurrencyCode, PL_HomeCurrencyCode))
+            .AddWithValue("@SQIsForeign", blnForeign)
+            .AddWithValue("@SQPriceExcF", PriceExc)
+            .AddWithValue("@SQLineExcF", LineExc)
+            .AddWithValue("@SQLineTaxF", LineTax)
+            .AddWithValue("@SQPriceIncF", PriceInc)
+            .AddWithValue("@SQLineIncF", LineInc)
+            For i As Integer = 1 To 18
+                .AddWithValue("@SQField" & CStr(i), "")
+            Next
+            .AddWithValue("@SQDiscPerc", 0D)
+            .AddWithValue("@SQDiscAmt", 0D)
+            .AddWithValue("@SQDiscAmtF", 0D)
+            .AddWithValue("@SQDiscountTax", DiscountTax)
+            .AddWithValue("@SQStockQty", 0D)
+            .AddWithValue("@SQStockUnit", "")
+            .AddWithValue("@SQStockQtyRemain", 0D)
+            .AddWithValue("@SQSalesName", If(Len(cboSalesPerson.Text) > 0, CObj(cboSalesPerson.Text), DBNull.Value))
+        End With
+        Return cmdLine
+    End Function
+
+    Private Sub mnuEditAdjust_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEditAdjust.Click
+        ' A recorded document not yet synchronized opens for changes; it keeps its number.
+        If Not blnPosted Or blnDocCleared Then Exit Sub
+        blnPosted = False
+        blnAdjusting = True
+        SetEditing(True)
+        cboDelLocations.Enabled = True
+        ValidateGridAddNewIfNeeded()
+    End Sub
+
+    Private Sub btnAdjust_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdjust.Click
+        mnuEditAdjust.PerformClick()
+    End Sub
+
+    Private Sub mnuFileRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileRemove.Click
+        ' Only a recorded document that has not been synchronized can be removed.
+        If Not (blnPosted Or blnAdjusting) Or blnDocCleared Then Exit Sub
+        If MessageBox.Show("Are you sure you want to remove document " & txtDocNumber.Text & "?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then Exit Sub
+        Dim trnDoc As SqlTransaction = Nothing
+        Try
+            If cn.State <> ConnectionState.Open Then cn.Open()
+            trnDoc = cn.BeginTransaction
+            For Each strTable As String In New String() {"tblOrderDocDT", "tblOrderDoc"}
+                Dim cmdDel As New SqlCommand("DELETE FROM " & strTable & " WHERE strOrdDocID = @SQDocNumber", cn, trnDoc)
+                cmdDel.Parameters.AddWithValue("@SQDocNumber", txtDocNumber.Text)
+                cmdDel.ExecuteNonQuery()
+            Next
+            trnDoc.Commit()
+        Catch ex As Exception
+            Try
+                If trnDoc IsNot Nothing Then trnDoc.Rollback()
+            Catch
+            End Try
+            ErrorDialog.Show(ex, Me)
+            Exit Sub
+        Finally
+            Try
+                If cn.State <> ConnectionState.Closed Then cn.Close()
+            Catch
+            End Try
+        End Try
+        ClearForm(True)
+    End Sub
+
+    Private Sub mnuFileConvert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileConvert.Click
+        ' A quote becomes this order: its lines still open, with a new number of this type.
+        If Not ClearForm(False) Then Exit Sub
+        Using frmPicker As New frmSalesDocPicker(frmSalesDocPicker.TypeToFind.Quotes)
+            If frmPicker.ShowDialog(Me) = DialogResult.OK Then LoadDocumentForConversion(frmPicker.strPickedDocNumber)
+        End Using
+    End Sub
+
+    Private Sub btnConvert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConvert.Click
+        mnuFileConvert.PerformClick()
+    End Sub
+
+    Private Sub btnPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrev.Click
+        mnuNavPrevious.PerformClick()
+    End Sub
+
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+        mnuNavNext.PerformClick()
+    End Sub
+
+    Private Sub mnuNavPreviousNumber_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNavPreviousNumber.Click
+        NavigateByNumber("MAX", "<")
+    End Sub
+
+    Private Sub mnuNavNextNumber_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNavNextNumber.Click
+        NavigateByNumber("MIN", ">")
+    End Sub
+
+    ''' <summary>
+    ''' The previous or next open document of this type by number, whatever its customer (as
+    ''' mnuNavPrevious/mnuNavNext do for one customer).
+    ''' </summary>
+    Private Sub NavigateByNumber(ByVal strAggregate As String, ByVal strCompare As String)
+        If blnPosted = False Then
+            Exit Sub
+        End If
+        Dim strDocNumber As String
+        Try
+            If cn.State <> ConnectionState.Open Then
+                cn.Open()
+            End If
+            Dim strType As String
+            Select Case TransactionType
+                Case SalesType.Quote
+                    strType = "intDocType = 2"
+                Case SalesType.CreditRequest
+                    strType = "strOrdDocID LIKE 'CR%' AND intDocType = 1"
+                Case Else
+                    strType = "strOrdDocID NOT LIKE 'CR%' AND intDocType = 1"
+            End Select
+            Dim cmd As New SqlCommand("SELECT " & strAggregate & "(strOrdDocID) FROM tblOrderDoc WHERE strOrdDocID " & strCompare & " @SQDocNumber AND " & strType & " and bitCleared = 0", cn)
+            cmd.Parameters.AddWithValue("@SQDocNumber", txtDocNumber.Text)
+            ' No further document gives NULL, which fails the conversion before the form is cleared.
+            strDocNumber = cmd.ExecuteScalar
+            ClearForm(True)
+            LoadDocument(strDocNumber)
+        Catch
+            MessageBox.Show("No further documents found.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Finally
+            Try
+                If cn.State <> ConnectionState.Closed Then
+                    cn.Close()
+                End If
+            Catch
+            End Try
+        End Try
+    End Sub
+
+    Private Sub btnOptional_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOptional.Click
+        mnuOptional.PerformClick()
+    End Sub
+
+    Private Sub txtNoCopies_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNoCopies.Leave
+        ' A whole number of at least one copy.
+        If Not IsNumeric(txtNoCopies.Text) OrElse CInt(Val(txtNoCopies.Text)) < 1 Then
+            txtNoCopies.Text = "1"
+        Else
+            txtNoCopies.Text = CStr(CInt(Int(Val(txtNoCopies.Text))))
+        End If
+    End Sub
+
+    Private Sub btnHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHome.Click
+        mnuNavHome.PerformClick()
+    End Sub
+
+    Private Sub mnuNavHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNavHome.Click
+        ' BringToFront does not restore a minimized window, so the window is restored first.
+        If modVars.MainForm.WindowState = FormWindowState.Minimized Then
+            modVars.MainForm.WindowState = FormWindowState.Normal
+        End If
+        modVars.MainForm.BringToFront()
+    End Sub
+
+    Private Sub mnuFileClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileClose.Click
+        Me.Close()
+    End Sub
+
+#End Region
+
 
 
 End Class
