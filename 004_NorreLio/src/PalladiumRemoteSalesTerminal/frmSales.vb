@@ -794,7 +794,7 @@ Partial Public Class frmSales
         Dim strPart As String = CStr(flxSales(Row, 1))
         Try
             If cn.State <> ConnectionState.Open Then cn.Open()
-            Dim cmdInv As New SqlCommand("SELECT strPartNumber, strDesc, intType, bitAllowPriceChg, decSellFromStock, strUnit, strStockUnit, strField1, strField2, strField3, strField4, strField5, strField6 FROM tblInv WHERE strPartNumber = @SQPart", cn)
+            Dim cmdInv As New SqlCommand("SELECT strPartNumber, strDesc, intType, bitAllowPriceChg, decSellFromStock, strSellUnit, strStockUnit, strField1, strField2, strField3, strField4, strField5, strField6 FROM tblInv WHERE strPartNumber = @SQPart", cn)
             cmdInv.Parameters.AddWithValue("@SQPart", strPart)
             Using drInv As SqlDataReader = cmdInv.ExecuteReader
                 If Not drInv.Read Then Throw New InventoryNotFoundException("Item Not Found: " & strPart)
@@ -1011,8 +1011,8 @@ Partial Public Class frmSales
 
     ''' <summary>
     ''' The number of the next document of this type from tblLastIDs (the last used plus one):
-    ''' prefix, terminal number and six digits, e.g. SO1-000042. Take = 1 also takes it, within
-    ''' the record's transaction.
+    ''' its prefix and six digits, e.g. SO000042. Take = 1 also takes it, within the record's
+    ''' transaction.
     ''' </summary>
     Friend Function GetNextDocNumber(ByVal Take As Integer, Optional ByVal tran As SqlTransaction = Nothing) As String
         Dim strColumn As String
@@ -1049,7 +1049,7 @@ Partial Public Class frmSales
             Case Else
                 lngNextSONumber = lngNumber
         End Select
-        Return strPrefix & CStr(RSTTerminalNumber) & "-" & Format(lngNumber, "000000")
+        Return strPrefix & Format(lngNumber, "000000")
     End Function
 
     ''' <summary>
