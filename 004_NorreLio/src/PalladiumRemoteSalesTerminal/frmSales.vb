@@ -939,8 +939,8 @@ Partial Public Class frmSales
                 If Len(CStr(flxSales(iRow, 1))) > 0 Then
                     lstRows.Add(iRow)
                     Dim rowOpt As C1.Win.C1FlexGrid.Row = frmOpt.flxOptional.Rows.Add()
-                    rowOpt(0) = flxSales(iRow, 1)
-                    rowOpt(1) = flxSales(iRow, 3)
+                    rowOpt(0) = iRow
+                    rowOpt(1) = flxSales(iRow, 1)
                     For i As Integer = 0 To 11
                         rowOpt(2 + i) = flxSales(iRow, 22 + i)
                     Next
@@ -1158,6 +1158,23 @@ Partial Public Class frmSales
         blnAdjusting = False
         RetrieveCustomerSettings(True)
         RetrieveCustomerLocations()
+        ' A line kept without its tax object (one synchronized in) gets one, its stored tax kept
+        ' where the code has a single definition, as LoadDocumentForConversion does.
+        If Not oTaxCodes.TaxNotSetup Then
+            Try
+                For x As Int32 = 1 To flxSales.Rows.Count - 1
+                    If flxSales(x, 11) Is Nothing Then
+                        Dim oTaxLine As Tax.clTaxLine = NewTaxLine(CStr(flxSales(x, 1)))
+                        oTaxLine.InputTaxCode = CStr(flxSales(x, 8))
+                        oTaxLine.InputLineAmount = CDec(flxSales(x, 10))
+                        If oTaxLine.Count = 1 And CDec(flxSales(x, 9)) <> 0 Then oTaxLine.DetailLine(0).EnterTaxAmount = CDec(flxSales(x, 9))
+                        flxSales(x, 11) = oTaxLine
+                    End If
+                Next
+            Catch ex As Exception
+                ErrorDialog.Show(ex, Me)
+            End Try
+        End If
         SetEditing(False)
         flxSales.AutoSizeRows()
         CalcTotals()
