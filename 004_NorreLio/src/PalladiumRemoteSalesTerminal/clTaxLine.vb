@@ -112,8 +112,9 @@ Public Class clTaxLine
             oDetail.decIncludedPart = 0
             oDetail.decCalculated = 0
             If oDetail.Status = PL_TaxStatus.Taxable Then
-                If oDetail.Included Then oDetail.decIncludedPart = Math.Round(decNet * oDetail.Rate / 100, 2)
-                If oDetail.IsTaxed Then oDetail.decCalculated = Math.Round(decNet * oDetail.Rate / 100, 2)
+                ' Rounded to the cent, a half cent up: 4.425 gives 4.43.
+                If oDetail.Included Then oDetail.decIncludedPart = Math.Round(decNet * oDetail.Rate / 100, 2, MidpointRounding.AwayFromZero)
+                If oDetail.IsTaxed Then oDetail.decCalculated = Math.Round(decNet * oDetail.Rate / 100, 2, MidpointRounding.AwayFromZero)
             End If
         Next
     End Sub

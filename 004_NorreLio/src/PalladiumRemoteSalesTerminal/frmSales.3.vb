@@ -344,7 +344,7 @@ Partial Public Class frmSales
 
             ElseIf e.Col = 9 Then   'Tax Amount
 
-                frmTaxDetail = New frmTaxLine(CDec(flxSales(e.Row, 37)))
+                frmTaxDetail = New frmTaxLine(CDec(flxSales(e.Row, 10)))
                 TaxDetail = CType(flxSales(e.Row, 11), clTaxLine)
                 For SelectDetails = 0 To TaxDetail.Count - 1
                     rowTaxLine = frmTaxDetail.flxTaxLine.Rows.Add()

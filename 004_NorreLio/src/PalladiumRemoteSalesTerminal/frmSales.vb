@@ -437,6 +437,7 @@ Partial Public Class frmSales
         blnDocCleared = False
         blnDontCalcTotals = False
 
+        tslStatus.Text = ""
         txtDocNumber.Text = GetNextDocNumber(0)
         SetEditing(True)
         cmdCustLookup.Enabled = True
