@@ -22,6 +22,10 @@ Partial Class frmMain
     Private Sub InitializeComponent()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.mnuFile = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSalesNewOrder = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSalesNewQuote = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSalesNewCreditRequest = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSalesSep1 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuFileSettings = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuFileSep1 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuFileExit = New System.Windows.Forms.ToolStripMenuItem()
@@ -69,7 +73,7 @@ Partial Class frmMain
         '
         'mnuSales
         '
-        Me.mnuSales.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSalesCustomers})
+        Me.mnuSales.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSalesNewOrder, Me.mnuSalesNewQuote, Me.mnuSalesNewCreditRequest, Me.mnuSalesSep1, Me.mnuSalesCustomers})
         Me.mnuSales.Name = "mnuSales"
         Me.mnuSales.Text = "&Sales"
         '
@@ -78,6 +82,25 @@ Partial Class frmMain
         Me.mnuSalesCustomers.Image = Global.NorreLio.My.Resources.Resources.User_Home_Female_Find
         Me.mnuSalesCustomers.Name = "mnuSalesCustomers"
         Me.mnuSalesCustomers.Text = "&Customers"
+        '
+        'mnuSalesNewOrder
+        '
+        Me.mnuSalesNewOrder.Name = "mnuSalesNewOrder"
+        Me.mnuSalesNewOrder.Text = "New Sales &Order"
+        '
+        'mnuSalesNewQuote
+        '
+        Me.mnuSalesNewQuote.Name = "mnuSalesNewQuote"
+        Me.mnuSalesNewQuote.Text = "New Sales &Quote"
+        '
+        'mnuSalesNewCreditRequest
+        '
+        Me.mnuSalesNewCreditRequest.Name = "mnuSalesNewCreditRequest"
+        Me.mnuSalesNewCreditRequest.Text = "New &Credit Request"
+        '
+        'mnuSalesSep1
+        '
+        Me.mnuSalesSep1.Name = "mnuSalesSep1"
         '
         'mnuHelp
         '
@@ -147,6 +170,10 @@ Partial Class frmMain
     End Sub
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSalesNewOrder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSalesNewQuote As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSalesNewCreditRequest As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSalesSep1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuFileSettings As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFileSep1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuFileExit As System.Windows.Forms.ToolStripMenuItem

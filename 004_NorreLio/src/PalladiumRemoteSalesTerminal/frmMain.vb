@@ -43,6 +43,7 @@ Public Class frmMain
     Friend Sub RefreshAllForms()
         For Each frmOpen As Form In Application.OpenForms
             If TypeOf frmOpen Is frmCustomers Then CType(frmOpen, frmCustomers).RefreshForm()
+            If TypeOf frmOpen Is frmSales Then CType(frmOpen, frmSales).RetrieveCustomerSettings(True)
         Next
     End Sub
 
@@ -64,6 +65,27 @@ Public Class frmMain
     Private Sub mnuSalesCustomers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSalesCustomers.Click
         ShowSingle(Of frmCustomers)()
     End Sub
+
+    Private Sub mnuSalesNewOrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSalesNewOrder.Click
+        OpenSales(frmSales.SalesType.SalesOrder)
+    End Sub
+
+    Private Sub mnuSalesNewQuote_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSalesNewQuote.Click
+        OpenSales(frmSales.SalesType.Quote)
+    End Sub
+
+    Private Sub mnuSalesNewCreditRequest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSalesNewCreditRequest.Click
+        OpenSales(frmSales.SalesType.CreditRequest)
+    End Sub
+
+    ''' <summary>
+    ''' A new sales document of that type in its own window.
+    ''' </summary>
+    Friend Function OpenSales(ByVal DocType As frmSales.SalesType) As frmSales
+        Dim frmDoc As New frmSales(DocType)
+        frmDoc.Show()
+        Return frmDoc
+    End Function
 
     Private Sub mnuFileSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileSettings.Click
         Try
