@@ -7,14 +7,18 @@ Imports System.Data.SqlClient
 Friend Module mTestServer
 
     Friend Function OpenConnection() As SqlConnection
+        Dim cn As New SqlConnection(MasterConnectionString())
+        cn.Open()
+        Return cn
+    End Function
+
+    Friend Function MasterConnectionString() As String
         Dim csb As New SqlConnectionStringBuilder
         csb.DataSource = "127.0.0.1," & Environment.GetEnvironmentVariable("NORRELIO_SQL_PORT")
         csb.InitialCatalog = "master"
         csb.UserID = Environment.GetEnvironmentVariable("NORRELIO_SQL_USER")
         csb.Password = Environment.GetEnvironmentVariable("NORRELIO_SQL_PASSWORD")
-        Dim cn As New SqlConnection(csb.ConnectionString)
-        cn.Open()
-        Return cn
+        Return csb.ConnectionString
     End Function
 
 End Module
