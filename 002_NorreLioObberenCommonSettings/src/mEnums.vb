@@ -106,6 +106,7 @@ Public Module mEnums
         StockControl = 0
         AdvancedServiceJobs = 1
         Journal = 2
+        AllCombined = 3
     End Enum
 
     ''' <summary>
