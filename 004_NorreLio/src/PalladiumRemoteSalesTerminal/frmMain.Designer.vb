@@ -23,6 +23,7 @@ Partial Class frmMain
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.mnuFile = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuFileSettings = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuFileSync = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuFileSep1 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuFileExit = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSales = New System.Windows.Forms.ToolStripMenuItem()
@@ -49,7 +50,7 @@ Partial Class frmMain
         '
         'mnuFile
         '
-        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFileSettings, Me.mnuFileSep1, Me.mnuFileExit})
+        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFileSettings, Me.mnuFileSync, Me.mnuFileSep1, Me.mnuFileExit})
         Me.mnuFile.Name = "mnuFile"
         Me.mnuFile.Text = "&File"
         '
@@ -57,6 +58,11 @@ Partial Class frmMain
         '
         Me.mnuFileSettings.Name = "mnuFileSettings"
         Me.mnuFileSettings.Text = "&Settings..."
+        '
+        'mnuFileSync
+        '
+        Me.mnuFileSync.Name = "mnuFileSync"
+        Me.mnuFileSync.Text = "S&ync with Accounting..."
         '
         'mnuFileSep1
         '
@@ -148,6 +154,7 @@ Partial Class frmMain
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFileSettings As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileSync As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFileSep1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuFileExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSales As System.Windows.Forms.ToolStripMenuItem

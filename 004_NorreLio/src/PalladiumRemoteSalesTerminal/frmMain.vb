@@ -75,6 +75,16 @@ Public Class frmMain
         End Try
     End Sub
 
+    Private Sub mnuFileSync_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileSync.Click
+        Try
+            Using frmS As New frmSync
+                frmS.ShowDialog(Me)
+            End Using
+        Catch ex As Exception
+            ErrorDialog.Show(ex, Me)
+        End Try
+    End Sub
+
     Private Sub mnuFileExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileExit.Click
         Me.Close()
     End Sub

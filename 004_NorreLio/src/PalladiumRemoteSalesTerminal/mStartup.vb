@@ -282,6 +282,18 @@ Module mStartup
             End Using
             LoadTerminalSettings()
         End If
+        LoadCompanyOptions()
+        oCurrencyFormat = New clCurrencyFormat
+        PL_UserSettings = New clUserSet
+        dteSessionDate = Date.Today
+        dteCurrentYearEnds = New Date(Date.Today.Year, 12, 31)
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' The company's options and home currency (read again after a sync brings them).
+    ''' </summary>
+    Friend Sub LoadCompanyOptions()
         Try
             If cn.State <> ConnectionState.Open Then cn.Open()
             Using dr As SqlDataReader = New SqlCommand("SELECT bitMulticurrency, bitDepartments, bitCreditRequests FROM tblCoOpts", cn).ExecuteReader
@@ -295,12 +307,7 @@ Module mStartup
         Finally
             cn.Close()
         End Try
-        oCurrencyFormat = New clCurrencyFormat
-        PL_UserSettings = New clUserSet
-        dteSessionDate = Date.Today
-        dteCurrentYearEnds = New Date(Date.Today.Year, 12, 31)
-        Return True
-    End Function
+    End Sub
 
     ''' <summary>
     ''' The terminal's number, location and processing mode from tblSettings; False when the
