@@ -3,6 +3,7 @@ Imports System.IO
 Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
 Imports NorreLio.Obberen.Common.Database
+Imports NorreLio.Obberen.Common.Settings
 Imports NorreLio.PalladiumRemoteSalesTerminal
 Imports Xunit
 
@@ -55,20 +56,19 @@ Public Class SyncTests
         SqlConnection.ClearAllPools()
         Using cnMaster As SqlConnection = OpenConnection()
             Call New clDBOpts(cnMaster, clDBOpts.PalladiumApplication.RemoteSalesTerminal2014).RestoreSampleDB2014()
-            For Each strBatch As String In Regex.Split(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AccountingSample.sql")), "^GO\r?$", RegexOptions.Multiline)
-                If strBatch.Trim() <> "" Then Call New SqlCommand(strBatch, cnMaster).ExecuteNonQuery()
-            Next
-        End Using
-        Execute("palrsSample", "UPDATE tblCustomers SET strCustName = 'NEW01', bitSync = 0, strRSTTerminalSync = '1' WHERE strCustName = 'C004'")
-        Using cnLocal As SqlConnection = OpenConnection("palrsSample")
+            Call New SqlCommand("UPDATE tblCustomers SET strCustName = 'NEW01', bitSync = 0, strRSTTerminalSync = '1' WHERE strCustName = 'C004'", cnMaster).ExecuteNonQuery()
             Dim enc As New NorreLio.Obberen.Common.clEncryption
-            Dim cm As New SqlCommand("INSERT INTO tblSettings VALUES ('127.0.0.1', 'Sample', @SQUser, @SQPassword, @SQPort, 1, 1, '', 0)", cnLocal)
+            Dim cm As New SqlCommand("INSERT INTO tblSettings VALUES ('127.0.0.1', 'Sample', @SQUser, @SQPassword, @SQPort, 1, 1, '', 0)", cnMaster)
             cm.Parameters.AddWithValue("@SQUser", enc.uEncryptString(Environment.GetEnvironmentVariable("NORRELIO_SQL_USER"), "USER_ENCRYPTION_KEY"))
             cm.Parameters.AddWithValue("@SQPassword", enc.uEncryptString(strPassword, "PASSWORD_ENCRYPTION_KEY"))
             cm.Parameters.AddWithValue("@SQPort", CInt(Environment.GetEnvironmentVariable("NORRELIO_SQL_PORT")))
             cm.ExecuteNonQuery()
+            For Each strBatch As String In Regex.Split(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AccountingSample.sql")), "^GO\r?$", RegexOptions.Multiline)
+                If strBatch.Trim() <> "" Then Call New SqlCommand(strBatch, cnMaster).ExecuteNonQuery()
+            Next
         End Using
-        cn = New SqlConnection(ConnectionString("palrsSample"))
+        PL_CurrentConnectionString = MasterConnectionString()
+        Assert.True(mStartup.OpenCompany("palrsSample"))
         MainForm = New frmMain
     End Sub
 
@@ -80,13 +80,15 @@ Public Class SyncTests
     End Function
 
     Private Function Count(ByVal strDatabase As String, ByVal strFrom As String) As Integer
-        Using cnCount As SqlConnection = OpenConnection(strDatabase)
+        Using cnCount As SqlConnection = OpenConnection()
+            cnCount.ChangeDatabase(strDatabase)
             Return CInt(New SqlCommand("SELECT COUNT(*) FROM " & strFrom, cnCount).ExecuteScalar())
         End Using
     End Function
 
     Private Sub Execute(ByVal strDatabase As String, ByVal strSql As String)
-        Using cnExec As SqlConnection = OpenConnection(strDatabase)
+        Using cnExec As SqlConnection = OpenConnection()
+            cnExec.ChangeDatabase(strDatabase)
             Call New SqlCommand(strSql, cnExec).ExecuteNonQuery()
         End Using
     End Sub

@@ -6,16 +6,16 @@ Imports System.Data.SqlClient
 ''' </summary>
 Friend Module mTestServer
 
-    Friend Function OpenConnection(Optional ByVal strDatabase As String = "master") As SqlConnection
-        Dim cn As New SqlConnection(ConnectionString(strDatabase))
+    Friend Function OpenConnection() As SqlConnection
+        Dim cn As New SqlConnection(MasterConnectionString())
         cn.Open()
         Return cn
     End Function
 
-    Friend Function ConnectionString(ByVal strDatabase As String) As String
+    Friend Function MasterConnectionString() As String
         Dim csb As New SqlConnectionStringBuilder
         csb.DataSource = "127.0.0.1," & Environment.GetEnvironmentVariable("NORRELIO_SQL_PORT")
-        csb.InitialCatalog = strDatabase
+        csb.InitialCatalog = "master"
         csb.UserID = Environment.GetEnvironmentVariable("NORRELIO_SQL_USER")
         csb.Password = Environment.GetEnvironmentVariable("NORRELIO_SQL_PASSWORD")
         Return csb.ConnectionString
