@@ -35,7 +35,9 @@ Friend Class DialogAnswers
                     frm.DialogResult = DialogResult.Cancel
                     Continue For
                 End If
-                dicAnswers(frm.GetType())(frm)
+                ' Answered after the tick, so that a message box the answer opens is seen by the next one.
+                Dim frmAnswered As Form = frm
+                frm.BeginInvoke(New MethodInvoker(Sub() dicAnswers(frmAnswered.GetType())(frmAnswered)))
             ElseIf TypeOf frm Is frmErrorDialog Then
                 lstAnswered.Add(frm)
                 Messages.Add(CType(frm, frmErrorDialog).lblMessage.Text)

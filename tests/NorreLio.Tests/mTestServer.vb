@@ -46,6 +46,7 @@ Friend Module mTestServer
         ErrorDialog = New frmErrorDialog
         MainForm = New frmMain
         Assert.True(mStartup.OpenCompany(strDatabase))
+        mStartup.LoadCompanyOptions()
         RSTTerminalNumber = 7
         PL_UserSettings = New clUserSet
         oCurrencyFormat = New Obberen.Common.Modules.CurrencyFormat.clCurrencyFormat

@@ -276,12 +276,11 @@ Module mStartup
     ''' company's options and currency, the user's settings and the dates.
     ''' </summary>
     Friend Function LoadSession() As Boolean
-        If LoadTerminalSettings() = False Then
+        Do While LoadTerminalSettings() = False
             Using frmSet As New frmSettings
                 If frmSet.ShowDialog() <> DialogResult.OK Then Return False
             End Using
-            LoadTerminalSettings()
-        End If
+        Loop
         LoadCompanyOptions()
         oCurrencyFormat = New clCurrencyFormat
         PL_UserSettings = New clUserSet
