@@ -109,7 +109,7 @@ Public Class SalesTests
     ''' <summary>
     ''' A new document from frmMain's Sales menu, for a customer (none when empty).
     ''' </summary>
-    Private Shared Function OpenSales(ByVal DocType As frmSales.SalesType, ByVal Customer As String) As frmSales
+    Friend Shared Function OpenSales(ByVal DocType As frmSales.SalesType, ByVal Customer As String) As frmSales
         OpenSampleCompany()
         Dim frm As frmSales
         Using frmHome As New frmMain
@@ -125,7 +125,7 @@ Public Class SalesTests
     ''' <summary>
     ''' An item typed into a line, then its quantity.
     ''' </summary>
-    Private Shared Sub AddLine(ByVal frm As frmSales, ByVal Row As Integer, ByVal Part As String, ByVal Qty As Decimal)
+    Friend Shared Sub AddLine(ByVal frm As frmSales, ByVal Row As Integer, ByVal Part As String, ByVal Qty As Decimal)
         frm.flxSales(Row, 1) = Part
         frm.FlxAfterEdit(1, Row)
         frm.flxSales(Row, 4) = Qty

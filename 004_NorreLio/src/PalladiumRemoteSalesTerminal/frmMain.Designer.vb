@@ -28,6 +28,7 @@ Partial Class frmMain
         Me.mnuSalesSep1 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuFileSettings = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuFileSync = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuFileFormsSetup = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuFileSep1 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuFileExit = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSales = New System.Windows.Forms.ToolStripMenuItem()
@@ -54,7 +55,7 @@ Partial Class frmMain
         '
         'mnuFile
         '
-        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFileSettings, Me.mnuFileSync, Me.mnuFileSep1, Me.mnuFileExit})
+        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFileSettings, Me.mnuFileFormsSetup, Me.mnuFileSync, Me.mnuFileSep1, Me.mnuFileExit})
         Me.mnuFile.Name = "mnuFile"
         Me.mnuFile.Text = "&File"
         '
@@ -62,6 +63,12 @@ Partial Class frmMain
         '
         Me.mnuFileSettings.Name = "mnuFileSettings"
         Me.mnuFileSettings.Text = "&Settings..."
+        '
+        'mnuFileFormsSetup
+        '
+        Me.mnuFileFormsSetup.Image = Global.NorreLio.My.Resources.Resources.Medical_Report__2_
+        Me.mnuFileFormsSetup.Name = "mnuFileFormsSetup"
+        Me.mnuFileFormsSetup.Text = "&Forms Setup..."
         '
         'mnuFileSync
         '
@@ -182,6 +189,7 @@ Partial Class frmMain
     Friend WithEvents mnuSalesSep1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuFileSettings As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFileSync As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileFormsSetup As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFileSep1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuFileExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSales As System.Windows.Forms.ToolStripMenuItem

@@ -97,6 +97,16 @@ Public Class frmMain
         End Try
     End Sub
 
+    Private Sub mnuFileFormsSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileFormsSetup.Click
+        Try
+            Using frmForms As New frmFormsSetup
+                frmForms.ShowDialog(Me)
+            End Using
+        Catch ex As Exception
+            ErrorDialog.Show(ex, Me)
+        End Try
+    End Sub
+
     Private Sub mnuFileSync_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileSync.Click
         Try
             Using frmS As New frmSync

@@ -467,6 +467,10 @@ Partial Public Class frmSales
         mnuEditAdjust.Enabled = btnAdjust.Enabled
         mnuFileRemove.Enabled = (blnPosted Or blnAdjusting) And Not blnDocCleared
         tsbHistory.Enabled = blnEdit
+        ' Only a recorded document prints: the report reads it from the database (uFillData).
+        For Each mnuPrint As ToolStripItem In New ToolStripItem() {bmnuPrintMain, mnuFilePrint, mnuFilePreview, mnuFileEmail}
+            mnuPrint.Enabled = blnPosted
+        Next
     End Sub
 
     Private Sub ShowExchange(ByVal blnForeign As Boolean)
@@ -1534,7 +1538,63 @@ Partial Public Class frmSales
 
 #End Region
 
+#Region "Printing"
 
+    Private Sub mnuFilePrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFilePrint.Click
+        OutputDocument(PrintAction.Print)
+    End Sub
+
+    Private Sub mnuFilePreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFilePreview.Click
+        OutputDocument(PrintAction.Preview)
+    End Sub
+
+    Private Sub mnuFileEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileEmail.Click
+        OutputDocument(PrintAction.Email)
+    End Sub
+
+    Private Sub bmnuPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bmnuPrint.Click
+        mnuFilePrint.PerformClick()
+    End Sub
+
+    Private Sub bmnuPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bmnuPreview.Click
+        mnuFilePreview.PerformClick()
+    End Sub
+
+    Private Sub bmnuEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bmnuEmail.Click
+        mnuFileEmail.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' The recorded document through the forms set's template of its type, in txtNoCopies copies
+    ''' when printed, e-mailed to the customer's invoice address.
+    ''' </summary>
+    Private Sub OutputDocument(ByVal Action As PrintAction)
+        If Not blnPosted Then Exit Sub
+        Try
+            Dim strKind As String
+            Select Case TransactionType
+                Case SalesType.Quote
+                    strKind = "QU"
+                Case SalesType.CreditRequest
+                    strKind = "CR"
+                Case Else
+                    strKind = "SO"
+            End Select
+            Dim ds As dsSales = uFillData()
+            Dim strEmailTo As String = If(ds.tblCustomers.Count > 0, ds.tblCustomers(0).strEmailInv, "")
+            PrintSalesDocument(Action, strKind, ds, Me.Text & " " & txtDocNumber.Text, CInt(Val(txtNoCopies.Text)), strEmailTo, "tblOrderDoc", txtDocNumber.Text)
+        Catch ex As Exception
+            ErrorDialog.Show(ex, Me)
+        End Try
+    End Sub
+
+    Private Sub mnuFileFormsSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileFormsSetup.Click
+        Using frmForms As New frmFormsSetup
+            frmForms.ShowDialog(Me)
+        End Using
+    End Sub
+
+#End Region
 
 End Class
 End Namespace
