@@ -1,5 +1,9 @@
 Imports System.Data.SqlClient
 Imports NorreLio.Obberen.Common.Database
+Imports System.Windows.Forms
+Imports NorreLio.Obberen.Common.Settings
+Imports NorreLio.PalladiumRemoteSalesTerminal
+Imports NorreLio.ObberenRemoteSalesTerminal
 Imports Xunit
 
 ''' <summary>
@@ -50,14 +54,17 @@ Public Class DatabaseTests
                 End Using
             Next
 
+            ' The start's company list shows it with its version, and no database without the prefix.
             cn.ChangeDatabase("master")
-            Dim lstCompanies As New List(Of String)
-            Using dr As SqlDataReader = New SqlCommand("SELECT name FROM sys.databases", cn).ExecuteReader()
-                Do While dr.Read()
-                    If oDB.IsRemoteSalesTerminalDatabase(CStr(dr(0))) Then lstCompanies.Add(oDB.ReturnCoNameWithoutPrefix(CStr(dr(0))))
-                Loop
+            Call New SqlCommand("IF DB_ID(N'otherdb') IS NOT NULL DROP DATABASE [otherdb]", cn).ExecuteNonQuery()
+            Call New SqlCommand("CREATE DATABASE [otherdb]", cn).ExecuteNonQuery()
+            PL_CurrentConnectionString = MasterConnectionString()
+            Using frmCo As New frmSplashCo
+                mStartup.FillCompanyList(frmCo)
+                Dim lstCompanies = frmCo.lvwCos.Items.Cast(Of ListViewItem)().ToList()
+                Assert.Equal("100062", lstCompanies.Single(Function(lvwItem) lvwItem.Text = "TestCo").SubItems(1).Text)
+                Assert.DoesNotContain(lstCompanies, Function(lvwItem) lvwItem.Text.Contains("otherdb"))
             End Using
-            Assert.Contains("TestCo", lstCompanies)
         End Using
     End Sub
 
@@ -71,14 +78,22 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
-    Public Sub UpgradeBringsAnOlderCompanyToTheCurrentVersion()
-        Using cn As SqlConnection = OpenConnection()
-            Dim oDB As New clDBOpts(cn, clDBOpts.PalladiumApplication.RemoteSalesTerminal2014)
-            oDB.NewDB("OldCo")
-            Call New SqlCommand("UPDATE tblVersion SET intVersion = 100001", cn).ExecuteNonQuery()
-            oDB.UpgradeDB(clDBOpts.DatabaseVersionRST)
-            Assert.Equal(clDBOpts.DatabaseVersionRST, CInt(New SqlCommand("SELECT intVersion FROM tblVersion", cn).ExecuteScalar()))
+    Public Sub OlderCompanyIsUpgradedWhenTheStartOpensIt()
+        OpenTestCompany("OldCo")
+        Scalar("UPDATE tblVersion SET intVersion = 100001")
+        Using oAnswers As New DialogAnswers
+            ' << Back leaves the company as it was.
+            oAnswers.Answer(Of frmDataUpgrade)(Sub(frmUp) frmUp.Cancel_Button.PerformClick())
+            Assert.False(mStartup.OpenCompany("palrsOldCo"))
+            Assert.Equal(100001, CInt(Scalar("SELECT intVersion FROM tblVersion")))
+
+            oAnswers.Answer(Of frmDataUpgrade)(Sub(frmUp)
+                                                   Assert.Equal("100001", frmUp.lblDBCurrent.Text)
+                                                   frmUp.OK_Button.PerformClick()
+                                               End Sub)
+            Assert.True(mStartup.OpenCompany("palrsOldCo"))
         End Using
+        Assert.Equal(clDBOpts.DatabaseVersionRST, CInt(Scalar("SELECT intVersion FROM tblVersion")))
     End Sub
 
 End Class

@@ -1,6 +1,7 @@
 Imports System.Windows.Forms
 Imports NorreLio.Obberen.Common.Settings
 Imports NorreLio.PalladiumRemoteSalesTerminal
+Imports NorreLio.ObberenRemoteSalesTerminal
 Imports Xunit
 
 ''' <summary>
@@ -58,6 +59,42 @@ Public Class StartTests
         Assert.Equal("terminal", oRead.UserName)
         Assert.Equal("secret", oRead.Password)
         Assert.Contains("Data Source=localhost\SQLEXPRESS", mStartup.LocalConnectionString(oRead, "master"))
+    End Sub
+
+    <Fact>
+    Public Sub TerminalSettingsAreSavedAndShownAgain()
+        OpenTestCompany("SetCo")
+        Using oAnswers As New DialogAnswers
+            oAnswers.Answer(Of frmSettings)(Sub(frmSet)
+                                                frmSet.txtServer.Text = "accounts-server"
+                                                frmSet.txtCo.Text = "Central"
+                                                frmSet.txtUser.Text = "syncuser"
+                                                frmSet.txtPassword.Text = "syncpass"
+                                                frmSet.nudTerminalNo.Value = 3
+                                                frmSet.nudNextSo.Value = 25
+                                                frmSet.optSpecifyLocation.Checked = True
+                                                frmSet.cboLocation.Text = "MAIN"
+                                                frmSet.optQuickProcessingYes.Checked = True
+                                                frmSet.OK_Button.PerformClick()
+                                            End Sub)
+            MainForm.mnuFileSettings.PerformClick()
+            Assert.Empty(oAnswers.Messages)
+            Assert.Equal(3, RSTTerminalNumber)
+            Assert.Equal("MAIN", mStartup.RSTLocation)
+            Assert.Equal(24, CInt(Scalar("SELECT lngSONumber FROM tblLastIDs")))
+            Assert.NotEqual("syncuser", Scalar("SELECT strUser FROM tblSettings"))
+
+            oAnswers.Answer(Of frmSettings)(Sub(frmSet)
+                                                Assert.Equal("accounts-server", frmSet.txtServer.Text)
+                                                Assert.Equal("syncuser", frmSet.txtUser.Text)
+                                                Assert.Equal("syncpass", frmSet.txtPassword.Text)
+                                                Assert.Equal(25D, frmSet.nudNextSo.Value)
+                                                Assert.Equal("MAIN", frmSet.cboLocation.Text)
+                                                Assert.True(frmSet.optQuickProcessingYes.Checked)
+                                                frmSet.Cancel_Button.PerformClick()
+                                            End Sub)
+            MainForm.mnuFileSettings.PerformClick()
+        End Using
     End Sub
 
     ''' <summary>
