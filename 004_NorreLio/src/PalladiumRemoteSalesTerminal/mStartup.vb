@@ -122,7 +122,7 @@ Module mStartup
     ''' </summary>
     Friend Function GetDiskSerial() As String
         For Each strFile As String In New String() {"/etc/machine-id", "/var/lib/dbus/machine-id"}
-            If IO.File.Exists(strFile) Then Return Trim(IO.File.ReadAllText(strFile))
+            If IO.File.Exists(strFile) Then Return IO.File.ReadAllText(strFile).Trim()
         Next
         Dim intSerial As UInteger
         GetVolumeInformation(IO.Path.GetPathRoot(Environment.SystemDirectory), Nothing, 0, intSerial, 0, 0, Nothing, 0)
