@@ -28,19 +28,7 @@ Partial Public Class frmSales
 
         ' Check if SpellChecking is enabled for the grid, if so then turn on Spell Checking for the Grid
         If e.Col = 3 Then
-            Try
-                If PL_CurrentSpellCheckDictionary <> PL_SpellCheckMode.None Then
-                    ' Editors that are not text boxes get no spell checking.
-                    Dim textbox As TextBoxBase = TryCast(flxSales.Editor, TextBoxBase)
-                    If textbox IsNot Nothing Then
-                        C1SpellChecker1.SetSpellChecking(textbox, True)
-                    End If
-                End If
-            Catch ex As Exception
-                ' If spell checking cannot be attached, the edit is ended.
-                flxSales.FinishEditing()
-                ErrorDialog.Show(ex, Me)
-            End Try
+            SpellCheckEditor(Me, flxSales, C1SpellChecker1)
         End If
 
     End Sub
@@ -211,15 +199,9 @@ Partial Public Class frmSales
 
         Dim frmPicker As frmInvPicker = Nothing
         Dim frmPrices As frmSalesPrice = Nothing
-        Dim SelectLineTaxCode As Integer
         Dim TaxLine As clTaxLine
-        Dim frmTax As frmTaxCodePicker
-        Dim SelectLines As Integer
-        Dim TaxItem As ListViewItem
+        Dim strPickedCode As String
         Dim TaxDetail As clTaxLine
-        Dim SelectDetails As Integer
-        Dim frmTaxDetail As frmTaxLine
-        Dim rowTaxLine As C1.Win.C1FlexGrid.Row
 
         Try
             If e.Col = 1 Then ' Part Number
@@ -233,16 +215,7 @@ Partial Public Class frmSales
                     End If
                 End If
 
-                Select Case PL_UserSettings.SalesEntryMode
-                    Case PL_PurchSalesModeType.StockControl
-                        frmPicker = New frmInvPicker(frmInvPicker.InvTypeFind.Item, "", strAutoSearch)
-                    Case PL_PurchSalesModeType.AdvancedServiceJobs
-                        frmPicker = New frmInvPicker(frmInvPicker.InvTypeFind.Service, "", strAutoSearch)
-                    Case PL_PurchSalesModeType.Journal
-                        frmPicker = New frmInvPicker(frmInvPicker.InvTypeFind.Journal, "", strAutoSearch)
-                    Case Else
-                        frmPicker = New frmInvPicker(frmInvPicker.InvTypeFind.ItemServiceAndJournal, "", strAutoSearch)
-                End Select
+                frmPicker = NewInvPicker(strAutoSearch)
 
                 If frmPicker.ShowDialog(Me) = DialogResult.OK Then
                     strAutoSearch = ""
@@ -270,52 +243,10 @@ Partial Public Class frmSales
                 End If
 
                 frmPrices = New frmSalesPrice
-
-                Try
-                    If cn.State <> ConnectionState.Open Then
-                        cn.Open()
-                    End If
-                    ' Highest selling price first.
-                    Dim cmdPrice As New SqlClient.SqlCommand("SELECT strPricelist, decSelling FROM tblInvPrice WHERE (strPartNumber = @SQPart) ORDER BY decSelling DESC", cn)
-                    cmdPrice.Parameters.AddWithValue("@SQPart", CStr(flxSales(e.Row, 1)))
-                    Using drPrice As SqlClient.SqlDataReader = cmdPrice.ExecuteReader
-                        Dim lvItem As ListViewItem
-                        While drPrice.Read
-                            lvItem = frmPrices.lvwPrices.Items.Add(CStr(drPrice.Item(0)))
-                            ' StrComp with CompareMethod.Text ignores case, so currency codes
-                            ' differing only in case count as home currency.
-                            If PL_MulticurrencyEnabled = True And StrComp(strCustCurrencyCode, PL_HomeCurrencyCode, CompareMethod.Text) <> 0 Then
-                                Dim decForeign As Decimal = CDec(drPrice(1))
-                                ' A zero rate is replaced by 1 in the control itself, so the
-                                ' form's exchange rate changes too, not just this division.
-                                If nudExchange.Value = 0 Then
-                                    nudExchange.Value = 1
-                                End If
-                                ' The stored price is divided by the rate and rounded to 2 places,
-                                ' then shown with 4 decimals. 100.00 at a rate of 1.25 shows as
-                                ' "80.0000".
-                                decForeign = decForeign / nudExchange.Value
-                                decForeign = Math.Round(decForeign, 2)
-                                lvItem.SubItems.Add(Format(decForeign, "#,##0.0000"))
-                            Else
-                                lvItem.SubItems.Add(Format(CDec(drPrice(1)), "#,##0.0000"))
-                            End If
-                        End While
-                        drPrice.Close()
-                    End Using
-                Catch ex As Exception
-                    ErrorDialog.Show(ex, Me)
-                    ' Exit Sub still runs both Finally blocks, so the connection is closed and
-                    ' ValidateGridAddNewIfNeeded is still called.
+                ' Exit Sub still runs Finally, so ValidateGridAddNewIfNeeded is still called.
+                If Not LoadPrices(Me, frmPrices, CStr(flxSales(e.Row, 1)), strCustCurrencyCode, nudExchange) Then
                     Exit Sub
-                Finally
-                    Try
-                        If cn.State <> ConnectionState.Closed Then
-                            cn.Close()
-                        End If
-                    Catch
-                    End Try
-                End Try
+                End If
 
                 If frmPrices.ShowDialog(Me) = DialogResult.OK Then
                     ' The price is parsed back from the list's formatted text, so a
@@ -325,16 +256,12 @@ Partial Public Class frmSales
                 End If
 
             ElseIf e.Col = 8 Then   'TaxCode
-                frmTax = New frmTaxCodePicker
-                For SelectLineTaxCode = 0 To oTaxCodes.Count - 1
-                    TaxItem = frmTax.lvwTaxCode.Items.Add(oTaxCodes.Code(SelectLineTaxCode).Code)
-                    TaxItem.SubItems.Add(oTaxCodes.Code(SelectLineTaxCode).Description)
-                Next
+                strPickedCode = PickTaxCode(Me, oTaxCodes)
 
-                If frmTax.ShowDialog(Me) = DialogResult.OK Then
-                    flxSales(e.Row, 8) = frmTax.lvwTaxCode.SelectedItems(0).Text
+                If Len(strPickedCode) > 0 Then
+                    flxSales(e.Row, 8) = strPickedCode
                     TaxLine = CType(flxSales(e.Row, 11), clTaxLine)
-                    TaxLine.InputTaxCode = frmTax.lvwTaxCode.SelectedItems(0).Text
+                    TaxLine.InputTaxCode = strPickedCode
                     ' When the line is not valid, column 9 keeps its previous amount while column
                     ' 8 already shows the new code.
                     If Not TaxLine.LineNotValid Then
@@ -344,32 +271,8 @@ Partial Public Class frmSales
 
             ElseIf e.Col = 9 Then   'Tax Amount
 
-                frmTaxDetail = New frmTaxLine(CDec(flxSales(e.Row, 10)))
                 TaxDetail = CType(flxSales(e.Row, 11), clTaxLine)
-                For SelectDetails = 0 To TaxDetail.Count - 1
-                    rowTaxLine = frmTaxDetail.flxTaxLine.Rows.Add()
-                    rowTaxLine(0) = TaxDetail.DetailLine(SelectDetails).DefinitionName
-                    Select Case TaxDetail.DetailLine(SelectDetails).Status
-                        Case PL_TaxStatus.Exempt
-                            rowTaxLine(1) = "Exempt"
-                        Case PL_TaxStatus.NonTaxable
-                            rowTaxLine(1) = "Non Taxable"
-                        Case PL_TaxStatus.Taxable
-                            rowTaxLine(1) = "Taxable"
-                    End Select
-                    rowTaxLine(2) = TaxDetail.DetailLine(SelectDetails).Rate
-                    rowTaxLine(3) = TaxDetail.DetailLine(SelectDetails).Included
-                    rowTaxLine(4) = TaxDetail.DetailLine(SelectDetails).ItemIsExempt
-                    rowTaxLine(5) = TaxDetail.DetailLine(SelectDetails).SourceIsExempt
-                    rowTaxLine(6) = TaxDetail.DetailLine(SelectDetails).ReturnTaxAmount
-                Next
-                If frmTaxDetail.ShowDialog(Me) = DialogResult.OK Then
-                    For SelectLines = 0 To TaxDetail.Count - 1
-                        ' Grid row SelectLines + 1 assumes one fixed row ahead of the appended
-                        ' detail rows, in the same order as DetailLine.
-                        TaxDetail.DetailLine(SelectLines).EnterTaxAmount = CDec(frmTaxDetail.flxTaxLine(SelectLines + 1, 6))
-                    Next
-
+                If EditTaxDetail(Me, CDec(flxSales(e.Row, 10)), TaxDetail) Then
                     If Not TaxDetail.LineNotValid Then
                         flxSales(e.Row, 9) = TaxDetail.ReturnTotalTax
                     End If
@@ -397,64 +300,8 @@ Partial Public Class frmSales
             Exit Sub
         End If
 
-        Dim cTotal As Decimal = 0
-        Dim cDisc As Decimal = 0
-        Dim cDiscVAT As Decimal = 0
-        Dim cTotTax As Decimal = 0
-        Dim rowaffected As Integer
-        Dim tamount As clTaxLine
         Try
-            ' Row 0 is the header.
-            For rowaffected = 1 To flxSales.Rows.Count - 1
-                ' Without tax setup or a tax line object in column 11, only the column 10 total is
-                ' added and no tax. An empty cell counts as 0.
-                If oTaxCodes.TaxNotSetup <> True And flxSales(rowaffected, 11) IsNot Nothing Then
-                    tamount = CType(flxSales(rowaffected, 11), clTaxLine)
-                    cTotal = cTotal + tamount.ReturnSubTotal
-                    cTotTax = cTotTax + tamount.ReturnTotalTax
-                Else
-                    cTotal = cTotal + CDec(flxSales(rowaffected, 10))
-                End If
-            Next
-
-            If nudDiscountPerc.Value > 0 Then
-                ' At 100% the subtotal is negated exactly, with no rounding step.
-                If nudDiscountPerc.Value = 100 Then
-                    cDisc = cTotal * -1
-                Else
-                    ' Math.Round on Decimal rounds half to even. A 123.45 subtotal at 10% gives
-                    ' 12.345, which rounds to 12.34, so cDisc is -12.34.
-                    cDisc = Math.Round(cTotal * (nudDiscountPerc.Value / 100), 2) * -1
-                End If
-            End If
-
-            ' The subtotal shows the total before discount, and the discount is stored as a
-            ' negative. A value outside a NumericUpDown's Minimum/Maximum throws, which lands in
-            ' the Catch and clears the form.
-            nudSubTotal.Value = cTotal
-            nudDiscount.Value = cDisc
-
-            If nudDiscountPerc.Value > 0 Then
-                cTotal = cTotal + (Math.Round(cTotal * (nudDiscountPerc.Value / 100), 2) * -1)
-                ' Tax is discounted by the same percentage but rounded on its own. With 24.69 tax
-                ' at 10%, 2.469 rounds to 2.47, leaving 22.22. The total becomes 111.11 + 22.22 =
-                ' 133.33.
-                cDiscVAT = Math.Round(cTotTax * (nudDiscountPerc.Value / 100), 2) * -1
-                cTotTax = cTotTax + cDiscVAT
-            End If
-            nudDiscountVAT.Value = cDiscVAT
-
-            nudVAT.Value = cTotTax
-
-            nudTotal.Value = cTotal + cTotTax
-
-            ' Discount percent can be edited only with a nonzero subtotal and while btnAdjust is
-            ' disabled.
-            If nudSubTotal.Value <> 0 And btnAdjust.Enabled = False Then
-                nudDiscountPerc.Enabled = True
-            Else
-                nudDiscountPerc.Enabled = False
-            End If
+            ShowTotals(flxSales, 10, oTaxCodes.TaxNotSetup, btnAdjust.Enabled, nudDiscountPerc, nudSubTotal, nudDiscount, nudDiscountVAT, nudVAT, nudTotal)
 
             ' A negative total shows the credit reason. It is hidden again only for documents
             ' whose number does not start with CN or CR, and the selection is cleared then.

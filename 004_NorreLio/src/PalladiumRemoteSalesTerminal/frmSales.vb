@@ -349,30 +349,9 @@ Partial Public Class frmSales
 
             oTaxCodes = New Tax.clTaxCodes(cn)
             oCustomerExemptions = New Tax.clTaxExemptions
-
-            If cn.State <> ConnectionState.Open Then cn.Open()
-            Using drTerms As SqlDataReader = New SqlCommand("SELECT strTerm FROM tblTerms WHERE (intAllowedIn = 0 OR intAllowedIn = 2) ORDER BY strTerm", cn).ExecuteReader
-                While drTerms.Read
-                    cboTerms.Items.Add(CStr(drTerms(0)))
-                End While
-            End Using
-            ' The department number leads each entry in four digits, as the loaders read it back.
-            cboDepartment.Items.Add("- None -")
-            Using drDept As SqlDataReader = New SqlCommand("SELECT intDept, strDesc FROM tblDepartments WHERE bitInactive = 0 ORDER BY intDept", cn).ExecuteReader
-                While drDept.Read
-                    cboDepartment.Items.Add(Format(CInt(drDept(0)), "0000") & " " & CStr(drDept(1)))
-                End While
-            End Using
-            Using drTax As SqlDataReader = New SqlCommand("SELECT strTaxCode FROM tblTaxCodes WHERE bitDefCustomers = 1 AND (intAllowedJournals = 0 OR intAllowedJournals = 1) ORDER BY strTaxCode", cn).ExecuteReader
-                If drTax.Read Then strDefaultTaxCode = CStr(drTax(0))
-            End Using
+            strDefaultTaxCode = LoadSalesLists(cboTerms, cboDepartment)
         Catch ex As Exception
             ErrorDialog.Show(ex, Me)
-        Finally
-            Try
-                If cn.State <> ConnectionState.Closed Then cn.Close()
-            Catch
-            End Try
         End Try
         ClearForm(True)
     End Sub
@@ -388,12 +367,7 @@ Partial Public Class frmSales
     ''' </summary>
     Friend Function ClearForm(ByVal Force As Boolean) As Boolean
         If Not Force And Not blnPosted Then
-            For i As Integer = 1 To flxSales.Rows.Count - 1
-                If Len(CStr(flxSales(i, 1))) > 0 Then
-                    If MessageBox.Show("Are you sure you want to discard this transaction?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No Then Return False
-                    Exit For
-                End If
-            Next
+            If Not DiscardLines(flxSales) Then Return False
         End If
 
         blnDontCalcTotals = True
@@ -527,13 +501,7 @@ Partial Public Class frmSales
                 End If
             End Using
 
-            Dim cmdEx As New SqlCommand("SELECT strTaxName FROM tblCustomerEx WHERE strCustName = @SQCustID", cn)
-            cmdEx.Parameters.AddWithValue("@SQCustID", txtCustNumber.Text)
-            Using drEx As SqlDataReader = cmdEx.ExecuteReader
-                While drEx.Read
-                    oCustomerExemptions.Add(CStr(drEx(0)))
-                End While
-            End Using
+            oCustomerExemptions = ReadExemptions("SELECT strTaxName FROM tblCustomerEx WHERE strCustName = @SQKey", txtCustNumber.Text)
 
             ' Quotes are not synchronized amounts: this terminal's open quotes of the customer.
             Dim cmdQuotes As New SqlCommand("SELECT ISNULL(SUM(decTotal), 0) FROM tblOrderDoc WHERE strCustName = @SQCustID AND intDocType = 2 AND bitCleared = 0", cn)
@@ -552,10 +520,7 @@ Partial Public Class frmSales
             If Not LoadCombosButDontSet Then
                 txtCustomerInfo.Text = strAddy
                 cboTerms.SelectedIndex = cboTerms.FindStringExact(strTerm)
-                cboDepartment.SelectedIndex = 0
-                For x As Int32 = 1 To cboDepartment.Items.Count - 1
-                    If CInt(Mid(CStr(cboDepartment.Items(x)), 1, 4)) = intDept Then cboDepartment.SelectedIndex = x
-                Next
+                SelectDepartment(cboDepartment, intDept)
             End If
         Catch ex As Exception
             ErrorDialog.Show(ex, Me)
@@ -657,10 +622,9 @@ Partial Public Class frmSales
     End Sub
 
     Private Sub cmdCustLookup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCustLookup.Click
-        Using frmLookupCust As New frmCustomerPicker(True)
-            If frmLookupCust.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
-            txtCustNumber.Text = frmLookupCust.strCustNumberPicked
-        End Using
+        Dim strPicked As String = PickCustomer(Me)
+        If Len(strPicked) = 0 Then Exit Sub
+        txtCustNumber.Text = strPicked
         SetCustomer()
     End Sub
 
@@ -681,7 +645,7 @@ Partial Public Class frmSales
         If oTaxCodes.TaxNotSetup Then Exit Sub
         For iRow As Integer = 1 To flxSales.Rows.Count - 1
             If Len(CStr(flxSales(iRow, 1))) > 0 Then
-                Dim oTaxLine As Tax.clTaxLine = NewTaxLine(CStr(flxSales(iRow, 1)))
+                Dim oTaxLine As Tax.clTaxLine = ItemTaxLine(oTaxCodes, oCustomerExemptions, CStr(flxSales(iRow, 1)))
                 oTaxLine.InputTaxCode = CStr(flxSales(iRow, 8))
                 oTaxLine.InputLineAmount = CDec(flxSales(iRow, 10))
                 flxSales(iRow, 11) = oTaxLine
@@ -693,20 +657,7 @@ Partial Public Class frmSales
 
     Private Sub cmdExchange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExchange.Click
         ' The rate of the customer's currency, in home currency per unit.
-        Try
-            If cn.State <> ConnectionState.Open Then cn.Open()
-            Dim cmdRate As New SqlCommand("SELECT decExchange FROM tblCurrency WHERE strCurrency = @SQCurrency", cn)
-            cmdRate.Parameters.AddWithValue("@SQCurrency", strCustCurrencyCode)
-            Dim objRate As Object = cmdRate.ExecuteScalar
-            If objRate IsNot Nothing AndAlso Not IsDBNull(objRate) AndAlso CDec(objRate) > 0 Then nudExchange.Value = CDec(objRate)
-        Catch ex As Exception
-            ErrorDialog.Show(ex, Me)
-        Finally
-            Try
-                If cn.State <> ConnectionState.Closed Then cn.Close()
-            Catch
-            End Try
-        End Try
+        SetExchangeRate(Me, nudExchange, strCustCurrencyCode)
     End Sub
 
     Private Sub nudExchange_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudExchange.Enter
@@ -719,11 +670,7 @@ Partial Public Class frmSales
     End Sub
 
     Private Sub btnLocation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLocation.Click
-        ' The ship-to address, one line after another, searched on the map.
-        Try
-            System.Diagnostics.Process.Start("https://www.google.com/maps/search/?api=1&query=" & Uri.EscapeDataString(Replace(Trim(txtShipTo.Text), vbCrLf, ", ")))
-        Catch
-        End Try
+        ShowOnMap(txtShipTo.Text)
     End Sub
 
     Private Sub txtStatsAccBalance_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtStatsAccBalance.TextChanged
@@ -745,39 +692,18 @@ Partial Public Class frmSales
     ''' <summary>
     ''' Completes a line after a cell was entered or changed: a part fills the line from inventory
     ''' (its location, description, unit, price from the customer's price list, tax code and
-    ''' exemptions); quantity, price, discount or total recalculate the line and its tax; a tax
-    ''' code or tax amount changes the line's tax.
+    ''' exemptions); quantity, price, discount, total or tax work out the line
+    ''' (mSalesDocs.LineEdited), then its quantity ordered and in stock units.
     ''' </summary>
     Friend Sub FlxAfterEdit(ByVal Col As Integer, ByVal Row As Integer)
         If Row < 1 Or Row > flxSales.Rows.Count - 1 Then Exit Sub
         If Len(CStr(flxSales(Row, 1))) = 0 Then Exit Sub
         Try
-            Select Case Col
-                Case 1
-                    FillLineFromInventory(Row)
-                Case 4, 6, 7
-                    CalcLine(Row)
-                Case 10
-                    ' A total typed in sets the price that gives it.
-                    If CDec(flxSales(Row, 4)) <> 0 And CDec(flxSales(Row, 7)) < 100 Then
-                        flxSales(Row, 6) = Math.Round(CDec(flxSales(Row, 10)) / CDec(flxSales(Row, 4)) / (1 - CDec(flxSales(Row, 7)) / 100), 4)
-                    End If
-                    CalcLine(Row)
-                Case 8
-                    If flxSales(Row, 11) IsNot Nothing Then
-                        Dim oTaxLine As Tax.clTaxLine = CType(flxSales(Row, 11), Tax.clTaxLine)
-                        oTaxLine.InputTaxCode = CStr(flxSales(Row, 8))
-                        flxSales(Row, 9) = If(oTaxLine.LineNotValid, 0D, oTaxLine.ReturnTotalTax)
-                    End If
-                Case 9
-                    ' A typed amount replaces the tax of a single definition; with several, the
-                    ' tax detail (the cell's button) divides it.
-                    If flxSales(Row, 11) IsNot Nothing Then
-                        Dim oTaxLine As Tax.clTaxLine = CType(flxSales(Row, 11), Tax.clTaxLine)
-                        If oTaxLine.Count = 1 Then oTaxLine.DetailLine(0).EnterTaxAmount = CDec(flxSales(Row, 9))
-                        flxSales(Row, 9) = oTaxLine.ReturnTotalTax
-                    End If
-            End Select
+            If Col = 1 Then
+                FillLineFromInventory(Row)
+            ElseIf LineEdited(flxSales, Col, Row, 6) Then
+                StockQuantities(Row)
+            End If
         Catch ex As InventoryNotFoundException
             MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             flxSales.Rows(Row).Clear(ClearFlags.Content)
@@ -792,99 +718,24 @@ Partial Public Class frmSales
     ''' Fills a new line for the part in column 1; an unknown part throws InventoryNotFoundException.
     ''' </summary>
     Private Sub FillLineFromInventory(ByVal Row As Integer)
-        Dim strPart As String = CStr(flxSales(Row, 1))
-        Try
-            If cn.State <> ConnectionState.Open Then cn.Open()
-            Dim cmdInv As New SqlCommand("SELECT strPartNumber, strDesc, intType, bitAllowPriceChg, decSellFromStock, strSellUnit, strStockUnit, strField1, strField2, strField3, strField4, strField5, strField6 FROM tblInv WHERE strPartNumber = @SQPart", cn)
-            cmdInv.Parameters.AddWithValue("@SQPart", strPart)
-            Using drInv As SqlDataReader = cmdInv.ExecuteReader
-                If Not drInv.Read Then Throw New InventoryNotFoundException("Item Not Found: " & strPart)
-                flxSales.Rows(Row).Clear(ClearFlags.Content)
-                flxSales(Row, 1) = CStr(drInv(0))
-                flxSales(Row, 2) = RSTLocation
-                flxSales(Row, 3) = CStr(drInv(1))
-                flxSales(Row, 4) = 1D
-                flxSales(Row, 5) = CStr(drInv(5))
-                flxSales(Row, 7) = 0D
-                flxSales(Row, 12) = CInt(drInv(2))
-                flxSales(Row, 13) = CBool(drInv(3))
-                flxSales(Row, 15) = 1D
-                For i As Integer = 0 To 5
-                    flxSales(Row, 16 + i) = CStr(drInv(7 + i))
-                Next
-                For i As Integer = 22 To 33
-                    flxSales(Row, i) = ""
-                Next
-                flxSales(Row, 35) = False
-                flxSales(Row, 38) = CStr(drInv(6))
-                flxSales(Row, 39) = CDec(drInv(4))
-            End Using
-
-            ' The price of the customer's price list, in the document's currency.
-            Dim cmdPrice As New SqlCommand("SELECT decSelling FROM tblInvPrice WHERE strPartNumber = @SQPart AND strPricelist = @SQPricelist", cn)
-            cmdPrice.Parameters.AddWithValue("@SQPart", strPart)
-            cmdPrice.Parameters.AddWithValue("@SQPricelist", strCustomerPricelist)
-            Dim objPrice As Object = cmdPrice.ExecuteScalar
-            Dim decPrice As Decimal = If(objPrice Is Nothing OrElse IsDBNull(objPrice), 0D, CDec(objPrice))
-            If nudExchange.Visible And nudExchange.Value <> 0 Then decPrice = Math.Round(decPrice / nudExchange.Value, 2)
-            flxSales(Row, 6) = decPrice
-        Finally
-            Try
-                If cn.State <> ConnectionState.Closed Then cn.Close()
-            Catch
-            End Try
-        End Try
-
-        If oTaxCodes.TaxNotSetup Then
-            flxSales(Row, 8) = ""
-        Else
-            flxSales(Row, 8) = If(Len(strTaxCode) > 0, strTaxCode, strDefaultTaxCode)
-            Dim oTaxLine As Tax.clTaxLine = NewTaxLine(strPart)
-            oTaxLine.InputTaxCode = CStr(flxSales(Row, 8))
-            flxSales(Row, 11) = oTaxLine
-        End If
-        CalcLine(Row)
+        Dim strStockUnit As String = ""
+        Dim decSellFromStock As Decimal
+        If Not ReadItemLine(flxSales, Row, 6, strCustomerPricelist, nudExchange, strStockUnit, decSellFromStock) Then Throw New InventoryNotFoundException("Item Not Found: " & CStr(flxSales(Row, 1)))
+        flxSales(Row, 15) = 1D
+        flxSales(Row, 35) = False
+        flxSales(Row, 38) = strStockUnit
+        flxSales(Row, 39) = decSellFromStock
+        NewLineTax(flxSales, Row, 6, If(Len(strTaxCode) > 0, strTaxCode, strDefaultTaxCode), oTaxCodes, oCustomerExemptions)
+        LineEdited(flxSales, 4, Row, 6)
+        StockQuantities(Row)
     End Sub
 
     ''' <summary>
-    ''' A tax object for a line of this part, with the customer's and the part's exemptions.
+    ''' The line's quantity ordered and its quantity in stock units.
     ''' </summary>
-    Private Function NewTaxLine(ByVal PartNumber As String) As Tax.clTaxLine
-        Dim oItemExemptions As New Tax.clTaxExemptions
-        Try
-            If cn.State <> ConnectionState.Open Then cn.Open()
-            Dim cmdREC As New SqlCommand("SELECT strTaxName FROM tblInvEx WHERE strPartNumber = @SQPart", cn)
-            cmdREC.Parameters.AddWithValue("@SQPart", PartNumber)
-            Using drExempt As SqlDataReader = cmdREC.ExecuteReader
-                Do While drExempt.Read
-                    oItemExemptions.Add(CStr(drExempt(0)))
-                Loop
-            End Using
-        Finally
-            Try
-                If cn.State <> ConnectionState.Closed Then cn.Close()
-            Catch
-            End Try
-        End Try
-        Return New Tax.clTaxLine(oTaxCodes, oCustomerExemptions, oItemExemptions)
-    End Function
-
-    ''' <summary>
-    ''' The line's amount (quantity times price less its discount), its stock quantity and its tax.
-    ''' </summary>
-    Private Sub CalcLine(ByVal Row As Integer)
-        Dim decQty As Decimal = CDec(flxSales(Row, 4))
-        Dim decGross As Decimal = decQty * CDec(flxSales(Row, 6))
-        Dim decDisc As Decimal = Math.Round(decGross * CDec(flxSales(Row, 7)) / 100, 2)
-        flxSales(Row, 34) = decDisc
-        flxSales(Row, 10) = Math.Round(decGross - decDisc, 2)
-        flxSales(Row, 14) = decQty
-        flxSales(Row, 37) = Math.Round(decQty * CDec(flxSales(Row, 39)), 4)
-        If flxSales(Row, 11) IsNot Nothing Then
-            Dim oTaxLine As Tax.clTaxLine = CType(flxSales(Row, 11), Tax.clTaxLine)
-            oTaxLine.InputLineAmount = CDec(flxSales(Row, 10))
-            flxSales(Row, 9) = If(oTaxLine.LineNotValid, 0D, oTaxLine.ReturnTotalTax)
-        End If
+    Private Sub StockQuantities(ByVal Row As Integer)
+        flxSales(Row, 14) = CDec(flxSales(Row, 4))
+        flxSales(Row, 37) = Math.Round(CDec(flxSales(Row, 4)) * CDec(flxSales(Row, 39)), 4)
     End Sub
 
     Private Sub InsertRowAboveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertRowAboveToolStripMenuItem.Click
@@ -933,28 +784,8 @@ Partial Public Class frmSales
     End Sub
 
     Private Sub mnuOptional_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptional.Click
-        ' Each line's optional fields (grid columns 22 to 33) in the dialog's columns 2 to 13.
-        Dim lstRows As New List(Of Integer)
-        Using frmOpt As New frmOptDocLines(frmOptDocLines.LoadType.Sales)
-            For iRow As Integer = 1 To flxSales.Rows.Count - 1
-                If Len(CStr(flxSales(iRow, 1))) > 0 Then
-                    lstRows.Add(iRow)
-                    Dim rowOpt As C1.Win.C1FlexGrid.Row = frmOpt.flxOptional.Rows.Add()
-                    rowOpt(0) = iRow
-                    rowOpt(1) = flxSales(iRow, 1)
-                    For i As Integer = 0 To 11
-                        rowOpt(2 + i) = flxSales(iRow, 22 + i)
-                    Next
-                End If
-            Next
-            frmOpt.flxOptional.AllowEditing = flxSales.AllowEditing
-            If frmOpt.ShowDialog(Me) <> DialogResult.OK Or Not flxSales.AllowEditing Then Exit Sub
-            For i As Integer = 0 To lstRows.Count - 1
-                For j As Integer = 0 To 11
-                    flxSales(lstRows(i), 22 + j) = CStr(frmOpt.flxOptional(i + 1, 2 + j))
-                Next
-            Next
-        End Using
+        ' Each line's optional fields: grid columns 22 to 33.
+        EditLineFields(Me, flxSales, 22)
     End Sub
 
     Private Sub tsbSalesOrderHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSalesOrderHistory.Click
@@ -970,40 +801,10 @@ Partial Public Class frmSales
     End Sub
 
     ''' <summary>
-    ''' Copies the lines ticked in the history of earlier documents (the customer's, to begin with)
-    ''' onto the end of this document: part, description, quantity, tax code and, where the item
-    ''' allows its price to change, the price.
+    ''' Copies the lines ticked in the history of earlier documents onto the end of this document.
     ''' </summary>
     Private Sub CopyFromHistory(ByVal ViewType As frmPurchasesCopySO.TranType)
-        If Len(txtCustNumber.Text) = 0 Then
-            MessageBox.Show("Please select a " & PL_NameCustomer & " first.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            Exit Sub
-        End If
-        Using frmCopy As New frmPurchasesCopySO(ViewType)
-            frmCopy.txtName.Text = txtCustNumber.Text
-            If frmCopy.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
-            For i As Integer = 1 To frmCopy.flxCopySO.Rows.Count - 1
-                If frmCopy.flxCopySO(i, 3) IsNot Nothing AndAlso CBool(frmCopy.flxCopySO(i, 3)) Then
-                    ' The blank last row takes the line, then a new blank row follows it.
-                    Dim intRow As Integer = flxSales.Rows.Count - 1
-                    If Len(CStr(flxSales(intRow, 1))) > 0 Then
-                        flxSales.Rows.Count += 1
-                        intRow += 1
-                    End If
-                    flxSales(intRow, 1) = CStr(frmCopy.flxCopySO(i, 4))
-                    FlxAfterEdit(1, intRow)
-                    If Len(CStr(flxSales(intRow, 1))) = 0 Then Continue For
-                    flxSales(intRow, 3) = CStr(frmCopy.flxCopySO(i, 12))
-                    flxSales(intRow, 4) = CDec(frmCopy.flxCopySO(i, 6))
-                    If CBool(flxSales(intRow, 13)) Then flxSales(intRow, 6) = CDec(frmCopy.flxCopySO(i, 7))
-                    If Not oTaxCodes.TaxNotSetup Then
-                        flxSales(intRow, 8) = CStr(frmCopy.flxCopySO(i, 8))
-                        FlxAfterEdit(8, intRow)
-                    End If
-                    FlxAfterEdit(4, intRow)
-                End If
-            Next
-        End Using
+        CopyHistoryLines(Me, ViewType, txtCustNumber.Text, flxSales, 6, oTaxCodes.TaxNotSetup, AddressOf FlxAfterEdit)
     End Sub
 
 #End Region
@@ -1011,7 +812,7 @@ Partial Public Class frmSales
 #Region "Documents"
 
     ''' <summary>
-    ''' The number of the next document of this type from tblLastIDs (the last used plus one):
+    ''' The number of the next document of this type from tblLastIDs (mSalesDocs.NextDocNumber):
     ''' its prefix and six digits, e.g. SO000042. Take = 1 also takes it, within the record's
     ''' transaction.
     ''' </summary>
@@ -1029,19 +830,7 @@ Partial Public Class frmSales
                 strColumn = "lngSONumber"
                 strPrefix = strAutoSO
         End Select
-        Dim lngNumber As Long
-        Try
-            If cn.State <> ConnectionState.Open Then cn.Open()
-            If Take > 0 Then Call New SqlCommand("UPDATE tblLastIDs SET " & strColumn & " = " & strColumn & " + 1", cn, tran).ExecuteNonQuery()
-            lngNumber = CLng(New SqlCommand("SELECT ISNULL(MAX(" & strColumn & "), 0) + " & If(Take > 0, "0", "1") & " FROM tblLastIDs", cn, tran).ExecuteScalar)
-        Finally
-            If tran Is Nothing Then
-                Try
-                    If cn.State <> ConnectionState.Closed Then cn.Close()
-                Catch
-                End Try
-            End If
-        End Try
+        Dim lngNumber As Long = NextDocNumber(strColumn, Take, tran)
         Select Case TransactionType
             Case SalesType.Quote
                 lngNextQuoteNumber = lngNumber
@@ -1081,12 +870,7 @@ Partial Public Class frmSales
                 txtAddInfo.Text = CStr(sqlReader(18))
                 nudExchange.Value = CDec(sqlReader(24))
                 cboTerms.SelectedIndex = cboTerms.FindStringExact(CStr(sqlReader(25)))
-                cboDepartment.SelectedIndex = 0
-                If Not sqlReader.IsDBNull(26) Then
-                    For x As Int32 = 1 To cboDepartment.Items.Count - 1
-                        If CInt(Mid(CStr(cboDepartment.Items(x)), 1, 4)) = CInt(sqlReader(26)) Then cboDepartment.SelectedIndex = x
-                    Next
-                End If
+                SelectDepartment(cboDepartment, If(sqlReader.IsDBNull(26), -1, CInt(sqlReader(26))))
                 Dim cboFields() As ComboBox = {cboField1, cboField2, cboField3, cboField4, cboField5, cboField6, cboField7, cboField8, cboField9, cboField10, cboField11, cboField12}
                 For i As Integer = 0 To 11
                     cboFields(i).Text = CStr(sqlReader(27 + i))
@@ -1165,7 +949,7 @@ Partial Public Class frmSales
             Try
                 For x As Int32 = 1 To flxSales.Rows.Count - 1
                     If flxSales(x, 11) Is Nothing Then
-                        Dim oTaxLine As Tax.clTaxLine = NewTaxLine(CStr(flxSales(x, 1)))
+                        Dim oTaxLine As Tax.clTaxLine = ItemTaxLine(oTaxCodes, oCustomerExemptions, CStr(flxSales(x, 1)))
                         oTaxLine.InputTaxCode = CStr(flxSales(x, 8))
                         oTaxLine.InputLineAmount = CDec(flxSales(x, 10))
                         If oTaxLine.Count = 1 And CDec(flxSales(x, 9)) <> 0 Then oTaxLine.DetailLine(0).EnterTaxAmount = CDec(flxSales(x, 9))
@@ -1210,33 +994,16 @@ Partial Public Class frmSales
     ''' </summary>
     Friend Function RecordDocument() As Boolean
         flxSales.FinishEditing()
-        If Len(txtCustNumber.Text) = 0 Then
-            MessageBox.Show("Please select a " & PL_NameCustomer & " for this document.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            Return False
-        End If
-        Dim lstRows As New List(Of Integer)
-        For iRow As Integer = 1 To flxSales.Rows.Count - 1
-            If Len(CStr(flxSales(iRow, 1))) > 0 Then lstRows.Add(iRow)
-        Next
-        If lstRows.Count = 0 Then
-            MessageBox.Show("There are no lines to " & LCase(PL_NameRecord) & " on this document.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            Return False
-        End If
+        Dim lstRows As List(Of Integer) = LinesToRecord(flxSales, Len(txtCustNumber.Text) > 0)
+        If lstRows Is Nothing Then Return False
         CalcTotals()
 
         Dim blnForeign As Boolean = nudExchange.Visible
         Dim decRate As Decimal = If(blnForeign, nudExchange.Value, 1D)
         Dim strDocNumber As String = txtDocNumber.Text
-        Dim trnDoc As SqlTransaction = Nothing
-        Try
-            If cn.State <> ConnectionState.Open Then cn.Open()
-            trnDoc = cn.BeginTransaction
+        InTransaction(Sub(trnDoc)
             If blnAdjusting Then
-                For Each strTable As String In New String() {"tblOrderDocDT", "tblOrderDoc"}
-                    Dim cmdDel As New SqlCommand("DELETE FROM " & strTable & " WHERE strOrdDocID = @SQDocNumber", cn, trnDoc)
-                    cmdDel.Parameters.AddWithValue("@SQDocNumber", strDocNumber)
-                    cmdDel.ExecuteNonQuery()
-                Next
+                DeleteDocument(trnDoc, strDocNumber, "tblOrderDocDT", "tblOrderDoc")
             Else
                 strDocNumber = GetNextDocNumber(1, trnDoc)
             End If
@@ -1296,13 +1063,7 @@ Partial Public Class frmSales
                 Dim decAmount As Decimal = CDec(flxSales(iRow, 10))
                 Dim decSub As Decimal = decAmount
                 Dim decTax As Decimal = CDec(flxSales(iRow, 9))
-                Dim objTax As Object = DBNull.Value
-                If Not oTaxCodes.TaxNotSetup And flxSales(iRow, 11) IsNot Nothing Then
-                    Dim oTaxLine As Tax.clTaxLine = CType(flxSales(iRow, 11), Tax.clTaxLine)
-                    decSub = oTaxLine.ReturnSubTotal
-                    decTax = oTaxLine.ReturnTotalTax
-                    objTax = Tax.TaxObjectSerialize(oTaxLine)
-                End If
+                Dim objTax As Object = LineTaxObject(flxSales(iRow, 11), oTaxCodes.TaxNotSetup, decSub, decTax)
                 Dim decPriceExc As Decimal = If(decQty = 0, 0D, Math.Round(decSub / decQty, 4))
                 Dim cmdLine As SqlCommand = NewLineCommand(trnDoc, strDocNumber, intLineNo, blnForeign, decRate, CStr(flxSales(iRow, 1)), CStr(flxSales(iRow, 2)), CStr(flxSales(iRow, 3)), decQty, CStr(flxSales(iRow, 5)), CInt(flxSales(iRow, 12)), _
                                                            decPriceExc, decSub, decTax, CDec(flxSales(iRow, 6)), decAmount, CStr(flxSales(iRow, 8)), objTax, False)
@@ -1320,20 +1081,7 @@ Partial Public Class frmSales
             If nudDiscountPerc.Value > 0 Then
                 NewLineCommand(trnDoc, strDocNumber, intLineNo + 1, blnForeign, decRate, "", "", "Discount", 1D, "", 0, nudDiscount.Value, nudDiscount.Value, nudDiscountVAT.Value, nudDiscount.Value, nudDiscount.Value, "", DBNull.Value, True).ExecuteNonQuery()
             End If
-
-            trnDoc.Commit()
-        Catch
-            Try
-                If trnDoc IsNot Nothing Then trnDoc.Rollback()
-            Catch
-            End Try
-            Throw
-        Finally
-            Try
-                If cn.State <> ConnectionState.Closed Then cn.Close()
-            Catch
-            End Try
-        End Try
+        End Sub)
         tslStatus.Text = strDocNumber & " " & LCase(PL_NameRecord) & "ed."
         LoadDocument(strDocNumber)
         Return True
@@ -1408,31 +1156,7 @@ Partial Public Class frmSales
     Private Sub mnuFileRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileRemove.Click
         ' Only a recorded document that has not been synchronized can be removed.
         If Not (blnPosted Or blnAdjusting) Or blnDocCleared Then Exit Sub
-        If MessageBox.Show("Are you sure you want to remove document " & txtDocNumber.Text & "?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then Exit Sub
-        Dim trnDoc As SqlTransaction = Nothing
-        Try
-            If cn.State <> ConnectionState.Open Then cn.Open()
-            trnDoc = cn.BeginTransaction
-            For Each strTable As String In New String() {"tblOrderDocDT", "tblOrderDoc"}
-                Dim cmdDel As New SqlCommand("DELETE FROM " & strTable & " WHERE strOrdDocID = @SQDocNumber", cn, trnDoc)
-                cmdDel.Parameters.AddWithValue("@SQDocNumber", txtDocNumber.Text)
-                cmdDel.ExecuteNonQuery()
-            Next
-            trnDoc.Commit()
-        Catch ex As Exception
-            Try
-                If trnDoc IsNot Nothing Then trnDoc.Rollback()
-            Catch
-            End Try
-            ErrorDialog.Show(ex, Me)
-            Exit Sub
-        Finally
-            Try
-                If cn.State <> ConnectionState.Closed Then cn.Close()
-            Catch
-            End Try
-        End Try
-        ClearForm(True)
+        If RemoveDocument(Me, txtDocNumber.Text, "tblOrderDocDT", "tblOrderDoc") Then ClearForm(True)
     End Sub
 
     Private Sub mnuFileConvert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileConvert.Click
@@ -1471,36 +1195,19 @@ Partial Public Class frmSales
         If blnPosted = False Then
             Exit Sub
         End If
-        Dim strDocNumber As String
-        Try
-            If cn.State <> ConnectionState.Open Then
-                cn.Open()
-            End If
-            Dim strType As String
-            Select Case TransactionType
-                Case SalesType.Quote
-                    strType = "intDocType = 2"
-                Case SalesType.CreditRequest
-                    strType = "strOrdDocID LIKE 'CR%' AND intDocType = 1"
-                Case Else
-                    strType = "strOrdDocID NOT LIKE 'CR%' AND intDocType = 1"
-            End Select
-            Dim cmd As New SqlCommand("SELECT " & strAggregate & "(strOrdDocID) FROM tblOrderDoc WHERE strOrdDocID " & strCompare & " @SQDocNumber AND " & strType & " and bitCleared = 0", cn)
-            cmd.Parameters.AddWithValue("@SQDocNumber", txtDocNumber.Text)
-            ' No further document gives NULL, which fails the conversion before the form is cleared.
-            strDocNumber = cmd.ExecuteScalar
-            ClearForm(True)
-            LoadDocument(strDocNumber)
-        Catch
-            MessageBox.Show("No further documents found.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        Finally
-            Try
-                If cn.State <> ConnectionState.Closed Then
-                    cn.Close()
-                End If
-            Catch
-            End Try
-        End Try
+        Dim strType As String
+        Select Case TransactionType
+            Case SalesType.Quote
+                strType = "intDocType = 2"
+            Case SalesType.CreditRequest
+                strType = "strOrdDocID LIKE 'CR%' AND intDocType = 1"
+            Case Else
+                strType = "strOrdDocID NOT LIKE 'CR%' AND intDocType = 1"
+        End Select
+        OpenNeighbourDoc("tblOrderDoc", " AND " & strType & " and bitCleared = 0", strAggregate, strCompare, txtDocNumber.Text, Sub(strDocNumber)
+                                                                                                                               ClearForm(True)
+                                                                                                                               LoadDocument(strDocNumber)
+                                                                                                                           End Sub)
     End Sub
 
     Private Sub btnOptional_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOptional.Click
@@ -1508,12 +1215,7 @@ Partial Public Class frmSales
     End Sub
 
     Private Sub txtNoCopies_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNoCopies.Leave
-        ' A whole number of at least one copy.
-        If Not IsNumeric(txtNoCopies.Text) OrElse CInt(Val(txtNoCopies.Text)) < 1 Then
-            txtNoCopies.Text = "1"
-        Else
-            txtNoCopies.Text = CStr(CInt(Int(Val(txtNoCopies.Text))))
-        End If
+        txtNoCopies.Text = CopiesText(txtNoCopies.Text)
     End Sub
 
     Private Sub btnHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHome.Click
@@ -1521,11 +1223,7 @@ Partial Public Class frmSales
     End Sub
 
     Private Sub mnuNavHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNavHome.Click
-        ' BringToFront does not restore a minimized window, so the window is restored first.
-        If modVars.MainForm.WindowState = FormWindowState.Minimized Then
-            modVars.MainForm.WindowState = FormWindowState.Normal
-        End If
-        modVars.MainForm.BringToFront()
+        ShowHome()
     End Sub
 
     Private Sub mnuFileClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileClose.Click
