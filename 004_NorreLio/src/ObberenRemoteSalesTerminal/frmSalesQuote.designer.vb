@@ -1,4 +1,4 @@
-Namespace ObberenRemoteSalesTerminal
+Namespace PalladiumRemoteSalesTerminal
 Partial Class frmSalesQuote
     Inherits System.Windows.Forms.Form
 

@@ -24,6 +24,7 @@ Partial Class frmMain
         Me.mnuFile = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSalesNewOrder = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSalesNewQuote = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSalesNewFreehandQuote = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSalesNewCreditRequest = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSalesSep1 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuFileSettings = New System.Windows.Forms.ToolStripMenuItem()
@@ -79,7 +80,7 @@ Partial Class frmMain
         '
         'mnuSales
         '
-        Me.mnuSales.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSalesNewOrder, Me.mnuSalesNewQuote, Me.mnuSalesNewCreditRequest, Me.mnuSalesSep1, Me.mnuSalesCustomers})
+        Me.mnuSales.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSalesNewOrder, Me.mnuSalesNewQuote, Me.mnuSalesNewFreehandQuote, Me.mnuSalesNewCreditRequest, Me.mnuSalesSep1, Me.mnuSalesCustomers})
         Me.mnuSales.Name = "mnuSales"
         Me.mnuSales.Text = "&Sales"
         '
@@ -98,6 +99,11 @@ Partial Class frmMain
         '
         Me.mnuSalesNewQuote.Name = "mnuSalesNewQuote"
         Me.mnuSalesNewQuote.Text = "New Sales &Quote"
+        '
+        'mnuSalesNewFreehandQuote
+        '
+        Me.mnuSalesNewFreehandQuote.Name = "mnuSalesNewFreehandQuote"
+        Me.mnuSalesNewFreehandQuote.Text = "New &Freehand Quote"
         '
         'mnuSalesNewCreditRequest
         '
@@ -178,6 +184,7 @@ Partial Class frmMain
     Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSalesNewOrder As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSalesNewQuote As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSalesNewFreehandQuote As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSalesNewCreditRequest As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSalesSep1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuFileSettings As System.Windows.Forms.ToolStripMenuItem

@@ -44,6 +44,7 @@ Public Class frmMain
         For Each frmOpen As Form In Application.OpenForms
             If TypeOf frmOpen Is frmCustomers Then CType(frmOpen, frmCustomers).RefreshForm()
             If TypeOf frmOpen Is frmSales Then CType(frmOpen, frmSales).RetrieveCustomerSettings(True)
+            If TypeOf frmOpen Is frmSalesQuote Then CType(frmOpen, frmSalesQuote).RetrieveCustomerSettings(True)
         Next
     End Sub
 
@@ -74,6 +75,10 @@ Public Class frmMain
         OpenSales(frmSales.SalesType.Quote)
     End Sub
 
+    Private Sub mnuSalesNewFreehandQuote_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSalesNewFreehandQuote.Click
+        OpenFreehandQuote()
+    End Sub
+
     Private Sub mnuSalesNewCreditRequest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSalesNewCreditRequest.Click
         OpenSales(frmSales.SalesType.CreditRequest)
     End Sub
@@ -83,6 +88,15 @@ Public Class frmMain
     ''' </summary>
     Friend Function OpenSales(ByVal DocType As frmSales.SalesType) As frmSales
         Dim frmDoc As New frmSales(DocType)
+        frmDoc.Show()
+        Return frmDoc
+    End Function
+
+    ''' <summary>
+    ''' A new freehand quote in its own window.
+    ''' </summary>
+    Friend Function OpenFreehandQuote() As frmSalesQuote
+        Dim frmDoc As New frmSalesQuote
         frmDoc.Show()
         Return frmDoc
     End Function
