@@ -534,91 +534,11 @@ Partial Public Class frmSales
     End Sub
 
     Private Sub RetrieveCustomerLocations()
-
-        cboDelLocations.Items.Clear()
-        cboDelLocations.Items.Add("<< Default >>")
-        ' The default entry stays even when there is no customer number.
-        If Len(txtCustNumber.Text) = 0 Then Exit Sub
-
-        Try
-            If cn.State <> ConnectionState.Open Then cn.Open()
-            Dim cmdCustLoc As New SqlCommand("SELECT strLocName FROM tblCustomerLoc WHERE strCustName = @SQCustID ORDER BY strLocName", cn)
-            cmdCustLoc.Parameters.AddWithValue("@SQCustID", txtCustNumber.Text)
-            Using drCustLoc As SqlDataReader = cmdCustLoc.ExecuteReader
-                While drCustLoc.Read
-                    cboDelLocations.Items.Add(CStr(drCustLoc(0)))
-                End While
-                drCustLoc.Close()
-            End Using
-
-        Catch ex As Exception
-            cboDelLocations.Items.Clear()
-            Exit Sub
-        Finally
-            Try : If cn.State <> ConnectionState.Closed Then cn.Close()
-            Catch
-            End Try
-        End Try
-
+        LoadDeliveryLocations(cboDelLocations, txtCustNumber.Text)
     End Sub
 
     Private Sub cboDelLocations_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboDelLocations.SelectedIndexChanged
-        ' The index is -1 after the item list is cleared.
-        If cboDelLocations.SelectedIndex = -1 Then Exit Sub
-        ' While blnDontCalcTotals is set, selection changes leave txtShipTo unchanged.
-        If blnDontCalcTotals = True Then Exit Sub
-        Try
-            If cn.State <> ConnectionState.Open Then cn.Open()
-            Dim strAddy As String = ""
-
-            ' Index 0 means the default entry, so the billing address from tblCustomers is used.
-            If cboDelLocations.SelectedIndex = 0 Then
-                Dim cmC As New SqlCommand("SELECT strCustDesc, strStreet1, strStreet2, strCity, strProvince, strPostal, strCountry FROM tblCustomers WHERE strCustName = @SQCustID", cn)
-                cmC.Parameters.AddWithValue("@SQCustID", txtCustNumber.Text)
-                Using drC As SqlDataReader = cmC.ExecuteReader
-                    While drC.Read
-                        If Len(CStr(drC(0))) > 0 Then strAddy = CStr(drC(0)) & vbCrLf
-                        If Len(CStr(drC(1))) > 0 Then strAddy = strAddy & CStr(drC(1)) & vbCrLf
-                        If Len(CStr(drC(2))) > 0 Then strAddy = strAddy & CStr(drC(2)) & vbCrLf
-                        If Len(CStr(drC(3))) > 0 Then strAddy = strAddy & CStr(drC(3)) & "  "
-                        If Len(CStr(drC(4))) > 0 Then strAddy = strAddy & CStr(drC(4)) & "  "
-                        If Len(CStr(drC(5))) > 0 Then strAddy = strAddy & CStr(drC(5))
-                        If Len(CStr(drC(6))) > 0 Then strAddy = strAddy & vbCrLf & CStr(drC(6))
-                    End While
-                    drC.Close()
-                End Using
-
-            Else
-                Dim cmdCustLoc As New SqlCommand("SELECT strLocName, strStreet1, strStreet2, strCity, strProvince, strPostal, strCountry FROM tblCustomerLoc WHERE strCustName = @SQCustID AND strLocName = @SQLocName", cn)
-                cmdCustLoc.Parameters.AddWithValue("@SQCustID", txtCustNumber.Text)
-                cmdCustLoc.Parameters.AddWithValue("@SQLocName", cboDelLocations.Text)
-                Using drCustLoc As SqlDataReader = cmdCustLoc.ExecuteReader
-                    While drCustLoc.Read
-                        ' The location name, not the customer description, heads the ship-to text.
-                        If Len(CStr(drCustLoc(0))) > 0 Then strAddy = CStr(drCustLoc(0)) & vbCrLf
-                        If Len(CStr(drCustLoc(1))) > 0 Then strAddy = strAddy & CStr(drCustLoc(1)) & vbCrLf
-                        If Len(CStr(drCustLoc(2))) > 0 Then strAddy = strAddy & CStr(drCustLoc(2)) & vbCrLf
-                        If Len(CStr(drCustLoc(3))) > 0 Then strAddy = strAddy & CStr(drCustLoc(3)) & "  "
-                        If Len(CStr(drCustLoc(4))) > 0 Then strAddy = strAddy & CStr(drCustLoc(4)) & "  "
-                        If Len(CStr(drCustLoc(5))) > 0 Then strAddy = strAddy & CStr(drCustLoc(5))
-                        If Len(CStr(drCustLoc(6))) > 0 Then strAddy = strAddy & vbCrLf & CStr(drCustLoc(6))
-                    End While
-                    drCustLoc.Close()
-                End Using
-
-            End If
-
-            txtShipTo.Text = strAddy
-
-        Catch ex As Exception
-            ErrorDialog.Show(ex, Me)
-            Exit Sub
-        Finally
-            Try : If cn.State <> ConnectionState.Closed Then cn.Close()
-            Catch
-            End Try
-        End Try
-
+        ShowDeliveryAddress(Me, cboDelLocations, txtCustNumber.Text, txtShipTo, blnDontCalcTotals)
     End Sub
 
     Private Sub cmdCustLookup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCustLookup.Click

@@ -219,6 +219,106 @@ Module mSalesDocs
     End Function
 
     ''' <summary>
+    ''' Lists the customer's delivery locations after "&lt;&lt; Default &gt;&gt;" (none listed when they
+    ''' cannot be read).
+    ''' </summary>
+    Friend Sub LoadDeliveryLocations(ByVal cboDelLocations As ComboBox, ByVal CustNumber As String)
+
+        cboDelLocations.Items.Clear()
+        cboDelLocations.Items.Add("<< Default >>")
+        ' The default entry stays even when there is no customer number.
+        If Len(CustNumber) = 0 Then Exit Sub
+
+        Try
+            If cn.State <> ConnectionState.Open Then cn.Open()
+            Dim cmdCustLoc As New SqlCommand("SELECT strLocName FROM tblCustomerLoc WHERE strCustName = @SQCustID ORDER BY strLocName", cn)
+            cmdCustLoc.Parameters.AddWithValue("@SQCustID", CustNumber)
+            Using drCustLoc As SqlDataReader = cmdCustLoc.ExecuteReader
+                While drCustLoc.Read
+                    cboDelLocations.Items.Add(CStr(drCustLoc(0)))
+                End While
+                drCustLoc.Close()
+            End Using
+
+        Catch ex As Exception
+            cboDelLocations.Items.Clear()
+            Exit Sub
+        Finally
+            Try : If cn.State <> ConnectionState.Closed Then cn.Close()
+            Catch
+            End Try
+        End Try
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Shows the ship-to address of the location chosen in the list: the customer's own address for
+    ''' the default entry, else the location's. Suppress (blnDontCalcTotals) leaves it unchanged.
+    ''' </summary>
+    Friend Sub ShowDeliveryAddress(ByVal owner As Form, ByVal cboDelLocations As ComboBox, ByVal CustNumber As String, ByVal txtShipTo As TextBox, ByVal blnDontCalcTotals As Boolean)
+        ' The index is -1 after the item list is cleared.
+        If cboDelLocations.SelectedIndex = -1 Then Exit Sub
+        ' While blnDontCalcTotals is set, selection changes leave txtShipTo unchanged.
+        If blnDontCalcTotals = True Then Exit Sub
+        Try
+            If cn.State <> ConnectionState.Open Then cn.Open()
+            Dim strAddy As String = ""
+
+
+            ' Index 0 means the default entry, so the billing address from tblCustomers is used.
+            If cboDelLocations.SelectedIndex = 0 Then
+                Dim cmC As New SqlCommand("SELECT strCustDesc, strStreet1, strStreet2, strCity, strProvince, strPostal, strCountry FROM tblCustomers WHERE strCustName = @SQCustID", cn)
+                cmC.Parameters.AddWithValue("@SQCustID", CustNumber)
+                Using drC As SqlDataReader = cmC.ExecuteReader
+                    While drC.Read
+                        If Len(CStr(drC(0))) > 0 Then strAddy = CStr(drC(0)) & vbCrLf
+                        If Len(CStr(drC(1))) > 0 Then strAddy = strAddy & CStr(drC(1)) & vbCrLf
+                        If Len(CStr(drC(2))) > 0 Then strAddy = strAddy & CStr(drC(2)) & vbCrLf
+                        If Len(CStr(drC(3))) > 0 Then strAddy = strAddy & CStr(drC(3)) & "  "
+                        If Len(CStr(drC(4))) > 0 Then strAddy = strAddy & CStr(drC(4)) & "  "
+                        If Len(CStr(drC(5))) > 0 Then strAddy = strAddy & CStr(drC(5))
+                        If Len(CStr(drC(6))) > 0 Then strAddy = strAddy & vbCrLf & CStr(drC(6))
+                    End While
+                    drC.Close()
+                End Using
+
+            Else
+                Dim cmdCustLoc As New SqlCommand("SELECT strLocName, strStreet1, strStreet2, strCity, strProvince, strPostal, strCountry FROM tblCustomerLoc WHERE strCustName = @SQCustID AND strLocName = @SQLocName", cn)
+                cmdCustLoc.Parameters.AddWithValue("@SQCustID", CustNumber)
+                cmdCustLoc.Parameters.AddWithValue("@SQLocName", cboDelLocations.Text)
+                Using drCustLoc As SqlDataReader = cmdCustLoc.ExecuteReader
+                    While drCustLoc.Read
+                        ' The location name, not the customer description, heads the ship-to text.
+                        If Len(CStr(drCustLoc(0))) > 0 Then strAddy = CStr(drCustLoc(0)) & vbCrLf
+                        If Len(CStr(drCustLoc(1))) > 0 Then strAddy = strAddy & CStr(drCustLoc(1)) & vbCrLf
+                        If Len(CStr(drCustLoc(2))) > 0 Then strAddy = strAddy & CStr(drCustLoc(2)) & vbCrLf
+                        If Len(CStr(drCustLoc(3))) > 0 Then strAddy = strAddy & CStr(drCustLoc(3)) & "  "
+                        If Len(CStr(drCustLoc(4))) > 0 Then strAddy = strAddy & CStr(drCustLoc(4)) & "  "
+                        If Len(CStr(drCustLoc(5))) > 0 Then strAddy = strAddy & CStr(drCustLoc(5))
+                        If Len(CStr(drCustLoc(6))) > 0 Then strAddy = strAddy & vbCrLf & CStr(drCustLoc(6))
+                    End While
+                    drCustLoc.Close()
+                End Using
+
+            End If
+
+            txtShipTo.Text = strAddy
+
+
+        Catch ex As Exception
+            ' Unlike SetCustomer, an error here is reported and the existing ship-to text is kept.
+            ErrorDialog.Show(ex, owner)
+            Exit Sub
+        Finally
+            Try : If cn.State <> ConnectionState.Closed Then cn.Close()
+            Catch
+            End Try
+        End Try
+
+    End Sub
+
+    ''' <summary>
     ''' The tax definitions the rows of a query (strTaxName first, @SQKey the customer or part) are
     ''' exempt from; cn is open.
     ''' </summary>
