@@ -651,6 +651,11 @@ Namespace C1.Win.C1FlexGrid
             Return MyBase.IsInputKey(keyData)
         End Function
 
+        ' A typed character starts the editor; it is not a mnemonic of the form's menus.
+        Protected Overrides Function IsInputChar(ByVal charCode As Char) As Boolean
+            Return True
+        End Function
+
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
             MyBase.OnKeyDown(e)
             If e.Handled OrElse mRow < 0 OrElse mCol < 0 Then Return
