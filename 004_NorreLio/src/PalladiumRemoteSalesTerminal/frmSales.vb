@@ -1158,28 +1158,16 @@ Partial Public Class frmSales
 
 #Region "Printing"
 
-    Private Sub mnuFilePrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFilePrint.Click
+    Private Sub mnuFilePrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFilePrint.Click, bmnuPrint.Click
         OutputDocument(PrintAction.Print)
     End Sub
 
-    Private Sub mnuFilePreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFilePreview.Click
+    Private Sub mnuFilePreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFilePreview.Click, bmnuPreview.Click
         OutputDocument(PrintAction.Preview)
     End Sub
 
-    Private Sub mnuFileEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileEmail.Click
+    Private Sub mnuFileEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileEmail.Click, bmnuEmail.Click
         OutputDocument(PrintAction.Email)
-    End Sub
-
-    Private Sub bmnuPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bmnuPrint.Click
-        mnuFilePrint.PerformClick()
-    End Sub
-
-    Private Sub bmnuPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bmnuPreview.Click
-        mnuFilePreview.PerformClick()
-    End Sub
-
-    Private Sub bmnuEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bmnuEmail.Click
-        mnuFileEmail.PerformClick()
     End Sub
 
     ''' <summary>
@@ -1198,9 +1186,7 @@ Partial Public Class frmSales
                 Case Else
                     strKind = "SO"
             End Select
-            Dim ds As dsSales = uFillData()
-            Dim strEmailTo As String = If(ds.tblCustomers.Count > 0, ds.tblCustomers(0).strEmailInv, "")
-            PrintSalesDocument(Action, strKind, ds, Me.Text & " " & txtDocNumber.Text, CInt(Val(txtNoCopies.Text)), strEmailTo, "tblOrderDoc", txtDocNumber.Text)
+            PrintSalesDocument(Action, strKind, uFillData(), Me.Text & " " & txtDocNumber.Text, CInt(Val(txtNoCopies.Text)), txtCustNumber.Text, "tblOrderDoc", txtDocNumber.Text)
         Catch ex As Exception
             ErrorDialog.Show(ex, Me)
         End Try

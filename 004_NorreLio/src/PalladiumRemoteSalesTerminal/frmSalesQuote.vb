@@ -251,6 +251,10 @@ Partial Public Class frmSalesQuote
         mnuEditAdjust.Enabled = btnAdjust.Enabled
         mnuFileRemove.Enabled = blnPosted Or blnAdjusting
         tsbHistory.Enabled = blnEdit
+        ' Only a recorded quote prints: the report reads it from the database (uFillData).
+        For Each mnuPrint As ToolStripItem In New ToolStripItem() {bmnuPrintMain, mnuFilePrint, mnuFilePreview, mnuFileEmail}
+            mnuPrint.Enabled = blnPosted
+        Next
     End Sub
 
     Private Sub ShowExchange(ByVal blnForeign As Boolean)
@@ -995,6 +999,41 @@ Partial Public Class frmSalesQuote
 
     Private Sub mnuFileClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileClose.Click
         Me.Close()
+    End Sub
+
+#End Region
+
+#Region "Printing"
+
+    Private Sub mnuFilePrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFilePrint.Click, bmnuPrint.Click
+        OutputDocument(PrintAction.Print)
+    End Sub
+
+    Private Sub mnuFilePreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFilePreview.Click, bmnuPreview.Click
+        OutputDocument(PrintAction.Preview)
+    End Sub
+
+    Private Sub mnuFileEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileEmail.Click, bmnuEmail.Click
+        OutputDocument(PrintAction.Email)
+    End Sub
+
+    ''' <summary>
+    ''' The recorded quote (dsQuoteSystem) through the forms set's freehand quote template, in
+    ''' txtNoCopies copies when printed, e-mailed to the invoice address of a customer picked.
+    ''' </summary>
+    Private Sub OutputDocument(ByVal Action As PrintAction)
+        If Not blnPosted Then Exit Sub
+        Try
+            PrintSalesDocument(Action, "QS", uFillData(txtDocNumber.Text), Me.Text & " " & txtDocNumber.Text, CInt(Val(txtNoCopies.Text)), txtCustNumber.Text, "tblOrderDocQ", txtDocNumber.Text)
+        Catch ex As Exception
+            ErrorDialog.Show(ex, Me)
+        End Try
+    End Sub
+
+    Private Sub mnuFileFormsSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileFormsSetup.Click
+        Using frmForms As New frmFormsSetup
+            frmForms.ShowDialog(Me)
+        End Using
     End Sub
 
 #End Region

@@ -18,11 +18,12 @@ Module mSalesPrinting
 
     ''' <summary>
     ''' Kind is the forms set's document kind: SO, QU, CR or QS. Title names the document ("Sales
-    ''' Order SO000003") in the viewer's caption and the e-mail. Printing and e-mailing set the
-    ''' document's bitPrinted or bitEmailed in DocTable.
+    ''' Order SO000003") in the viewer's caption and the e-mail, which goes to the customer's invoice
+    ''' address (none for a customer typed in). Printing and e-mailing set the document's bitPrinted
+    ''' or bitEmailed in DocTable.
     ''' </summary>
     Friend Sub PrintSalesDocument(ByVal Action As PrintAction, ByVal Kind As String, ByVal Data As DataSet, ByVal Title As String, ByVal Copies As Integer, _
-                                  ByVal EmailTo As String, ByVal DocTable As String, ByVal DocNumber As String)
+                                  ByVal CustName As String, ByVal DocTable As String, ByVal DocNumber As String)
         Dim oForms As New clFormsSets
         Dim strTemplate As String
         Dim strPrinter As String
@@ -44,25 +45,27 @@ Module mSalesPrinting
         Dim rpt As New ReportDocument
         rpt.Load(strTemplate)
         rpt.SetDataSource(Data)
-        Select Case Action
-            Case PrintAction.Preview
-                ' The viewer keeps the report while it is open.
-                Dim frmView As New frmCrystalViewer
-                frmView.Text = Title
-                frmView.cvrReportView.ReportSource = rpt
-                frmView.Show()
-                Exit Sub
-            Case PrintAction.Print
-                ' An empty printer name prints to the default printer.
-                rpt.PrintOptions.PrinterName = strPrinter
-                rpt.PrintToPrinter(Copies, True, 0, 0)
-            Case PrintAction.Email
-                clExportReports.ExportToPDF(PL_CurrentCompanyName & " - " & Title, rpt, True, EmailTo, oForms.ReceivablesEmail)
-        End Select
-        rpt.Close()
+        If Action = PrintAction.Preview Then
+            ' The viewer keeps the report while it is open.
+            Dim frmView As New frmCrystalViewer
+            frmView.Text = Title
+            frmView.cvrReportView.ReportSource = rpt
+            frmView.Show()
+            Exit Sub
+        End If
 
         Try
             If cn.State <> ConnectionState.Open Then cn.Open()
+            If Action = PrintAction.Email Then
+                Dim cmdEmail As New SqlCommand("SELECT strEmailInv FROM tblCustomers WHERE strCustName = @SQCustName", cn)
+                cmdEmail.Parameters.AddWithValue("@SQCustName", CustName)
+                clExportReports.ExportToPDF(PL_CurrentCompanyName & " - " & Title, rpt, True, CStr(If(cmdEmail.ExecuteScalar, "")), oForms.ReceivablesEmail)
+            Else
+                ' An empty printer name prints to the default printer.
+                rpt.PrintOptions.PrinterName = strPrinter
+                rpt.PrintToPrinter(Copies, True, 0, 0)
+            End If
+            rpt.Close()
             Dim cmdMark As New SqlCommand("UPDATE " & DocTable & " SET " & If(Action = PrintAction.Print, "bitPrinted", "bitEmailed") & " = 1 WHERE strOrdDocID = @SQDocNumber", cn)
             cmdMark.Parameters.AddWithValue("@SQDocNumber", DocNumber)
             cmdMark.ExecuteNonQuery()
