@@ -2,16 +2,9 @@ Imports NorreLio.Obberen.Common.Settings
 Imports Xunit
 
 ''' <summary>
-''' The licence rules of clProdSet and the settings file of clGlobalSet, as the start uses them.
+''' The settings file of clGlobalSet, as the start and the update check use it.
 ''' </summary>
 Public Class SettingsTests
-
-    <Fact>
-    Public Sub NoLicenceStoredIsNotValid()
-        Dim oProd As New clProdSet(clProdSet.PalladiumApplication.RST2014)
-        Assert.False(oProd.CheckActivationValid("DISK-0001"))
-        Assert.Equal("Evaluation Version", PL_RegisteredCompanyName)
-    End Sub
 
     <Fact>
     Public Sub GlobalSettingsAreSavedAndReadBack()

@@ -12,7 +12,9 @@ Public Class StartTests
     <Fact>
     Public Sub DemoChoiceGoesOnUnlicensed()
         Assert.True(mStartup.ActOnLicenceChoice(DialogResult.Abort, "DISK-0001").Value)
+        ' No licence is stored: not valid, an evaluation version.
         Assert.False(New clProdSet(clProdSet.PalladiumApplication.RST2014).CheckActivationValid("DISK-0001"))
+        Assert.Equal("Evaluation Version", PL_RegisteredCompanyName)
         Assert.False(mStartup.ActOnLicenceChoice(DialogResult.Cancel, "DISK-0001").Value)
     End Sub
 
