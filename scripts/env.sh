@@ -1,7 +1,7 @@
 # Shared by test.sh and start.sh: what the program needs on this machine.
 export MONO_IOMAP=all
 export DISPLAY="${DISPLAY:-:99}"
-XUNIT_CONSOLE="$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+XUNIT_CONSOLE="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 PIDS=()
 
 need_packages() {
