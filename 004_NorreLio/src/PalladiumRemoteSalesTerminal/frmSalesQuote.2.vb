@@ -97,11 +97,11 @@ Partial Public Class frmSalesQuote
 
         Call CalcTotals()
 
-        ' Row 0 is the header. CStr of an empty cell gives "", so any row missing column 1, 4 or 2
+        ' Row 0 is the header. CStr of an empty cell gives "", so any row missing column 1, 4 or 3 (the description)
         ' stops here. Column 10 is checked only when tax is set up.
         For i As Integer = 1 To flxSales.Rows.Count - 1
             If (Len(CStr(flxSales(i, 1))) = 0) Or (Len(CStr(flxSales(i, 4))) = 0) Then Exit Sub
-            If Len(CStr(flxSales(i, 2))) = 0 Then Exit Sub
+            If Len(CStr(flxSales(i, 3))) = 0 Then Exit Sub
             If (Len(CStr(flxSales(i, 10))) = 0) And (oTaxCodes.TaxNotSetup = False) Then Exit Sub
 
         Next
