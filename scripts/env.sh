@@ -1,6 +1,5 @@
 # Shared by test.sh and start.sh: what the program needs on this machine.
 export MONO_IOMAP=all
-export DISPLAY="${DISPLAY:-:99}"
 XUNIT_CONSOLE="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 PIDS=()
 
@@ -11,12 +10,16 @@ need_packages() {
     fi
 }
 
+# A fresh Xvfb on a display number it finds free itself (a stale socket or lock of an ended
+# server in /tmp does not stop it), and DISPLAY pointed at it.
 start_xvfb() {
-    if ! xdpyinfo -display "$DISPLAY" >/dev/null 2>&1 && [ ! -e "/tmp/.X11-unix/X${DISPLAY#:}" ]; then
-        Xvfb "$DISPLAY" -screen 0 1280x1024x24 >/dev/null 2>&1 &
-        PIDS+=($!)
-        sleep 1
-    fi
+    local f
+    f=$(mktemp)
+    Xvfb -displayfd 1 -screen 0 1280x1024x24 >"$f" 2>/dev/null &
+    PIDS+=($!)
+    for _ in $(seq 50); do [ -s "$f" ] && break; sleep 0.2; done
+    export DISPLAY=":$(head -1 "$f")"
+    rm -f "$f"
 }
 
 # start_stub PORT PROGRAM ARGS...: a stand-in under Mono, unless something listens on PORT already.

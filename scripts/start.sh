@@ -11,10 +11,10 @@ need_packages
 
 dotnet build NorreLio.slnx -nologo -v q
 trap stop_all EXIT
-start_xvfb
+[ -n "${DISPLAY:-}" ] || start_xvfb
 start_licence 8642
 # The login the server dialog offers as the bundled one ("sa" with the bundled password).
 start_sqlserver 1433 "$HOME/.norrelio/sqldata" sa '<DEFAULT_SA_PASSWORD>'
 
 cd 004_NorreLio/src/bin/Debug/net48
-env | grep -i "display\|mono\|home" ; mono NorreLio.exe
+mono NorreLio.exe
