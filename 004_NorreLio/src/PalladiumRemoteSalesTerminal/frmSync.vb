@@ -187,7 +187,7 @@ Partial Public Class frmSync
         For Each strTable As String In strTables
             Dim cmDel As New SqlCommand("DELETE FROM " & strTable & If(blnKeepUnsynced, " WHERE strCustName" & strUnsyncedCustomers, ""), cn, trnLocal)
             cmDel.ExecuteNonQuery()
-            CopyRows(strTable, New SqlCommand("", cnRemote, trnRemote), "", New SqlCommand("", cn, trnLocal), If(blnKeepUnsynced, " WHERE @SQstrCustName" & strUnsyncedCustomers, ""))
+            CopyRows(strTable, TableColumns(strTable), New SqlCommand("", cnRemote, trnRemote), "", New SqlCommand("", cn, trnLocal), If(blnKeepUnsynced, " WHERE @SQstrCustName" & strUnsyncedCustomers, ""))
         Next
     End Sub
 
@@ -196,30 +196,37 @@ Partial Public Class frmSync
     ''' place of the company's rows under the same keys.
     ''' </summary>
     Private Sub PushTables(ByVal strKeyColumn As String, ByVal lstKeys As List(Of String), ByVal ParamArray strTables() As String)
-        For Each strKey As String In lstKeys
-            For Each strTable As String In strTables
+        For Each strTable As String In strTables
+            Dim lstColumns As List(Of String) = TableColumns(strTable)
+            For Each strKey As String In lstKeys
                 Dim cmDel As New SqlCommand("DELETE FROM " & strTable & " WHERE " & strKeyColumn & " = @SQKey", cnRemote, trnRemote)
                 cmDel.Parameters.AddWithValue("@SQKey", strKey)
                 cmDel.ExecuteNonQuery()
                 Dim cmFrom As New SqlCommand("", cn, trnLocal)
                 cmFrom.Parameters.AddWithValue("@SQKey", strKey)
-                CopyRows(strTable, cmFrom, " WHERE " & strKeyColumn & " = @SQKey", New SqlCommand("", cnRemote, trnRemote), "")
+                CopyRows(strTable, lstColumns, cmFrom, " WHERE " & strKeyColumn & " = @SQKey", New SqlCommand("", cnRemote, trnRemote), "")
             Next
         Next
     End Sub
 
     ''' <summary>
-    ''' Copies the rows that strWhere picks from cmFrom's side to cmTo's, column by column as the
-    ''' terminal's table has them; strSkip leaves out the rows it names (a condition on @SQcolumn).
+    ''' The columns of the terminal's table, which both sides copy.
     ''' </summary>
-    Private Sub CopyRows(ByVal strTable As String, ByVal cmFrom As SqlCommand, ByVal strWhere As String, ByVal cmTo As SqlCommand, ByVal strSkip As String)
+    Private Function TableColumns(ByVal strTable As String) As List(Of String)
         Dim lstColumns As New List(Of String)
         Using dr As SqlDataReader = New SqlCommand("SELECT * FROM " & strTable & " WHERE 1 = 0", cn, trnLocal).ExecuteReader
             For i As Integer = 0 To dr.FieldCount - 1
                 lstColumns.Add(dr.GetName(i))
             Next
         End Using
+        Return lstColumns
+    End Function
 
+    ''' <summary>
+    ''' Copies the rows that strWhere picks from cmFrom's side to cmTo's, in lstColumns;
+    ''' strSkip leaves out the rows it names (a condition on @SQcolumn).
+    ''' </summary>
+    Private Sub CopyRows(ByVal strTable As String, ByVal lstColumns As List(Of String), ByVal cmFrom As SqlCommand, ByVal strWhere As String, ByVal cmTo As SqlCommand, ByVal strSkip As String)
         cmFrom.CommandText = "SELECT " & String.Join(", ", lstColumns) & " FROM " & strTable & strWhere
         cmTo.CommandText = "INSERT INTO " & strTable & " (" & String.Join(", ", lstColumns) & ") SELECT @SQ" & String.Join(", @SQ", lstColumns) & strSkip
         Using dr As SqlDataReader = cmFrom.ExecuteReader
