@@ -42,8 +42,6 @@ Public Class QuoteTests
     ''' inventory line (two at 12.50, cost 10), recorded.
     ''' </summary>
     Private Shared Function RecordedQuote() As frmSalesQuote
-        ' The sample is made afresh: no pooled connection may keep the one it replaces.
-        SqlConnection.ClearAllPools()
         OpenTestCompany(Nothing)
         Dim frm As frmSalesQuote = MainForm.OpenFreehandQuote()
         frm.txtCustomerInfo.Text = "Walk-in Buyer" & vbCrLf & "12 Any Road"

@@ -1,6 +1,5 @@
 Imports System.Data.SqlClient
 Imports System.Windows.Forms
-Imports NorreLio.Obberen.Common.Database
 Imports NorreLio.Obberen.Common.Settings
 Imports NorreLio.Obberen.Common.Tax
 Imports NorreLio.PalladiumRemoteSalesTerminal
@@ -95,14 +94,8 @@ Public Class SalesTests
     ''' The sample company, fresh, opened as the start opens a company, with this terminal's settings.
     ''' </summary>
     Private Shared Sub OpenSampleCompany()
-        SqlConnection.ClearAllPools()
-        Using cnMaster As SqlConnection = OpenConnection()
-            Call New clDBOpts(cnMaster, clDBOpts.PalladiumApplication.RemoteSalesTerminal2014).RestoreSampleDB2014()
-            Call New SqlCommand("INSERT INTO tblSettings VALUES ('', '', '', '', 1433, 1, 1, NULL, 0)", cnMaster).ExecuteNonQuery()
-        End Using
-        If ErrorDialog Is Nothing Then ErrorDialog = New frmErrorDialog
-        PL_CurrentConnectionString = MasterConnectionString()
-        Assert.True(mStartup.OpenCompany("palrsSample"))
+        OpenTestCompany(Nothing)
+        Scalar("INSERT INTO tblSettings VALUES ('', '', '', '', 1433, 1, 1, NULL, 0)")
         Assert.True(mStartup.LoadSession())
     End Sub
 

@@ -29,9 +29,11 @@ Friend Module mTestServer
     ''' <summary>
     ''' Makes a new company (the sample company when Name is Nothing) and opens it through the
     ''' start's own mStartup.OpenCompany, with the session globals the main form has.
+    ''' Each is made afresh: no pooled connection may keep the one it replaces.
     ''' </summary>
     Friend Sub OpenTestCompany(ByVal Name As String)
         Dim strDatabase As String
+        SqlConnection.ClearAllPools()
         Using cnMaster As SqlConnection = OpenConnection()
             Dim oDB As New clDBOpts(cnMaster, clDBOpts.PalladiumApplication.RemoteSalesTerminal2014)
             If Name Is Nothing Then
