@@ -15,7 +15,7 @@ need_packages() {
 start_xvfb() {
     local f
     f=$(mktemp)
-    Xvfb -displayfd 1 -screen 0 1280x1024x24 >"$f" 2>/dev/null &
+    Xvfb -displayfd 1 -noreset -screen 0 1280x1024x24 >"$f" 2>/dev/null &
     PIDS+=($!)
     for _ in $(seq 50); do [ -s "$f" ] && break; sleep 0.2; done
     export DISPLAY=":$(head -1 "$f")"
@@ -44,4 +44,6 @@ start_sqlserver() {
 
 stop_all() {
     for p in "${PIDS[@]}"; do kill "$p" 2>/dev/null || true; done
+    # Until they have ended: an Xvfb still ending removes the socket of the next run's display.
+    for p in "${PIDS[@]}"; do wait "$p" 2>/dev/null || true; done
 }

@@ -19,14 +19,14 @@ export HOME="$work" XDG_CONFIG_HOME="$work/.config"
 export NORRELIO_SQL_PORT="${NORRELIO_SQL_PORT:-14330}" NORRELIO_SQL_USER=sa NORRELIO_SQL_PASSWORD="Test$RANDOM$RANDOM"
 start_sqlserver "$NORRELIO_SQL_PORT" "$work/sqldata" "$NORRELIO_SQL_USER" "$NORRELIO_SQL_PASSWORD"
 
+# No AppDomain: Mono's unloading of one after the last test can hang (a timer thread aborted
+# mid-sort). The summary is printed before the runtime exits; timeout ends one that does not.
 set +e
-mono "$XUNIT_CONSOLE" tests/NorreLio.Tests/bin/Debug/net48/NorreLio.Tests.dll -noshadow "$@" | tee "$work/out.txt"
-rc=${PIPESTATUS[0]}
+timeout -k 10 1200 mono "$XUNIT_CONSOLE" tests/NorreLio.Tests/bin/Debug/net48/NorreLio.Tests.dll -noshadow -noappdomain "$@" | tee "$work/out.txt"
 set -e
 summary=$(grep -E 'Total: [0-9]+' "$work/out.txt" | tail -1)
 total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$summary")
 failed=$(sed -E 's/.*Failed: ([0-9]+).*/\1/' <<<"$summary")
 errors=$(sed -E 's/.*Errors: ([0-9]+).*/\1/' <<<"$summary")
 echo "$((total - failed)) passed, $((failed + errors)) failed"
-[ "${total:-0}" -gt 0 ] || exit 1
-exit "$rc"
+[ "${total:-0}" -gt 0 ] && [ "$((failed + errors))" -eq 0 ]

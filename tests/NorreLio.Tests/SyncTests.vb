@@ -63,7 +63,7 @@ Public Class SyncTests
             cm.Parameters.AddWithValue("@SQPassword", enc.uEncryptString(strPassword, "PASSWORD_ENCRYPTION_KEY"))
             cm.Parameters.AddWithValue("@SQPort", CInt(Environment.GetEnvironmentVariable("NORRELIO_SQL_PORT")))
             cm.ExecuteNonQuery()
-            For Each strBatch As String In Regex.Split(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AccountingSample.sql")), "^GO\r?$", RegexOptions.Multiline)
+            For Each strBatch As String In Regex.Split(File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(SyncTests).Assembly.Location), "AccountingSample.sql")), "^GO\r?$", RegexOptions.Multiline)
                 If strBatch.Trim() <> "" Then Call New SqlCommand(strBatch, cnMaster).ExecuteNonQuery()
             Next
         End Using
