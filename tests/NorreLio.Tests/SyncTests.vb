@@ -2,7 +2,6 @@ Imports System.Data.SqlClient
 Imports System.IO
 Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
-Imports NorreLio.Obberen.Common.Database
 Imports NorreLio.Obberen.Common.Settings
 Imports NorreLio.PalladiumRemoteSalesTerminal
 Imports Xunit
@@ -50,26 +49,25 @@ Public Class SyncTests
     ''' <summary>
     ''' The terminal's sample company (its documents recorded, not yet cleared) with a new customer
     ''' of terminal 1, its settings pointing at a fresh sample accounting company with the given
-    ''' password; cn and MainForm as the start sets them.
+    ''' password, opened as the start opens it (mTestServer.OpenTestCompany).
     ''' </summary>
     Private Sub UseCompanies(ByVal strPassword As String)
-        SqlConnection.ClearAllPools()
-        Using cnMaster As SqlConnection = OpenConnection()
-            Call New clDBOpts(cnMaster, clDBOpts.PalladiumApplication.RemoteSalesTerminal2014).RestoreSampleDB2014()
-            Call New SqlCommand("UPDATE tblCustomers SET strCustName = 'NEW01', bitSync = 0, strRSTTerminalSync = '1' WHERE strCustName = 'C004'", cnMaster).ExecuteNonQuery()
-            Dim enc As New NorreLio.Obberen.Common.clEncryption
-            Dim cm As New SqlCommand("INSERT INTO tblSettings VALUES ('127.0.0.1', 'Sample', @SQUser, @SQPassword, @SQPort, 1, 1, '', 0)", cnMaster)
+        OpenTestCompany(Nothing)
+        Scalar("UPDATE tblCustomers SET strCustName = 'NEW01', bitSync = 0, strRSTTerminalSync = '1' WHERE strCustName = 'C004'")
+        Dim enc As New NorreLio.Obberen.Common.clEncryption
+        Using cnCompany As New SqlConnection(PL_CurrentConnectionString)
+            cnCompany.Open()
+            Dim cm As New SqlCommand("INSERT INTO tblSettings VALUES ('127.0.0.1', 'Sample', @SQUser, @SQPassword, @SQPort, 1, 1, '', 0)", cnCompany)
             cm.Parameters.AddWithValue("@SQUser", enc.uEncryptString(Environment.GetEnvironmentVariable("NORRELIO_SQL_USER"), "USER_ENCRYPTION_KEY"))
             cm.Parameters.AddWithValue("@SQPassword", enc.uEncryptString(strPassword, "PASSWORD_ENCRYPTION_KEY"))
             cm.Parameters.AddWithValue("@SQPort", CInt(Environment.GetEnvironmentVariable("NORRELIO_SQL_PORT")))
             cm.ExecuteNonQuery()
+        End Using
+        Using cnMaster As SqlConnection = OpenConnection()
             For Each strBatch As String In Regex.Split(File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(SyncTests).Assembly.Location), "AccountingSample.sql")), "^GO\r?$", RegexOptions.Multiline)
                 If strBatch.Trim() <> "" Then Call New SqlCommand(strBatch, cnMaster).ExecuteNonQuery()
             Next
         End Using
-        PL_CurrentConnectionString = MasterConnectionString()
-        Assert.True(mStartup.OpenCompany("palrsSample"))
-        MainForm = New frmMain
     End Sub
 
     Private Function RunSync() As frmSync
