@@ -50,14 +50,32 @@ Public Class SalesTests
     End Sub
 
     <Fact>
-    Public Sub PreviousDocumentIsTheCustomersEarlierOrder()
+    Public Sub PreviousDocumentIsTheCustomersEarlierOrderNeverACreditRequest()
         Using frm As frmSales = OpenSales(frmSales.SalesType.SalesOrder, "C001")
+            ' A credit request of the customer (CR000001) shares the orders' document type.
+            Using frmCr As frmSales = OpenSales(frmSales.SalesType.CreditRequest, "C001", False)
+                AddLine(frmCr, 1, "TAPE-05", 1)
+                Assert.True(frmCr.RecordDocument())
+                Assert.Equal("CR000001", frmCr.txtDocNumber.Text)
+            End Using
             AddLine(frm, 1, "TAPE-05", 1)
             Assert.True(frm.RecordDocument())
             frm.mnuNavPrevious.PerformClick()
             Assert.Equal("SO000001", frm.txtDocNumber.Text)
             Assert.Equal("HAM-001", CStr(frm.flxSales(1, 1)))
             Assert.Equal(65.55D, frm.nudTotal.Value)
+            Assert.Equal({"MessageBoxForm"}, Answering(Sub() frm.mnuNavPrevious.PerformClick()))
+            Assert.Equal("SO000001", frm.txtDocNumber.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ForeignCustomersOpenQuotesAreInItsCurrency()
+        Using frm As frmSales = OpenSales(frmSales.SalesType.Quote, "C003")
+            AddLine(frm, 1, "TAPE-05", 1)
+            Assert.True(frm.RecordDocument())
+            frm.RetrieveCustomerSettings(True)
+            Assert.Equal(oCurrencyFormat.FormatNumberToCurrency(frm.nudTotal.Value, "EUR"), frm.txtStatsOpenQuotes.Text)
         End Using
     End Sub
 
@@ -100,10 +118,11 @@ Public Class SalesTests
     End Sub
 
     ''' <summary>
-    ''' A new document from frmMain's Sales menu, for a customer (none when empty).
+    ''' A new document from frmMain's Sales menu, for a customer (none when empty), on a fresh sample
+    ''' company unless FreshCompany is False.
     ''' </summary>
-    Friend Shared Function OpenSales(ByVal DocType As frmSales.SalesType, ByVal Customer As String) As frmSales
-        OpenSampleCompany()
+    Friend Shared Function OpenSales(ByVal DocType As frmSales.SalesType, ByVal Customer As String, Optional ByVal FreshCompany As Boolean = True) As frmSales
+        If FreshCompany Then OpenSampleCompany()
         Dim frm As frmSales
         Using frmHome As New frmMain
             frm = frmHome.OpenSales(DocType)

@@ -379,7 +379,7 @@ Partial Public Class frmSales
                     ' IDs are compared as strings under the database collation, not as numbers.
                     ' "Previous" is the highest ID sorting below the current one, so SO10 comes
                     ' before SO9.
-                    cmd = New SqlClient.SqlCommand("SELECT MAX(strOrdDocID) FROM tblOrderDoc WHERE strCustName = @SQCustomer AND strOrdDocID < @SQDocNumber AND intDocType = 1 and bitCleared = 0", cn)
+                    cmd = New SqlClient.SqlCommand("SELECT MAX(strOrdDocID) FROM tblOrderDoc WHERE strCustName = @SQCustomer AND strOrdDocID < @SQDocNumber AND strOrdDocID NOT LIKE 'CR%' AND intDocType = 1 and bitCleared = 0", cn)
                     cmd.Parameters.AddWithValue("@SQCustomer", txtCustNumber.Text)
                     cmd.Parameters.AddWithValue("@SQDocNumber", txtDocNumber.Text)
                     ' When no earlier document exists, MAX returns NULL and the DBNull fails the
@@ -434,7 +434,7 @@ Partial Public Class frmSales
 
             Select Case TransactionType
                 Case SalesType.SalesOrder
-                    cmd = New SqlClient.SqlCommand("SELECT MIN(strOrdDocID) FROM tblOrderDoc WHERE strCustName = @SQCustomer AND strOrdDocID > @SQDocNumber AND intDocType = 1 and bitCleared = 0", cn)
+                    cmd = New SqlClient.SqlCommand("SELECT MIN(strOrdDocID) FROM tblOrderDoc WHERE strCustName = @SQCustomer AND strOrdDocID > @SQDocNumber AND strOrdDocID NOT LIKE 'CR%' AND intDocType = 1 and bitCleared = 0", cn)
                     cmd.Parameters.AddWithValue("@SQCustomer", txtCustNumber.Text)
                     cmd.Parameters.AddWithValue("@SQDocNumber", txtDocNumber.Text)
                     ' When no later document exists, MIN returns NULL and ExecuteScalar gives

@@ -472,6 +472,7 @@ Partial Public Class frmSales
             Dim intDept As Integer = -1
             Dim decBalance As Decimal
             Dim decOpenOrders As Decimal
+            Dim strQuotesTotal As String = "decTotal"
             Dim cmC As New SqlCommand("SELECT strCustDesc, strStreet1, strStreet2, strCity, strProvince, strPostal, strCountry, strTaxCode, strPricelist, strCurrency, strTerm, intDept, bitCreditCtrl, decCreditLimit, bitCreditHold, decBalDue, decOpenOrders, decBalDueF, decOpenOrdersF FROM tblCustomers WHERE strCustName = @SQCustID", cn)
             cmC.Parameters.AddWithValue("@SQCustID", txtCustNumber.Text)
             Using drC As SqlDataReader = cmC.ExecuteReader
@@ -501,14 +502,16 @@ Partial Public Class frmSales
                     Else
                         decBalance = CDec(drC(17))
                         decOpenOrders = CDec(drC(18))
+                        strQuotesTotal = "decTotalF"
                     End If
                 End If
             End Using
 
             oCustomerExemptions = ReadExemptions("SELECT strTaxName FROM tblCustomerEx WHERE strCustName = @SQKey", txtCustNumber.Text)
 
-            ' Quotes are not synchronized amounts: this terminal's open quotes of the customer.
-            Dim cmdQuotes As New SqlCommand("SELECT ISNULL(SUM(decTotal), 0) FROM tblOrderDoc WHERE strCustName = @SQCustID AND intDocType = 2 AND bitCleared = 0", cn)
+            ' Quotes are not synchronized amounts: this terminal's open quotes of the customer, in its
+            ' currency as the balances.
+            Dim cmdQuotes As New SqlCommand("SELECT ISNULL(SUM(" & strQuotesTotal & "), 0) FROM tblOrderDoc WHERE strCustName = @SQCustID AND intDocType = 2 AND bitCleared = 0", cn)
             cmdQuotes.Parameters.AddWithValue("@SQCustID", txtCustNumber.Text)
             Dim decOpenQuotes As Decimal = CDec(cmdQuotes.ExecuteScalar)
 
