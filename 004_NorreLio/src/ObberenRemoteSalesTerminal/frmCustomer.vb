@@ -18,6 +18,26 @@ Public Class frmCustomer
         lblSince.Text = PL_NameCustomer & " Since:"
         lvwLocations.Columns(4).Text = PL_NameStateProv
         lvwLocations.Columns(5).Text = PL_NamePostal
+
+        ' The optional fields carry the company's names; an empty name keeps "Field N".
+        Dim lblFields() As Label = {Label27, Label28, Label29, Label30, Label31, Label32, Label33, Label34, Label35, Label36, Label37, Label38}
+        Try
+            If cn.State <> ConnectionState.Open Then cn.Open()
+            Using dr As SqlDataReader = New SqlCommand("SELECT strRec1, strRec2, strRec3, strRec4, strRec5, strRec6, strRec7, strRec8, strRec9, strRec10, strRec11, strRec12 FROM tblOptFields", cn).ExecuteReader
+                Do While dr.Read
+                    For i As Integer = 0 To 11
+                        If Len(CStr(dr.Item(i))) > 0 Then lblFields(i).Text = CStr(dr.Item(i)) & ":"
+                    Next
+                Loop
+            End Using
+        Catch ex As Exception
+            ErrorDialog.Show(ex, Me)
+        Finally
+            Try
+                If cn.State <> ConnectionState.Closed Then cn.Close()
+            Catch
+            End Try
+        End Try
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click, cmdAddAnother.Click, cmdNext.Click, cmdPrevious.Click

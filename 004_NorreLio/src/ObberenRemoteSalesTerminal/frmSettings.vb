@@ -214,9 +214,10 @@ Public Class frmSettings
             Catch ex2 As Exception
             End Try
 
-            ' A failure propagates to the caller after the rollback, so DialogResult is never set
-            ' and the dialog does not close.
-            Throw ex
+            ' A failure is shown after the rollback; DialogResult is never set and the dialog does
+            ' not close.
+            ErrorDialog.Show(ex, Me)
+            Exit Sub
         Finally
             Try
                 If cn.State <> ConnectionState.Closed Then cn.Close()

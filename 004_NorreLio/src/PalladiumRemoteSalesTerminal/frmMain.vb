@@ -31,6 +31,10 @@ Public Class frmMain
                 oGlobalSet.MainWidth = Me.Width
             End If
             oGlobalSet.SaveSettings()
+            ' An open customer list writes its sort into the user settings as it closes.
+            For Each frmList As frmCustomers In Application.OpenForms.OfType(Of frmCustomers)().ToList()
+                frmList.Close()
+            Next
             PL_UserSettings.SaveSettings()
         Catch ex As Exception
             ErrorDialog.Show(ex, Me)
