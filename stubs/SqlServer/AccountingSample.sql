@@ -1,8 +1,8 @@
 -- Stand-in data, not the program's: a plain sample accounting company (paldbSample) for the
 -- terminal's sync (frmSync) to talk to on the SQL Server stand-in. It holds only the tables sync
 -- reads and writes, in the terminal's own shapes, with a little made-up master data that differs
--- from the terminal's sample (a customer, a stock item, a currency, terms, a vendor and a stock
--- location that only this company has; other prices and rates). Running it again replaces it:
+-- from the terminal's sample (a customer, a stock item, a currency, terms, a vendor, a stock
+-- location, a delivery route and a status type that only this company has; other prices and rates). Running it again replaces it:
 --   mono stubs/SqlServer/bin/Debug/net48/SqlServer.exe --data ~/.norrelio/sqldata --script stubs/SqlServer/AccountingSample.sql
 IF DB_ID(N'paldbSample') IS NOT NULL DROP DATABASE [paldbSample]
 GO
@@ -282,6 +282,21 @@ CREATE TABLE [dbo].[tblInvEx] (
     CONSTRAINT [PK_tblInvEx] PRIMARY KEY ([strPartNumber], [strTaxName])
 )
 GO
+CREATE TABLE [dbo].[tblDeliveryRoutes] (
+    [strDelRouteCode] nvarchar(20) NOT NULL PRIMARY KEY,
+    [strDescription] nvarchar(50) NOT NULL
+)
+GO
+CREATE TABLE [dbo].[tblCNReasons] (
+    [strCNReason] nvarchar(50) NOT NULL PRIMARY KEY,
+    [strDescription] nvarchar(50) NOT NULL
+)
+GO
+CREATE TABLE [dbo].[tblStatusTypes] (
+    [strStatusTypeCode] nvarchar(50) NOT NULL PRIMARY KEY,
+    [strDescription] nvarchar(50) NOT NULL
+)
+GO
 CREATE TABLE [dbo].[tblPricelists] (
     [strPricelist] nvarchar(20) NOT NULL PRIMARY KEY
 )
@@ -420,6 +435,21 @@ INSERT INTO [dbo].[tblDepartments] VALUES
     (1001, N'Head Office', 0),
     (2001, N'Branch North', 0),
     (4001, N'Branch South', 0)
+GO
+INSERT INTO [dbo].[tblDeliveryRoutes] VALUES
+    (N'R1', N'Town Centre'),
+    (N'R2', N'Industrial Estate'),
+    (N'R3', N'Harbour and Docks')
+GO
+INSERT INTO [dbo].[tblCNReasons] VALUES
+    (N'Damaged', N'Goods damaged in transit'),
+    (N'Returned', N'Goods returned unused'),
+    (N'Price', N'Price correction')
+GO
+INSERT INTO [dbo].[tblStatusTypes] VALUES
+    (N'OPEN', N'Open'),
+    (N'HOLD', N'On hold'),
+    (N'URGENT', N'Urgent')
 GO
 INSERT INTO [dbo].[tblPricelists] VALUES
     (N'REGULAR'),

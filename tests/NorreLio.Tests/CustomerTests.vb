@@ -1,5 +1,6 @@
 Imports System.Windows.Forms
 Imports NorreLio.ObberenRemoteSalesTerminal
+Imports NorreLio.PalladiumRemoteSalesTerminal
 Imports Xunit
 
 ''' <summary>
@@ -61,6 +62,28 @@ Public Class CustomerTests
         Assert.Equal("New Contact", Scalar("SELECT strContact FROM tblCustomers WHERE strCustName = 'T200'"))
         Assert.Equal("Shop", Scalar("SELECT strLocName FROM tblCustomerLoc WHERE strCustName = 'T200'"))
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM tblCustomerLoc WHERE strCustName = 'T200'")))
+    End Sub
+
+    <Fact>
+    Public Sub EditedLocationKeepsItsDeliveryRoute()
+        OpenTestCompany(Nothing)
+        Using oAnswers As New DialogAnswers, frmList As New frmCustomers
+            oAnswers.Answer(Of frmCustomerLocation)(Sub(frmLoc)
+                                                        frmLoc.txtStreet2.Text = "Gate 3"
+                                                        frmLoc.OK_Button.PerformClick()
+                                                    End Sub)
+            oAnswers.Answer(Of frmCustomer)(Sub(frmC)
+                                                frmC.tabCustomer.SelectedTab = frmC.tabLocations
+                                                frmC.lvwLocations.FindItemWithText("Warehouse").Selected = True
+                                                frmC.cmdEditLocation.PerformClick()
+                                                frmC.OK_Button.PerformClick()
+                                            End Sub)
+            frmList.Show()
+            frmList.lvwCustomers.FindItemWithText("C001").Selected = True
+            frmList.lvwCustomers_ItemActivate(Nothing, EventArgs.Empty)
+            Assert.Empty(oAnswers.Messages)
+        End Using
+        Assert.Equal("R2", Scalar("SELECT strDelRouteCode FROM tblCustomerLoc WHERE strCustName = 'C001' AND strStreet2 = 'Gate 3'"))
     End Sub
 
     <Fact>

@@ -22,6 +22,7 @@ Public Class SyncTests
         Assert.Equal(1, Count("paldbSample", "tblOrderDoc WHERE strOrdDocID = 'SO000001'"))
         Assert.Equal(2, Count("paldbSample", "tblOrderDocDT WHERE strOrdDocID = 'SO000001'"))
         Assert.Equal(1, Count("palrsSample", "tblInv WHERE strPartNumber = 'WBAR-090'"))
+        Assert.Equal(1, Count("palrsSample", "tblDeliveryRoutes WHERE strDelRouteCode = 'R3'"))
         Assert.Equal(1, Count("palrsSample", "tblCustomers WHERE strCustName = 'NEW01'"))
 
         ' The accounting company has taken them on: a second sync sends neither again.

@@ -1,6 +1,12 @@
 Namespace PalladiumRemoteSalesTerminal
 Public Class frmCustomerLocation
 
+    Public Sub New()
+        InitializeComponent()
+        ' The routes are listed before the caller shows a location's route.
+        LoadCodes(cboDeliveryRoutes, "strDelRouteCode", "tblDeliveryRoutes")
+    End Sub
+
     Private Sub frmCustomerLocation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Replaces the designer's placeholder captions with the configured regional terms.
         lblProv.Text = PL_NameStateProv & ":"

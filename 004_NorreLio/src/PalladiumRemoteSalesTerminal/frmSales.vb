@@ -350,6 +350,8 @@ Partial Public Class frmSales
             oTaxCodes = New Tax.clTaxCodes(cn)
             oCustomerExemptions = New Tax.clTaxExemptions
             strDefaultTaxCode = LoadSalesLists(cboTerms, cboDepartment)
+            LoadCodes(cboStatusType, "strStatusTypeCode", "tblStatusTypes")
+            LoadCodes(cboCNReason, "strCNReason", "tblCNReasons")
         Catch ex As Exception
             ErrorDialog.Show(ex, Me)
         End Try

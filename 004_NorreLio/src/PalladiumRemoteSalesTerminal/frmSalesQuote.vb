@@ -176,6 +176,7 @@ Partial Public Class frmSalesQuote
             cboDepartment.Visible = PL_DepartmentsEnabled
             oTaxCodes = New clTaxCodes(cn)
             strDefaultTaxCode = LoadSalesLists(cboTerms, cboDepartment)
+            LoadCodes(cboStatusType, "strStatusTypeCode", "tblStatusTypes")
         Catch ex As Exception
             ErrorDialog.Show(ex, Me)
         End Try

@@ -85,7 +85,8 @@ Partial Public Class frmSync
             PullTables(False, "tblDepartments", "tblTerms", "tblCurrency")
             StepDone()
 
-            'Delivery Routes, Credit Note Reasons, Status Types and Discount Matrix: the terminal reads none
+            'Delivery Routes, Credit Note Reasons, Status Types; the terminal reads no discount matrix
+            PullTables(False, "tblDeliveryRoutes", "tblCNReasons", "tblStatusTypes")
             StepDone()
 
             'Tax Authorities and Tax Codes

@@ -176,6 +176,28 @@ Module mSalesDocs
     End Function
 
     ''' <summary>
+    ''' Fills a list with the codes of one of the company's code tables (delivery routes, credit-note
+    ''' reasons, status types), in order: the value that a document or location stores.
+    ''' </summary>
+    Friend Sub LoadCodes(ByVal cboList As ComboBox, ByVal strColumn As String, ByVal strTable As String)
+        Try
+            If cn.State <> ConnectionState.Open Then cn.Open()
+            Using drCodes As SqlDataReader = New SqlCommand("SELECT " & strColumn & " FROM " & strTable & " ORDER BY " & strColumn, cn).ExecuteReader
+                While drCodes.Read
+                    cboList.Items.Add(CStr(drCodes(0)))
+                End While
+            End Using
+        Catch ex As Exception
+            ErrorDialog.Show(ex, cboList.FindForm)
+        Finally
+            Try
+                If cn.State <> ConnectionState.Closed Then cn.Close()
+            Catch
+            End Try
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Selects the department of that number ("- None -" for none, -1).
     ''' </summary>
     Friend Sub SelectDepartment(ByVal cboDepartment As ComboBox, ByVal Dept As Integer)

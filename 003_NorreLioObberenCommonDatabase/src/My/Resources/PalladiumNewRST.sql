@@ -185,6 +185,21 @@ CREATE TABLE [dbo].[tblDepartments] (
     [bitInactive] bit NOT NULL
 )
 GO
+CREATE TABLE [dbo].[tblDeliveryRoutes] (
+    [strDelRouteCode] nvarchar(20) NOT NULL PRIMARY KEY,
+    [strDescription] nvarchar(50) NOT NULL
+)
+GO
+CREATE TABLE [dbo].[tblCNReasons] (
+    [strCNReason] nvarchar(50) NOT NULL PRIMARY KEY,
+    [strDescription] nvarchar(50) NOT NULL
+)
+GO
+CREATE TABLE [dbo].[tblStatusTypes] (
+    [strStatusTypeCode] nvarchar(50) NOT NULL PRIMARY KEY,
+    [strDescription] nvarchar(50) NOT NULL
+)
+GO
 CREATE TABLE [dbo].[tblPricelists] (
     [strPricelist] nvarchar(20) NOT NULL PRIMARY KEY
 )

@@ -187,6 +187,21 @@ CREATE TABLE [dbo].[tblDepartments] (
     [bitInactive] bit NOT NULL
 )
 GO
+CREATE TABLE [dbo].[tblDeliveryRoutes] (
+    [strDelRouteCode] nvarchar(20) NOT NULL PRIMARY KEY,
+    [strDescription] nvarchar(50) NOT NULL
+)
+GO
+CREATE TABLE [dbo].[tblCNReasons] (
+    [strCNReason] nvarchar(50) NOT NULL PRIMARY KEY,
+    [strDescription] nvarchar(50) NOT NULL
+)
+GO
+CREATE TABLE [dbo].[tblStatusTypes] (
+    [strStatusTypeCode] nvarchar(50) NOT NULL PRIMARY KEY,
+    [strDescription] nvarchar(50) NOT NULL
+)
+GO
 CREATE TABLE [dbo].[tblPricelists] (
     [strPricelist] nvarchar(20) NOT NULL PRIMARY KEY
 )
@@ -671,6 +686,19 @@ INSERT INTO [dbo].[tblDepartments] VALUES
     (1001, N'Head Office', 0),
     (2001, N'Branch North', 0),
     (3001, N'Closed Branch', 1)
+GO
+INSERT INTO [dbo].[tblDeliveryRoutes] VALUES
+    (N'R1', N'Town Centre'),
+    (N'R2', N'Industrial Estate')
+GO
+INSERT INTO [dbo].[tblCNReasons] VALUES
+    (N'Damaged', N'Goods damaged in transit'),
+    (N'Returned', N'Goods returned unused'),
+    (N'Price', N'Price correction')
+GO
+INSERT INTO [dbo].[tblStatusTypes] VALUES
+    (N'OPEN', N'Open'),
+    (N'HOLD', N'On hold')
 GO
 INSERT INTO [dbo].[tblPricelists] VALUES
     (N'REGULAR'),
