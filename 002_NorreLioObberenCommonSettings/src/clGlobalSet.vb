@@ -396,12 +396,13 @@ Public Class clGlobalSet
 
         ' FileMode.Create truncates an existing layout file, so a shorter layout leaves no old
         ' bytes behind.
-        Dim theFile As New IO.FileStream(IsWhere, IO.FileMode.Create)
-        ' WriteTo copies the stream's whole contents whatever its Position is, so the caller need
-        ' not rewind.
-        Layout.WriteTo(theFile)
-        theFile.Flush()
-        theFile.Close()
+        Using theFile As New IO.FileStream(IsWhere, IO.FileMode.Create)
+            ' WriteTo copies the stream's whole contents whatever its Position is, so the caller need
+            ' not rewind.
+            Layout.WriteTo(theFile)
+            theFile.Flush()
+            theFile.Close()
+        End Using
 
     End Sub
 
