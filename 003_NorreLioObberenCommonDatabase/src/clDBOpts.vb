@@ -215,9 +215,9 @@ Public Class clDBOpts
         Dim File2Backup As String = System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Palladium\", NewCompanyName & ".palbk")
 
 
-        'make sure everyone has read/write access to the application data folder. This is needed so the individual programs can write files here.
-        Dim dinfo As New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData))
-        Dim dsecurity As DirectorySecurity = New DirectorySecurity()
+        'make sure everyone has read/write access to the Palladium application data folder. This is needed so the individual programs can write files here.
+        Dim dinfo As New DirectoryInfo(System.IO.Path.GetDirectoryName(File2Backup))
+        Dim dsecurity As DirectorySecurity = dinfo.GetAccessControl()
         dsecurity.AddAccessRule(New FileSystemAccessRule("Everyone", FileSystemRights.Modify, InheritanceFlags.ContainerInherit Or InheritanceFlags.ObjectInherit, PropagationFlags.None, AccessControlType.Allow))
         dinfo.SetAccessControl(dsecurity)
 
@@ -423,7 +423,7 @@ Public Class clDBOpts
             info(1) = sr(7) 'the description of the backup
             info(2) = sr(8) 'this is the file backup FINISHED date, not the backup itself.
             info(3) = Replace(sr(9), DatabasePrefix, "") 'remove the prefix and just get the company name
-            info(4) = sr(9) 'version of database backed up
+            info(4) = sr(10) 'version of database backed up
             info(5) = Format(CDate(sr(11)), "GENERAL DATE")
             info(6) = Format(CDate(sr(17)), "GENERAL DATE")
             info(7) = Format(CDate(sr(18)), "GENERAL DATE")
