@@ -40,9 +40,14 @@ Public Class CustomerTests
     <Fact>
     Public Sub EditedCustomerIsMarkedForSyncWithItsLocationsReplaced()
         OpenTestCompany("CustEdit")
+        ' A department number of other than four digits.
+        Scalar("INSERT INTO tblDepartments VALUES (12, N'Depot', 0)")
+        Scalar("UPDATE tblCoOpts SET bitDepartments = 1")
+        mStartup.LoadCompanyOptions()
         Using oAnswers As New DialogAnswers, frmList As New frmCustomers
             oAnswers.Answer(Of frmCustomer)(Sub(frmC)
                                                 FillNewCustomer(frmC, "T200")
+                                                frmC.cboDepartment.SelectedIndex = frmC.cboDepartment.FindStringExact("12 Depot")
                                                 frmC.OK_Button.PerformClick()
                                             End Sub)
             frmList.Show()
@@ -62,6 +67,23 @@ Public Class CustomerTests
         Assert.Equal("New Contact", Scalar("SELECT strContact FROM tblCustomers WHERE strCustName = 'T200'"))
         Assert.Equal("Shop", Scalar("SELECT strLocName FROM tblCustomerLoc WHERE strCustName = 'T200'"))
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM tblCustomerLoc WHERE strCustName = 'T200'")))
+
+        ' A changed number takes the locations and exemptions along and keeps the department.
+        Using oAnswers As New DialogAnswers, frmList As New frmCustomers
+            oAnswers.Answer(Of frmCustomer)(Sub(frmC)
+                                                Assert.Equal("12 Depot", frmC.cboDepartment.Text)
+                                                frmC.txtCustNumber.Text = "T201"
+                                                frmC.OK_Button.PerformClick()
+                                            End Sub)
+            frmList.Show()
+            frmList.lvwCustomers.FindItemWithText("T200").Selected = True
+            frmList.lvwCustomers_ItemActivate(Nothing, EventArgs.Empty)
+            Assert.Empty(oAnswers.Messages)
+        End Using
+        Assert.Equal(12, CInt(Scalar("SELECT intDept FROM tblCustomers WHERE strCustName = 'T201'")))
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tblCustomerLoc WHERE strCustName = 'T200'")))
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tblCustomerEx WHERE strCustName = 'T200'")))
+        Assert.Equal("VAT", Scalar("SELECT strTaxName FROM tblCustomerEx WHERE strCustName = 'T201'"))
     End Sub
 
     <Fact>

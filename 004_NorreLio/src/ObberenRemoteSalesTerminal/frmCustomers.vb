@@ -340,10 +340,10 @@ Public Class frmCustomers
                 If frmC.cboDepartment.SelectedIndex = 0 Or PL_DepartmentsEnabled = False Then
                     sqLCOM.Parameters.AddWithValue("@SQintDept", DBNull.Value)
                 Else
-                    ' The department number is read back from the first four characters of the
-                    ' entry, which was built as number, space, description. For example, "1001
+                    ' The department number is read back from the text before the first space of
+                    ' the entry, which was built as number, space, description. For example, "1001
                     ' Sales" gives 1001.
-                    sqLCOM.Parameters.AddWithValue("@SQintDept", CInt(Mid(frmC.cboDepartment.Text, 1, 4)))
+                    sqLCOM.Parameters.AddWithValue("@SQintDept", CInt(Split(frmC.cboDepartment.Text, " ")(0)))
                 End If
                 ' With multicurrency off, every new customer gets the home currency whatever the
                 ' hidden currency box holds.
@@ -610,9 +610,9 @@ Public Class frmCustomers
                     .cboTerms.SelectedIndex = .cboTerms.FindStringExact(CStr(myRead.Item(36)))
                     If myRead.IsDBNull(37) = False Then
                         For i As Integer = 1 To .cboDepartment.Items.Count - 1
-                            ' This uses the same four-character rule to find the stored
+                            ' This uses the same text-before-the-first-space rule to find the stored
                             ' department. Index 0 is "- None -" and is skipped.
-                            If CInt(Mid(CStr(.cboDepartment.Items.Item(i)), 1, 4)) = CInt(myRead.Item(37)) Then
+                            If CInt(Split(CStr(.cboDepartment.Items.Item(i)), " ")(0)) = CInt(myRead.Item(37)) Then
                                 .cboDepartment.SelectedIndex = i
                             End If
                         Next
@@ -749,7 +749,7 @@ Public Class frmCustomers
                 If frmC.cboDepartment.SelectedIndex = 0 Or PL_DepartmentsEnabled = False Then
                     sqlCMD.Parameters.AddWithValue("@SQintDept", DBNull.Value)
                 Else
-                    sqlCMD.Parameters.AddWithValue("@SQintDept", CInt(Mid(frmC.cboDepartment.Text, 1, 4)))
+                    sqlCMD.Parameters.AddWithValue("@SQintDept", CInt(Split(frmC.cboDepartment.Text, " ")(0)))
                 End If
 
                 If PL_MulticurrencyEnabled = False Then
@@ -775,12 +775,12 @@ Public Class frmCustomers
                 sqlCMD.ExecuteNonQuery()
             End With
             Dim sqlCOMEx As New SqlClient.SqlCommand("INSERT INTO tblCustomerEx VALUES (@SQstrCustName,@SQstrTaxName)", cn, sqlT)
-            ' Exemptions are replaced as a whole. All rows under the number now in the dialog are
-            ' deleted and the dialog's list is inserted again. This happens inside the
+            ' Exemptions are replaced as a whole. All rows under the number the dialog was opened
+            ' with are deleted and the dialog's list is inserted again. This happens inside the
             ' transaction, so a failure keeps the previous set.
             Dim sqlCOMExDel As New SqlClient.SqlCommand("DELETE FROM tblCustomerEx WHERE strCustName = @SQstrCustName", cn, sqlT)
 
-            sqlCOMExDel.Parameters.AddWithValue("@SQstrCustName", frmC.txtCustNumber.Text)
+            sqlCOMExDel.Parameters.AddWithValue("@SQstrCustName", OldName)
             sqlCOMExDel.ExecuteNonQuery()
 
             For i As Integer = 0 To frmC.lstExempt.Items.Count - 1
@@ -794,7 +794,7 @@ Public Class frmCustomers
                 ' Locations are replaced the same way, delete then reinsert, inside the same
                 ' transaction.
                 Dim sqlCOMDel As New SqlClient.SqlCommand("DELETE FROM tblCustomerLoc WHERE strCustName = @SQCustName", cn, sqlT)
-                sqlCOMDel.Parameters.AddWithValue("@SQCustName", .txtCustNumber.Text)
+                sqlCOMDel.Parameters.AddWithValue("@SQCustName", OldName)
                 sqlCOMDel.ExecuteNonQuery()
 
                 For Each lvItem As ListViewItem In frmC.lvwLocations.Items
