@@ -223,7 +223,7 @@ Partial Class frmSettings
         'nudPort
         '
         Me.nudPort.Location = New System.Drawing.Point(198, 83)
-        Me.nudPort.Maximum = New Decimal(New Integer() {65555, 0, 0, 0})
+        Me.nudPort.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.nudPort.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.nudPort.Name = "nudPort"
         Me.nudPort.Size = New System.Drawing.Size(95, 22)
