@@ -312,8 +312,8 @@ Class clFormsSets
                     FormInvTRF = dr.Item(63)
                     FormVoucher = dr.Item(64)
                     FormDA = dr.Item(65)
-                    FormOSOS = dr.Item(66)
-                    FormHPCS = dr.Item(67)
+                    FormOSOS = dr.Item(68)
+                    FormHPCS = dr.Item(70)
 
                 End If
                 ' The next query reuses cn, which can hold only one open reader unless multiple
@@ -390,8 +390,8 @@ Class clFormsSets
                     LCLFormInvTRF = dr.Item(63)
                     LCLFormVoucher = dr.Item(64)
                     LCLFormDA = dr.Item(65)
-                    LCLFormOSOS = dr.Item(66)
-                    LCLFormHPCS = dr.Item(67)
+                    LCLFormOSOS = dr.Item(68)
+                    LCLFormHPCS = dr.Item(70)
 
                 End If
                 dr.Close()
@@ -2583,9 +2583,9 @@ Class clFormsSets
 
                 cmdi.Parameters.AddWithValue("@SQstrRecMsgOverDueInvoices", "")
 
-                cmdi.Parameters.AddWithValue("@SQstrOSOS", "")
+                cmdi.Parameters.AddWithValue("@SQstrOSOS", ReadOSOS(FormsSet.GlobalSet))
                 cmdi.Parameters.AddWithValue("@SQstrRecMsgOSOS", "")
-                cmdi.Parameters.AddWithValue("@SQstrHPCS", "")
+                cmdi.Parameters.AddWithValue("@SQstrHPCS", ReadHPCS(FormsSet.GlobalSet))
 
                 ' If this INSERT fails, the delete above is rolled back along with it.
                 cmdi.ExecuteNonQuery()
@@ -2769,7 +2769,7 @@ Class clFormsSets
                 cmdi.Parameters.AddWithValue("@SQRecMsgDA", "")
 
                 cmdi.Parameters.AddWithValue("@SQstrRecMsgOverDueInvoices", "")
-                cmdi.Parameters.AddWithValue("@SQstrOSOS", "")
+                cmdi.Parameters.AddWithValue("@SQstrOSOS", ReadOSOS(FormsSet.LocalSet))
                 cmdi.Parameters.AddWithValue("@SQstrRecMsgOSOS", "")
                 cmdi.Parameters.AddWithValue("@SQstrHPCS", ReadHPCS(FormsSet.LocalSet))
 
