@@ -405,6 +405,7 @@ Public Class frmPurchasesCopySO
         Catch ex As Exception
             ErrorDialog.Show(ex, Me)
         Finally
+            flxCopySO.Redraw = True
             Try
                 If cn.State <> ConnectionState.Closed Then cn.Close()
             Catch ex2 As Exception
