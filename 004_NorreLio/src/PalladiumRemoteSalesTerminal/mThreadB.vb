@@ -32,7 +32,12 @@ Module mThreadB
         Environment.SetEnvironmentVariable("path", Environment.GetEnvironmentVariable("path") & ";" & path)
         ' Tells other top-level windows that the environment changed. Each window gets up to 5000
         ' ms, and hung ones are skipped.
-        SendMessageTimeout(HWND_BROADCAST, WM_SETTINGCHANGE, IntPtr.Zero, Marshal.StringToHGlobalUni("environment"), SMTO_ABORTIFHUNG, 5000, IntPtr.Zero)
+        Dim envPtr As IntPtr = Marshal.StringToHGlobalUni("environment")
+        Try
+            SendMessageTimeout(HWND_BROADCAST, WM_SETTINGCHANGE, IntPtr.Zero, envPtr, SMTO_ABORTIFHUNG, 5000, IntPtr.Zero)
+        Finally
+            Marshal.FreeHGlobal(envPtr)
+        End Try
     End Sub
 
     Private Sub LoadCrystal()
@@ -89,14 +94,16 @@ Module mThreadB
                                               My.Application.Info.Version.Minor & "." & _
                                               My.Application.Info.Version.Build
 
-                Process.Start(Application.StartupPath & "\PalladiumUpdaterRST.exe", LaunchString)
+                Using updaterProcess As Process = Process.Start(Application.StartupPath & "\PalladiumUpdaterRST.exe", LaunchString)
+                End Using
 
                 ' Reached only if the launch did not throw, so a failed start is retried next
                 ' time.
                 myGlobalSet.LastUpdateReminder = Date.Today
                 myGlobalSet.SaveSettings()
             End If
-        Catch
+        Catch ex As Exception
+            If Not SilentCheck Then MessageBox.Show("Unable to check for updates: " & ex.Message)
         End Try
     End Sub
 
