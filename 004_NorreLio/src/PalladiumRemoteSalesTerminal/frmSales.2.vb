@@ -12,7 +12,6 @@ Partial Public Class frmSales
     ' Check if the sales grid still needs the manual add row to add another row
 
     Friend Sub ValidateGridAddNewIfNeeded()
-        'To resolve issue 3510
         CalcTotals()
 
         ' Row 0 is skipped. The last row is checked too, so a blank row already at the bottom
