@@ -7,7 +7,7 @@ Public Class frmSplashAbout
         Me.Text = "About " & Application.ProductName
         lblName.Text = Application.ProductName
         lblVersion.Text = PL_ProductVersion
-        lblDataVersion.Text = CStr(100062)
+        lblDataVersion.Text = CStr(NorreLio.Obberen.Common.Database.clDBOpts.DatabaseVersionRST)
         lblCompanyName.Text = NorreLio.Obberen.Common.Settings.mSysVariables.PL_RegisteredCompanyName
         ' Labels treat a single & as an access-key prefix, so doubling it shows names like "A & B"
         ' literally.

@@ -87,7 +87,7 @@ Module mThreadB
                 Dim LaunchString As String = "/release=" & 6
                 LaunchString = LaunchString & " /product=" & clGlobalSet.ObberenApplication.RST2014
                 LaunchString = LaunchString & " /build=" & My.Application.Info.Version.Build
-                LaunchString = LaunchString & " /database=" & 100062
+                LaunchString = LaunchString & " /database=" & NorreLio.Obberen.Common.Database.clDBOpts.DatabaseVersionRST
                 If Not SilentCheck Then LaunchString = LaunchString & " /interactive"
                 LaunchString = LaunchString & " /buildstr=" & _
                                               My.Application.Info.Version.Major & "." & _
