@@ -16,5 +16,5 @@ start_licence 8642
 # The login the server dialog offers as the bundled one ("sa" with the bundled password).
 start_sqlserver 1433 "$HOME/.norrelio/sqldata" sa '<DEFAULT_SA_PASSWORD>'
 
-cd 004_NorreLio/src/bin/Debug/net48
+cd NorreLio/bin/Debug/net48
 mono NorreLio.exe
