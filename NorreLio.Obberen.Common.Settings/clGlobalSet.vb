@@ -401,7 +401,6 @@ Public Class clGlobalSet
             ' not rewind.
             Layout.WriteTo(theFile)
             theFile.Flush()
-            theFile.Close()
         End Using
 
     End Sub

@@ -400,7 +400,6 @@ Public Class frmPurchasesCopySO
             ' match.
             flxCopySO.Tree.Show(1)
             btnCollapseExpand.Text = "Collapse All"
-            flxCopySO.Redraw = True
 
         Catch ex As Exception
             ErrorDialog.Show(ex, Me)
