@@ -114,7 +114,7 @@ Partial Public Class frmSales
                     Exit Sub
                 End If
 
-            ElseIf flxSales.Selection.c1 = 4 And ReferenceProcessDocs = PL_Processing.YesWithAutoPopulate Or ReferenceProcessDocs = PL_Processing.YesButAllowPartsAndDescriptionOnLine Then
+            ElseIf flxSales.Selection.c1 = 4 And (ReferenceProcessDocs = PL_Processing.YesWithAutoPopulate Or ReferenceProcessDocs = PL_Processing.YesButAllowPartsAndDescriptionOnLine) Then
 
                 If e.KeyCode = Keys.Enter Then
 
